@@ -38,6 +38,8 @@ Public Class Mesa
     Private CurrentPeople As Integer = 0
     Private CurrentType As TipoElemento = TipoElemento.Mesa
     Private CurrentID As Integer = 0
+    Private CurrentState As EstadoMesa = EstadoMesa.Libre
+    Private Locked As Boolean = False
 
     Private WithEvents lbChairTop As New System.Windows.Forms.Label
     Private WithEvents lbChairBottom As New System.Windows.Forms.Label
@@ -70,10 +72,53 @@ Public Class Mesa
 
     Event MesaBorrada(ByVal id As Integer)
     Event EstadoModificado(ByVal id As Integer, ByVal Estado As String)
+    ''' <summary>
+    ''' Click on the control or its label, in any mode.
+    ''' </summary>
+    Public Event MesaClick(ByVal sender As Mesa)
+    ''' <summary>
+    ''' The menu changed the number of diners.
+    ''' </summary>
+    Public Event ComensalesModificados(ByVal sender As Mesa)
 
-    <System.Runtime.InteropServices.DllImport("Gdi32.dll", EntryPoint:="CreateRoundRectRgn")> _
-    Private Shared Function CreateRoundRectRgn(ByVal iLeft As Integer, ByVal iTop As Integer, ByVal iRight As Integer, ByVal iBottom As Integer, ByVal iWidth As Integer, ByVal iHeight As Integer) As IntPtr
+    ''' <summary>
+    ''' Label clipping: the ellipse filling Ancho x Alto when round, the whole rectangle when square.
+    ''' </summary>
+    Private Shared Function RegionForma(ByVal Ancho As Integer, ByVal Alto As Integer, ByVal Redonda As Boolean) As Region
+        If Not Redonda Then Return New Region(New Rectangle(0, 0, Ancho, Alto))
+        Dim path As New Drawing2D.GraphicsPath
+        path.AddEllipse(0, 0, Ancho, Alto)
+        Return New Region(path)
     End Function
+
+    ''' <summary>
+    ''' Table GUID (tpv_planos_detalle.GUID, tpv_tickets.Mesa). Empty until the plan is saved.
+    ''' </summary>
+    Public Property GUID As String = String.Empty
+
+    Public Property Estado As EstadoMesa
+        Get
+            Return Me.CurrentState
+        End Get
+        Set(ByVal value As EstadoMesa)
+            Me.CurrentState = value
+            Me.ResetLabel()
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Run-time mode of the TPV screens: no drag, resize or menu, and a table shows the colour of
+    ''' its Estado while Color keeps the stored one.
+    ''' </summary>
+    Public Property Bloqueado As Boolean
+        Get
+            Return Me.Locked
+        End Get
+        Set(ByVal value As Boolean)
+            Me.Locked = value
+            Me.ResetLabel()
+        End Set
+    End Property
 
     Public Property ID As Integer
         Get
@@ -100,11 +145,7 @@ Public Class Mesa
         Set(ByVal value As FormaElemento)
             Me.CurrentShape = value
 
-            If value = FormaElemento.Cuadrada Then
-                Me.lbInfo.Region = System.Drawing.Region.FromHrgn(CreateRoundRectRgn(0, 0, Me.lbInfo.Width, Me.lbInfo.Height, 0, 0))
-            Else
-                Me.lbInfo.Region = System.Drawing.Region.FromHrgn(CreateRoundRectRgn(0, 0, Me.lbInfo.Width, Me.lbInfo.Height, Me.lbInfo.Width, Me.lbInfo.Height))
-            End If
+            Me.lbInfo.Region = RegionForma(Me.lbInfo.Width, Me.lbInfo.Height, value <> FormaElemento.Cuadrada)
         End Set
     End Property
 
@@ -292,6 +333,7 @@ Public Class Mesa
     End Sub
 
     Private Sub lbInfo_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If Me.Locked Then Exit Sub
         ' Keeps the dragged element drawn above any it overlaps.
         Me.BringToFront()
         Dragging = True
@@ -337,11 +379,17 @@ Public Class Mesa
         Me._top_inicial = Me.Top
     End Sub
 
+    Private Sub Mesa_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click, lbInfo.Click
+        RaiseEvent MesaClick(Me)
+    End Sub
+
     Private Sub lbInfo_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If Me.Locked Then Exit Sub
         Me.cms.Show(Me.lbInfo, e.Location)
     End Sub
 
     Private Sub Mesa_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
+        If Me.Locked Then Exit Sub
         ' Top and bottom are tested first, so a press in a corner resizes vertically.
         If (e.Y < BorderSize) Then
             'Hemos seleccionado el borde superior
@@ -432,13 +480,7 @@ Public Class Mesa
             .Height = Me.Height - 8
             .Width = Me.Width - 8
 
-            If Me.CurrentShape = FormaElemento.Redonda Then
-                ' Ellipse width and height equal to the label size give an ellipse. Zero gives a
-                ' plain rectangle.
-                .Region = System.Drawing.Region.FromHrgn(CreateRoundRectRgn(0, 0, .Width, .Height, .Width, .Height))
-            Else
-                .Region = System.Drawing.Region.FromHrgn(CreateRoundRectRgn(0, 0, .Width, .Height, 0, 0))
-            End If
+            .Region = RegionForma(.Width, .Height, Me.CurrentShape = FormaElemento.Redonda)
             .Font = New Font("Sans Serif", 8, FontStyle.Regular)
         End With
 
@@ -503,7 +545,7 @@ Public Class Mesa
             .Width = Me.Width - 8
 
             If Me.CurrentShape = FormaElemento.Redonda Then
-                .Region = System.Drawing.Region.FromHrgn(CreateRoundRectRgn(0, 0, .Width, .Height, .Width, .Height))
+                .Region = RegionForma(.Width, .Height, True)
             End If
 
             .TextAlign = ContentAlignment.MiddleCenter
@@ -596,6 +638,17 @@ Public Class Mesa
         Mesa
         Muro
         Taburete
+        ELEMENTO = Mesa
+    End Enum
+
+    ''' <summary>
+    ''' Same numbers as modGlobal.EstadosMesa and tpv_planos_detalle.Estado.
+    ''' </summary>
+    Public Enum EstadoMesa
+        Libre = 0
+        Ocupada = 1
+        Impresa = 2
+        Bloqueada = 3
     End Enum
 
     ''' <summary>
@@ -685,12 +738,12 @@ Public Class Mesa
             End If
         ElseIf _tag = "4" Then
             With Me.lbInfo
-                .Region = System.Drawing.Region.FromHrgn(CreateRoundRectRgn(0, 0, .Width, .Height, 0, 0))
+                .Region = RegionForma(.Width, .Height, False)
                 Me.CurrentShape = FormaElemento.Cuadrada
             End With
         ElseIf _tag = "5" Then
             With Me.lbInfo
-                .Region = System.Drawing.Region.FromHrgn(CreateRoundRectRgn(0, 0, .Width, .Height, .Width, .Height))
+                .Region = RegionForma(.Width, .Height, True)
                 Me.CurrentShape = FormaElemento.Redonda
             End With
         ElseIf _tag = "7" Then
@@ -765,6 +818,7 @@ Public Class Mesa
                 Me.CurrentNumber = Me.combo.SelectedItem
             Case 2
                 Me.CurrentPeople = Me.combo.SelectedItem
+                RaiseEvent ComensalesModificados(Me)
         End Select
 
         Me.ResetLabel()
@@ -772,6 +826,8 @@ Public Class Mesa
     End Sub
 
     Private Sub ResetLabel()
+        ' Shadows the field: a locked table paints in the colour of its state.
+        Dim CurrentColor As Color = Me.ColorVisible()
         ' Only tables get text back. Walls and stools must stay blank for the empty-text test to
         ' keep working.
         If Not String.IsNullOrEmpty(Me.lbInfo.Text) Then Me.lbInfo.Text = String.Format("M{0}{2}{1}P", CurrentNumber, CurrentPeople, vbCrLf)
@@ -787,6 +843,20 @@ Public Class Mesa
             Me.lbInfo.ForeColor = Drawing.Color.White
         End If
     End Sub
+
+    ''' <summary>
+    ''' Colours of the frmMenuTPV legend: Disponible, Sentados mesa, Cuenta pedida, Finalizada.
+    ''' </summary>
+    Private Function ColorVisible() As Color
+        If Not Me.Locked OrElse Me.CurrentType <> TipoElemento.Mesa Then Return Me.CurrentColor
+        Select Case Me.CurrentState
+            Case EstadoMesa.Libre : Return Drawing.Color.Green
+            Case EstadoMesa.Ocupada : Return Drawing.Color.FromArgb(118, 207, 225)
+            Case EstadoMesa.Impresa : Return Drawing.Color.FromArgb(252, 151, 0)
+            Case EstadoMesa.Bloqueada : Return Drawing.Color.Silver
+        End Select
+        Return Me.CurrentColor
+    End Function
 
     Private Sub PadreResize(ByVal sender As Object, ByVal e As System.EventArgs)
         If Me.Parent Is Nothing Then Exit Sub

@@ -4,7 +4,7 @@ Public Class Categoria
     Private _Padre As Integer
     Private _Imagen() As Byte
     Private _Hijos As Integer
-    Public Sub New(ByVal ID As Integer, ByVal Nombre As String, ByVal Padre As Integer, ByVal Imagen() As Byte, ByVal Hijos As Integer)
+    Public Sub New(ByVal ID As Integer, ByVal Nombre As String, Optional ByVal Padre As Integer = 0, Optional ByVal Imagen() As Byte = Nothing, Optional ByVal Hijos As Integer = 0)
         _ID = ID
         _Nombre = Nombre
         _Padre = Padre

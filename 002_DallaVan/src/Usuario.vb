@@ -54,9 +54,7 @@ Public Class Usuario
                 If dbUsuarios.Rows.Count = 1 Then
                     _nombre = dbUsuarios.Rows(0)("Nombre").ToString
                     _telefono = dbUsuarios.Rows(0)("Telefono").ToString
-                    ' Assigned without conversion, so a DBNull photo fails with an
-                    ' InvalidCastException.
-                    _foto = dbUsuarios.Rows(0)("Foto")
+                    _foto = TryCast(dbUsuarios.Rows(0)("Foto"), Byte())
                     _password = dbUsuarios.Rows(0)("Password").ToString
                 End If
 

@@ -26,7 +26,7 @@ Partial Public Class clsDB
     End Sub
 
     ''' <summary>
-    ''' Picks the stock routine by article type. Menu and Compuesto write nothing here. The returned
+    ''' Picks the stock routine by article type. Menu and Elaboracion write nothing here. The returned
     ''' string is a timing trace with START and END stamps, not a result or status.
     ''' </summary>
     Public Function UpdateStock(ByVal TipoArticulo As Articulo.TipoArticulo, ByVal Articulo As Integer, ByVal FormatoArticulo As Integer, ByVal Ticket As Integer, ByVal LineaComanda As Integer, Optional ByVal SubLinea As Integer = 0) As String
@@ -35,17 +35,17 @@ Partial Public Class clsDB
         Dim Debug As String = String.Format("[{0}] UpdateStock START{1}", Date.Now.ToString("hh:mm:ss.fff tt"), vbNewLine)
 
         Select Case TipoArticulo
-            Case TipoArticulo.Venta_Directa
+            Case TipoArticulo.VentaDirecta
                 InsertDesestocajeVentaDirecta(Articulo, FormatoArticulo, Ticket, LineaComanda, -1, 0, SubLinea)
             Case TipoArticulo.Consumo
                 InsertDesestocajeConsumo(Articulo, FormatoArticulo, Ticket, LineaComanda, -1, 0, SubLinea)
             Case TipoArticulo.Kit
                 InsertDesestocajeKit(Articulo, FormatoArticulo, Ticket, LineaComanda, -1, SubLinea)
-            Case TipoArticulo.Kit_Stock
+            Case TipoArticulo.KitStock
                 InsertDesestocajeKitStock(Articulo, FormatoArticulo, Ticket, LineaComanda, -1, SubLinea)
-            ' Menu and Compuesto fall through with no stock movement.
+            ' Menu and Elaboracion fall through with no stock movement.
             Case TipoArticulo.Menu
-            Case TipoArticulo.Compuesto
+            Case TipoArticulo.Elaboracion
         End Select
 
         Debug &= String.Format("[{0}] UpdateStock END{1}", Date.Now.ToString("hh:mm:ss.fff tt"), vbNewLine)

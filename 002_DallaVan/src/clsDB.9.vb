@@ -165,8 +165,7 @@ Partial Public Class clsDB
         Dim DesestocajeKit As DataRow
 
         For Each DesestocajeKit In oReader.Rows
-            ' VB cases do not fall through. ManufacturadoPuro and ManufacturadoPorKilos rows write
-            ' nothing, and only ManufacturadoPorRaciones reaches the elaboration call.
+            ' VB cases do not fall through: only Elaboracion rows reach the elaboration call.
             Select Case CInt(DesestocajeKit("TipoArticulo"))
                 Case DallaVan.Articulo.TipoArticulo.VentaDirecta
                     ' Each component quantity is kit quantity times component quantity: 3 kits
@@ -175,14 +174,12 @@ Partial Public Class clsDB
                     InsertDesestocajeVentaDirecta(0, CInt(DesestocajeKit("idFormato")), Ticket, LineaComanda, Cantidad * CInt(DesestocajeKit("Cantidad")), CInt(DesestocajeKit("idArticulo")), SubLinea)
                 Case DallaVan.Articulo.TipoArticulo.Consumo
                     InsertDesestocajeConsumo(0, CInt(DesestocajeKit("idFormato")), Ticket, LineaComanda, Cantidad * CInt(DesestocajeKit("Cantidad")), CInt(DesestocajeKit("idArticulo")), SubLinea)
-                Case DallaVan.Articulo.TipoArticulo.ManufacturadoPuro
-                Case DallaVan.Articulo.TipoArticulo.ManufacturadoPorKilos
-                Case DallaVan.Articulo.TipoArticulo.ManufacturadoPorRaciones
+                Case DallaVan.Articulo.TipoArticulo.Elaboracion
                     ' Prepared components are booked by idArticuloFormato, which the base-article
                     ' branch of the query sets to 0.
                     InsertDesestocajeElaboracion(CInt(DesestocajeKit("idArticuloFormato")), CInt(DesestocajeKit("idFormato")), Cantidad * CInt(DesestocajeKit("Cantidad")), Ticket, LineaComanda, SubLinea)
                 ' Kits nested inside a kit are not expanded and write no movement.
-                Case DallaVan.Articulo.TipoArticulo.KitCombinado
+                Case DallaVan.Articulo.TipoArticulo.Kit
             End Select
         Next
     End Sub
@@ -211,11 +208,9 @@ Partial Public Class clsDB
                     InsertDesestocajeVentaDirecta(0, CInt(DesestocajeKit("idFormato")), Ticket, LineaComanda, Cantidad * CInt(DesestocajeKit("Cantidad")), CInt(DesestocajeKit("idArticulo")), SubLinea)
                 Case Articulo.TipoArticulo.Consumo
                     InsertDesestocajeConsumo(0, CInt(DesestocajeKit("idFormato")), Ticket, LineaComanda, Cantidad * CInt(DesestocajeKit("Cantidad")), CInt(DesestocajeKit("idArticulo")), SubLinea)
-                Case Articulo.TipoArticulo.ManufacturadoPuro
-                Case Articulo.TipoArticulo.ManufacturadoPorKilos
-                Case Articulo.TipoArticulo.ManufacturadoPorRaciones
+                Case Articulo.TipoArticulo.Elaboracion
                     InsertDesestocajeElaboracion(CInt(DesestocajeKit("idArticuloFormato")), CInt(DesestocajeKit("idFormato")), Cantidad * CInt(DesestocajeKit("Cantidad")), Ticket, LineaComanda, SubLinea)
-                Case Articulo.TipoArticulo.KitCombinado
+                Case Articulo.TipoArticulo.Kit
             End Select
         Next
     End Sub

@@ -93,10 +93,6 @@ Public Class clsMailer
             With client
                 .Host = smtpServer
                 .EnableSsl = useSSL
-                ' Setting UseDefaultCredentials replaces Credentials. It must stay before the
-                ' explicit assignment below, or the stored user name and password would be
-                ' overwritten.
-                .UseDefaultCredentials = True
                 .Credentials = credentials
                 ' The port is fixed whatever useSSL says. With EnableSsl, SmtpClient upgrades the
                 ' connection through STARTTLS rather than connecting with TLS from the start.

@@ -92,7 +92,7 @@ Public Class frmAlmacenes
             ' The id column is hidden but still read on save and delete. Hiding must follow the
             ' binding, because rebinding regenerates the columns.
             dgvAlmacenes.Columns("id").Visible = False
-            dgvAlmacenes.Columns("id_Restaurante").Visible = False
+            dgvAlmacenes.Columns("id_restaurante").Visible = False
         End If
     End Sub
 

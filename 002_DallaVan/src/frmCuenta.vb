@@ -157,7 +157,7 @@ Public Class frmCuenta
 
 
             If txtTarjetaRegalo.IsValid AndAlso IsNumeric(txtTarjetaRegalo.Text) Then
-                TarjetasRegalo = Math.Round(txtTarjetaRegalo.Text, 2)
+                TarjetasRegalo = Math.Round(CDec(txtTarjetaRegalo.Text), 2)
             Else
                 txtTarjetaRegalo.Text = "0,00"
                 txtTarjetaRegalo.Tag = 0
@@ -216,7 +216,7 @@ Public Class frmCuenta
             Dim total As Decimal
             Dim cambio As Decimal
 
-            If txtEntregado.IsValid AndAlso IsNumeric(txtEntregado.Text) Then entregado = Math.Round(txtEntregado.Text, 2)
+            If txtEntregado.IsValid AndAlso IsNumeric(txtEntregado.Text) Then entregado = Math.Round(CDec(txtEntregado.Text), 2)
             total = Math.Round(CDec(txtTotal.Tag), 2)
 
             ' Negative when the payment falls short. CantidadEsCorrecta then blocks the
@@ -394,7 +394,7 @@ Public Class frmCuenta
         Dim otrosPagos As Decimal = 0
         otrosPagos = Math.Round(TarjetasRegalo + Mibelor + SaldoCliente, 2)
         Dim entregado As Decimal = 0
-        If txtEntregado.IsValid AndAlso IsNumeric(txtEntregado.Text) Then entregado = Math.Round(txtEntregado.Text, 2)
+        If txtEntregado.IsValid AndAlso IsNumeric(txtEntregado.Text) Then entregado = Math.Round(CDec(txtEntregado.Text), 2)
         If Math.Round(otrosPagos + entregado, 2) >= CDec(txtTotal.Tag) Then
             Return True
         Else
@@ -761,7 +761,7 @@ Public Class frmCuenta
     Private Sub btImprimirFactura_Click(sender As Object, e As EventArgs) Handles btImprimirFactura.Click
         ' An invoice needs a fully settled ticket (Activo false), no pending collection, and a
         ' client.
-        If Not _ticket.Activo AndAlso _cobroPendiente = 0 Then
+        If _ticket.Activo = 0 AndAlso _cobroPendiente = 0 Then
             If _ticket.IdCliente > 0 Then
 
                 Dim frm As Form = NewForm(Me, Formulario.frmFactura, _ticket.ID, _ticket.IdCliente, _ticket.IdFactura, Nothing, Nothing, "", "", Nothing, 0D, False, 1, 0, False, "", "")

@@ -409,6 +409,7 @@ Partial Class frmCuponDescuento
         Me.txtNota.Name = "txtNota"
         Me.txtNota.Size = New System.Drawing.Size(632, 52)
         Me.txtNota.TabIndex = 65
+        Me.txtNota.Tag = "EMPTY"
         Me.txtNota.Text = ""
         '
         'chkDomingo

@@ -196,8 +196,8 @@ Public Class frmDividirPagoManual
             ' The parent ticket is finalised and the table freed only when every share is paid and
             ' no amount is left undivided.
             If allPaid AndAlso txtTotal.Tag = 0D Then
-                db.UpdateEstadoTicket(_ticketOriginal.idTicketDividido, Ticket.Estado.Finalizado)
-                db.UpdateEstadoMesa(_ticketOriginal.Mesa, Mesa.Estado.Libre)
+                db.UpdateEstadoTicket(_ticketOriginal.ID, 0)
+                db.UpdateEstadoMesa(_ticketOriginal.Mesa, EstadosMesa.Libre)
 
                 Dim frm As Form = Me.Owner
                 ' Closing a form also closes the forms it owns. This form is therefore moved to

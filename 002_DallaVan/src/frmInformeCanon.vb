@@ -56,6 +56,10 @@ Public Class frmInformeCanon
         PrintGrid(Me.dgvCanon, Me.wb, "Informe Canon", String.Format("<h3>Comensales: {0}</h3> <h3>Canon: {1}</h3>", Me.txtComensales.Text, Me.txtCanon.Text))
     End Sub
 
+    Private Sub wb_DocumentCompleted(sender As Object, e As WebBrowserDocumentCompletedEventArgs) Handles wb.DocumentCompleted
+        If wb.DocumentTitle = "Tabla" Then wb.ShowPrintPreviewDialog()
+    End Sub
+
     Private Sub BotonAzul1_Click(sender As Object, e As EventArgs) Handles BotonAzul1.Click
         SaveGrid(Me.dgvCanon, Me.wb, "Informe Canon", String.Empty, String.Format("<h3>Comensales: {0}</h3> <h3>Canon: {1}</h3>", Me.txtComensales.Text, Me.txtCanon.Text))
     End Sub

@@ -59,6 +59,10 @@ Public Class frmInformeXZ
 
     End Sub
 
+    Private Sub wb_DocumentCompleted(sender As Object, e As WebBrowserDocumentCompletedEventArgs) Handles wb.DocumentCompleted
+        If wb.DocumentTitle = "Tabla" Then wb.ShowPrintPreviewDialog()
+    End Sub
+
     Private Sub BotonAzul1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BotonAzul1.Click
 
         If _id = 1 Then

@@ -13,13 +13,6 @@ Public Class frmKit
     Dim _temperatura As String
     Dim _cantidad As String = String.Empty
     ''' <summary>
-    ''' Win32 constant that selects the vertical bar in ShowScrollBar.
-    ''' </summary>
-    Private Const SB_VERT = 1
-    <DllImport("user32.dll")> _
-    Public Shared Function ShowScrollBar(ByVal hWnd As IntPtr, ByVal wBar As Int32, ByVal bShow As Boolean) As Boolean
-    End Function
-    ''' <summary>
     ''' The ingredient catalogue, formats and tariffs are read once here and shared by every
     ''' ingredient row. Type 3 hides the date, warehouse, printing and ordering controls.
     ''' </summary>
@@ -164,7 +157,7 @@ Public Class frmKit
     Private Sub frmKit_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Forces the vertical bar on even when the rows fit, so the row width set in
         ' AddIngrediente stays right.
-        ShowScrollBar(Me.pnlIngredientes.Handle, SB_VERT, True)
+        pnlIngredientes.AutoScrollMinSize = New Size(0, pnlIngredientes.Height + 1)
         CargaIngredientes()
         ' Index 21 of the hour list is "21" and index 0 of the minutes is "00", so the delivery
         ' time defaults to 21:00.

@@ -1,8 +1,8 @@
 Public Class frmMenuTPV
 
-    Private WithEvents Mesa As MisControles.Mesa = Nothing
-    Private WithEvents Muro As MisControles.Mesa = Nothing
-    Private WithEvents Taburete As MisControles.Mesa = Nothing
+    Private WithEvents Mesa As Global.Mesa.Mesa = Nothing
+    Private WithEvents Muro As Global.Mesa.Mesa = Nothing
+    Private WithEvents Taburete As Global.Mesa.Mesa = Nothing
     Dim plano As DataTable = Nothing
     ''' <summary>
     ''' Rate 1 is used until a zone is loaded.
@@ -170,15 +170,15 @@ Public Class frmMenuTPV
         Dim _Numero As Integer
         Dim _Tipo As Integer
         Dim _ColorArgb As Integer, _ColorDestinoArgb As Integer
-        Dim Mesa As MisControles.Mesa
+        Dim Mesa As Global.Mesa.Mesa
         Dim GUID As String
-        Dim EstadoMesa As MisControles.Mesa.EstadoMesa
+        Dim EstadoMesa As Global.Mesa.Mesa.EstadoMesa
         Dim _Comensal As Integer
         ' Only Mesa controls are saved. Any other control in the panel is skipped.
         For Each ctl As Control In Zona.Controls
 
-            If TypeOf ctl Is MisControles.Mesa Then
-                Mesa = CType(ctl, MisControles.Mesa)
+            If TypeOf ctl Is Global.Mesa.Mesa Then
+                Mesa = CType(ctl, Global.Mesa.Mesa)
 
                 _Numero = Mesa.Numero
                 _Comensal = Mesa.Comensales
@@ -187,10 +187,10 @@ Public Class frmMenuTPV
                 ' Type code: -1 for a plain table, 3 for a stool, 2 for another square element,
                 ' and 1 for the rest. The stool check runs last, so a square stool is saved as 3.
                 _Tipo = -1
-                If Not Mesa.Tipo = MisControles.Mesa.TipoElemento.Mesa Then
+                If Not Mesa.Tipo = Global.Mesa.Mesa.TipoElemento.Mesa Then
                     _Tipo = 1
-                    If Mesa.Forma = MisControles.Mesa.FormaElemento.Cuadrada Then _Tipo = 2
-                    If Mesa.Tipo = MisControles.Mesa.TipoElemento.Taburete Then _Tipo = 3
+                    If Mesa.Forma = Global.Mesa.Mesa.FormaElemento.Cuadrada Then _Tipo = 2
+                    If Mesa.Tipo = Global.Mesa.Mesa.TipoElemento.Taburete Then _Tipo = 3
                 End If
 
                 _ColorDestino = ctl.BackColor
@@ -216,9 +216,9 @@ Public Class frmMenuTPV
 
 #Region "Click en la mesa"
 
-    Private Sub Zona_ClickEnMesa(ByVal guid As String, ByVal Numero As Integer, ByVal Comensales As Integer, ByVal Estado As MisControles.Mesa.EstadoMesa) Handles Zona.ClickEnMesa
+    Private Sub Zona_ClickEnMesa(ByVal guid As String, ByVal Numero As Integer, ByVal Comensales As Integer, ByVal Estado As Global.Mesa.Mesa.EstadoMesa) Handles Zona.ClickEnMesa
 
-        If Not Estado = MisControles.Mesa.EstadoMesa.Bloqueada Then
+        If Not Estado = Global.Mesa.Mesa.EstadoMesa.Bloqueada Then
             ' After the order form returns, the plan is reloaded so the table state shows what was
             ' done there.
             Dim f As Form = NewForm(Me, Formulario.frmSistemaTPV, CType(cboZonas.SelectedItem, objZona).id, Numero, Comensales, , , , guid, , , False, _tarifa, , CType(cboZonas.SelectedItem, objZona).Canon, , cboZonas.Text)
@@ -251,7 +251,7 @@ Public Class frmMenuTPV
 
     Private Sub Zona_SaveAndReload() Handles Zona.SaveAndReload
         ' This always overwrites the zone's active plan and keeps it active.
-        GuardarPlano(CType(cboZonas.SelectedItem, objZona).id, CType(cboZonas.SelectedItem, objZona).Nombre, CType(cboZonas.SelectedItem, objZona).Comensales, False, True, Zona, CType(cboZonas.SelectedItem, objZona).PlanoActivo)
+        GuardarPlano(CType(cboZonas.SelectedItem, objZona).id, CType(cboZonas.SelectedItem, objZona).NombrePlano, CType(cboZonas.SelectedItem, objZona).Comensales, False, True, Zona, CType(cboZonas.SelectedItem, objZona).PlanoActivo)
         plano = db.GetDetallePlano(CType(cboZonas.SelectedItem, objZona).PlanoActivo)
         LoadPlano()
     End Sub

@@ -1,8 +1,8 @@
 Public Class frmMesaShow
 
-    Private WithEvents Mesa As MisControles.Mesa = Nothing
-    Private WithEvents Muro As MisControles.Mesa = Nothing
-    Private WithEvents Taburete As MisControles.Mesa = Nothing
+    Private WithEvents Mesa As Global.Mesa.Mesa = Nothing
+    Private WithEvents Muro As Global.Mesa.Mesa = Nothing
+    Private WithEvents Taburete As Global.Mesa.Mesa = Nothing
     Private plano As DataTable = Nothing
     Private _idZona As Integer = 0
 
@@ -77,7 +77,7 @@ Public Class frmMesaShow
     ''' Only free or cancelled tables can be chosen. Any other state just shows an error and keeps
     ''' the dialog open.
     ''' </summary>
-    Private Sub Zona_ClickEnMesa(ByVal guid As String, ByVal Numero As Integer, ByVal Comensales As Integer, ByVal Estado As MisControles.Mesa.EstadoMesa) Handles Zona.ClickEnMesa
+    Private Sub Zona_ClickEnMesa(ByVal guid As String, ByVal Numero As Integer, ByVal Comensales As Integer, ByVal Estado As Global.Mesa.Mesa.EstadoMesa) Handles Zona.ClickEnMesa
 
         '0=Libre, 3=Anular
         If Estado = 0 Or Estado = 3 Then

@@ -306,12 +306,13 @@ Public Class frmPedidosPendientesDetalle
 
     Private Sub SendMail(ByVal HTML As String)
         If txtEmail.IsValid() Then
-            Dim jser As clsMailer = New clsMailer("smtp.gmail.com", "pedidos@restaurante.example", "YOUR_SMTP_PASSWORD")
-            If jser.SendMail("pedidos@restaurante.example", _
+            Dim s As Specialized.NameValueCollection = Configuration.ConfigurationManager.AppSettings
+            Dim jser As clsMailer = New clsMailer(s("SmtpServidor"), s("SmtpUsuario"), s("SmtpPassword"))
+            If jser.SendMail(s("SmtpRemitente"), _
                              txtEmail.Text, _
                              "Pedido", _
                              HTML, _
-                             "Restaurante Ejemplo", _
+                             s("SmtpNombre"), _
                              True, _
                              "") Then
                 MessageBox.Show("Mensaje enviado", "Mensaje enviado", MessageBoxButtons.OK, MessageBoxIcon.Information)

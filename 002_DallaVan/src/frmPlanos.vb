@@ -170,12 +170,12 @@ Public Class frmPlanos
             End If
 
             ' Every stored detail row is deleted and rewritten from the panel, so the saved plan
-            ' always matches what is on screen. Only MisControles.Mesa controls are written; any
+            ' always matches what is on screen. Only Mesa controls are written; any
             ' other control in Zona is not kept.
             db.DeleteDetallesPlano(idPlano)
             For Each obCtrl As Control In Zona.Controls
-                If TypeOf obCtrl Is MisControles.Mesa Then
-                    Dim mesa As MisControles.Mesa = CType(obCtrl, MisControles.Mesa)
+                If TypeOf obCtrl Is Global.Mesa.Mesa Then
+                    Dim mesa As Global.Mesa.Mesa = CType(obCtrl, Global.Mesa.Mesa)
                     Dim numero As Integer = mesa.Numero
                     Dim comensales As Integer = mesa.Comensales
                     Dim colorFuente As Integer = mesa.Color.ToArgb
@@ -183,10 +183,10 @@ Public Class frmPlanos
                     ' for square, 3 for stool. The stool check runs last, so a square stool is
                     ' stored as 3.
                     Dim Orientacion As Integer = -1
-                    If mesa.Tipo <> MisControles.Mesa.TipoElemento.ELEMENTO Then
+                    If mesa.Tipo <> Global.Mesa.Mesa.TipoElemento.ELEMENTO Then
                         Orientacion = 1
-                        If mesa.Forma = MisControles.Mesa.FormaElemento.CUADRADA Then Orientacion = 2
-                        If mesa.Tipo = MisControles.Mesa.TipoElemento.TABURETE Then Orientacion = 3
+                        If mesa.Forma = Global.Mesa.Mesa.FormaElemento.CUADRADA Then Orientacion = 2
+                        If mesa.Tipo = Global.Mesa.Mesa.TipoElemento.TABURETE Then Orientacion = 3
                     End If
                     Dim color As Integer = mesa.BackColor.ToArgb
                     Dim ejeX As Integer = mesa.Izquierda
@@ -196,7 +196,7 @@ Public Class frmPlanos
                     Dim anchoZona As Integer = Zona.Height
                     Dim altoZona As Integer = Zona.Width
                     Dim GUID As String = mesa.GUID
-                    Dim Estado As MisControles.Mesa.EstadoMesa = mesa.Estado
+                    Dim Estado As Global.Mesa.Mesa.EstadoMesa = mesa.Estado
                     db.InsertDetallesPlano(idPlano, numero, comensales, colorFuente, Orientacion, color, ejeX, ejeY, ancho, alto, anchoZona, altoZona, GUID, Estado)
                 End If
             Next

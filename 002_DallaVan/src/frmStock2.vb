@@ -196,6 +196,10 @@ Public Class frmStock2
         modGlobal.PrintGrid(Me.dgvStock, wb, caption, String.Empty)
     End Sub
 
+    Private Sub wb_DocumentCompleted(sender As Object, e As WebBrowserDocumentCompletedEventArgs) Handles wb.DocumentCompleted
+        If wb.DocumentTitle = "Tabla" Then wb.ShowPrintPreviewDialog()
+    End Sub
+
     Private Sub btGuardar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btGuardar.Click
         Dim caption As String = modGlobal.GetCaption(Me.Controls)
 

@@ -1,0 +1,119 @@
+''' <summary>
+''' Styled standard controls of the forms. The designers write every visual property on each
+''' instance, so these are plain subclasses.
+''' </summary>
+Public Class Etiqueta
+    Inherits Label
+End Class
+
+Public Class EtiquetaConFondo
+    Inherits Label
+End Class
+
+Public Class BotonAzul
+    Inherits Button
+End Class
+
+Public Class BotonGris
+    Inherits Button
+End Class
+
+Public Class Imagen
+    Inherits PictureBox
+End Class
+
+Public Class Tabla
+    Inherits DataGridView
+End Class
+
+Public Class Tick
+    Inherits CheckBox
+End Class
+
+Public Class Opcion
+    Inherits RadioButton
+End Class
+
+Public Class Agrupador
+    Inherits GroupBox
+End Class
+
+Public Class CheckList
+    Inherits CheckedListBox
+End Class
+
+Public Class Lista
+    Inherits ListBox
+End Class
+
+''' <summary>
+''' Tiles of categories, images and tickets. Callers test SelectedItems.Count = 1.
+''' </summary>
+Public Class SelectorVisual
+    Inherits ListView
+
+    Public Sub New()
+        Me.View = View.Tile
+        Me.MultiSelect = False
+    End Sub
+End Class
+
+''' <summary>
+''' Text box validated by the rules in its Tag: "EMPTY" = required, "NUMBERS" = numeric or empty.
+''' </summary>
+Public Class CajaTexto
+    Inherits TextBox
+
+    Public Function IsValid() As Boolean
+        Return Validacion.Valida(Me, Me.Text)
+    End Function
+End Class
+
+''' <summary>
+''' Multi-line text box with the rules of CajaTexto.
+''' </summary>
+Public Class CajaTextoGrande
+    Inherits TextBox
+
+    Public Sub New()
+        Me.Multiline = True
+        Me.ScrollBars = ScrollBars.Vertical
+        Me.AcceptsReturn = True
+    End Sub
+
+    Public Function IsValid() As Boolean
+        Return Validacion.Valida(Me, Me.Text)
+    End Function
+End Class
+
+''' <summary>
+''' Combo whose Tag "EMPTY" makes a selection required.
+''' </summary>
+Public Class Combo
+    Inherits ComboBox
+
+    Public Function IsValid() As Boolean
+        Return Validacion.Valida(Me, If(Me.SelectedIndex = -1, "", "x"), False)
+    End Function
+End Class
+
+Friend Module Validacion
+    Private ReadOnly ColorValido As Color = Color.FromArgb(222, 229, 239)
+
+    ''' <summary>
+    ''' Applies the Tag rules to Texto and colours the control: LightCoral when invalid, back to
+    ''' the normal colour when it was LightCoral and is valid again.
+    ''' </summary>
+    Function Valida(ByVal c As Control, ByVal Texto As String, Optional ByVal Numeros As Boolean = True) As Boolean
+        Dim reglas As String = " " & Convert.ToString(c.Tag).ToUpperInvariant() & " "
+        Dim ok As Boolean = True
+        If reglas.Contains(" EMPTY ") AndAlso String.IsNullOrWhiteSpace(Texto) Then ok = False
+        If Numeros AndAlso reglas.Contains(" NUMBERS ") AndAlso Texto <> "" AndAlso Not IsNumeric(Texto) Then ok = False
+        If Not ok Then
+            c.BackColor = Color.LightCoral
+        ElseIf c.BackColor = Color.LightCoral Then
+            c.BackColor = ColorValido
+        End If
+        Return ok
+    End Function
+End Module

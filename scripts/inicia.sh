@@ -1,0 +1,12 @@
+#!/usr/bin/env bash
+# Builds and starts the program against the dallavan database (under Xvfb :99 when there is no display).
+set -euo pipefail
+cd "$(dirname "$0")/.."
+export MONO_IOMAP=all
+if [ -z "${DISPLAY:-}" ]; then
+  export DISPLAY=:99
+  pgrep -x Xvfb >/dev/null || { Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 & sleep 2; }
+fi
+service mariadb status >/dev/null 2>&1 || service mariadb start >/dev/null
+dotnet build 002_DallaVan/src/DallaVan.vbproj -c Debug 2>&1 | grep -E "error|Build succeeded" | sort -u
+mono 002_DallaVan/src/bin/Debug/net48/DallaVan.exe

@@ -1,0 +1,74 @@
+Imports Xunit
+
+''' <summary>
+''' Floor plan: PanelContenedor places the rows of GetDetallePlano as Mesa controls (001_Mesa) and
+''' reports a click on a table to the TPV screens.
+''' </summary>
+Public Class ControlesPlanoTests
+
+    ''' <summary>
+    ''' Rows with the columns GetDetallePlano returns (PD.* plus the active ticket's columns), saved
+    ''' against an 800x400 panel: table 5 occupied, table 6 free, a square wall.
+    ''' </summary>
+    Private Shared Function Plano() As DataTable
+        Dim dt As New DataTable
+        For Each c As String In {"id", "idPlano", "numero", "comensales", "color", "forma", "colorFondo", "izquierda", "arriba", "ancho", "alto", "pnlAlto", "pnlAncho", "Estado"}
+            dt.Columns.Add(c, GetType(Integer))
+        Next
+        dt.Columns.Add("GUID", GetType(String))
+        For Each c As String In {"UA", "UC", "Activo", "Bebidas", "Entrantes", "Primeros", "Segundos", "Postres", "idTicket"}
+            dt.Columns.Add(c, GetType(Object))
+        Next
+        Dim blanco As Integer = Color.White.ToArgb, fondo As Integer = Color.Transparent.ToArgb
+        dt.Rows.Add(1, 1, 5, 4, blanco, -1, fondo, 200, 100, 80, 60, 400, 800, 1, "guid-5")
+        dt.Rows.Add(2, 1, 6, 2, blanco, -1, fondo, 400, 100, 60, 60, 400, 800, 0, "guid-6")
+        dt.Rows.Add(3, 1, 0, 0, Color.Gray.ToArgb, 2, fondo, 0, 200, 27, 108, 400, 800, 0, "guid-muro")
+        Return dt
+    End Function
+
+    Private Shared Function Mesa(ByVal Zona As MisControles.PanelContenedor, ByVal Numero As Integer) As Global.Mesa.Mesa
+        Return Zona.Controls.OfType(Of Global.Mesa.Mesa)().First(Function(m) m.Numero = Numero AndAlso m.Tipo = Global.Mesa.Mesa.TipoElemento.Mesa)
+    End Function
+
+    <Fact>
+    Public Sub ClickEnMesaDaGuidNumeroYEstadoDeLaMesa()
+        Using f As New Form With {.Size = New Size(1100, 600)}
+            Dim Zona As New MisControles.PanelContenedor With {.Size = New Size(1000, 500)}
+            f.Controls.Add(Zona)
+            f.Show()
+            Dim recibido As String = Nothing
+            AddHandler Zona.ClickEnMesa, Sub(guid, Numero, Comensales, Estado) recibido = String.Format("{0}|{1}|{2}|{3}", guid, Numero, Comensales, Estado)
+
+            ' As frmMenuTPV.LoadPlano: locked live floor in TPV mode.
+            Zona.Aforo = 10
+            Zona.LoadPlano(Plano(), , True, True)
+            Assert.Equal(3, Zona.Controls.Count)
+            Assert.Equal(6, Zona.Comensales)
+
+            ' The click the table's label passes on as MesaClick; the panel answers after the mouse-up.
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Mesa(Zona, 5), {EventArgs.Empty})
+            Application.DoEvents()
+
+            Assert.Equal("guid-5|5|4|Ocupada", recibido)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MesaEscalaElPlanoAlPanelYAlRedimensionarlo()
+        Using f As New Form With {.Size = New Size(1100, 600)}
+            Dim Zona As New MisControles.PanelContenedor With {.Size = New Size(1000, 500)}
+            f.Controls.Add(Zona)
+            f.Show()
+            ' Editor, as frmPlanos.
+            Zona.LoadPlano(Plano(), False, False, False)
+
+            ' Saved against 800x400, shown in 1000x500: everything grows by 1.25.
+            Assert.Equal(New Rectangle(250, 125, 100, 75), Mesa(Zona, 5).Bounds)
+
+            ' Back to the saved panel size: back to the saved coordinates.
+            Zona.Size = New Size(800, 400)
+            Assert.Equal(New Rectangle(200, 100, 80, 60), Mesa(Zona, 5).Bounds)
+        End Using
+    End Sub
+
+End Class
