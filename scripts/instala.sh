@@ -7,13 +7,17 @@ cd "$(dirname "$0")/.."
 
 export DEBIAN_FRONTEND=noninteractive
 need=""
-for p in mono-devel libgdiplus xvfb mariadb-server cups printer-driver-cups-pdf poppler-utils python3-aiosmtpd ca-certificates-mono; do
+for p in mono-devel libgdiplus xvfb mariadb-server cups printer-driver-cups-pdf poppler-utils python3-aiosmtpd ca-certificates-mono fonts-liberation xdotool; do
   dpkg -s "$p" >/dev/null 2>&1 || need="$need $p"
 done
 if [ -n "$need" ]; then
   apt-get update -qq
   apt-get install -y -qq $need >/dev/null
 fi
+
+# The forms are laid out for Segoe UI / Microsoft Sans Serif: map both to a metric-compatible font,
+# or Mono scales every form up.
+cmp -s scripts/fuentes.conf /etc/fonts/local.conf || { cp scripts/fuentes.conf /etc/fonts/local.conf; fc-cache -f >/dev/null; }
 
 service mariadb start >/dev/null
 service cups start >/dev/null
