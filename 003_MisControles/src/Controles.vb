@@ -95,6 +95,27 @@ Public Class Combo
     Public Function IsValid() As Boolean
         Return Validacion.Valida(Me, If(Me.SelectedIndex = -1, "", "x"), False)
     End Function
+
+    ''' <summary>
+    ''' Selects the item whose value reads the same as the given one, as data-bound lists do on
+    ''' .NET: a value read as text finds the item whose value is a number.
+    ''' </summary>
+    Public Shadows Property SelectedValue As Object
+        Get
+            Return MyBase.SelectedValue
+        End Get
+        Set(value As Object)
+            If value IsNot Nothing Then
+                For i As Integer = 0 To Me.Items.Count - 1
+                    If Convert.ToString(FilterItemOnProperty(Me.Items(i), Me.ValueMember)) = Convert.ToString(value) Then
+                        Me.SelectedIndex = i
+                        Return
+                    End If
+                Next
+            End If
+            MyBase.SelectedValue = value
+        End Set
+    End Property
 End Class
 
 Friend Module Validacion
