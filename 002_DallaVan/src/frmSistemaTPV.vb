@@ -222,8 +222,8 @@ Public Class frmSistemaTPV
     ''' item.
     ''' </summary>
     Private Function LineaElegida() As Integer
-        If dgvComanda.SelectedRows.Count <> 1 OrElse dgvComanda.SelectedRows(0).Cells("colIdLineaComanda").Value <> 0 Then Return 0
-        Return dgvComanda.SelectedRows(0).Cells("colId").Value
+        If dgvComanda.CurrentRow Is Nothing OrElse dgvComanda.CurrentRow.Cells("colIdLineaComanda").Value <> 0 Then Return 0
+        Return dgvComanda.CurrentRow.Cells("colId").Value
     End Function
 
     Private Sub btBorrar_Click(sender As Object, e As EventArgs) Handles btBorrar.Click
@@ -236,7 +236,7 @@ Public Class frmSistemaTPV
 
     Private Sub btPesar_Click(sender As Object, e As EventArgs) Handles btPesar.Click
         Dim linea As Integer = LineaElegida()
-        If linea = 0 OrElse dgvComanda.SelectedRows(0).Cells("colFormato").Value <> LineaComanda.Formato.AlPeso Then Return
+        If linea = 0 OrElse dgvComanda.CurrentRow.Cells("colFormato").Value <> LineaComanda.Formato.AlPeso Then Return
         Dim f As Form = NewForm(Me, Formulario.frmPesar)
         If IsNumeric(f.Tag) Then
             db.UpdateLineaComanda(linea, CInt(f.Tag), _ticket.ImpuestosIncluidos)
@@ -246,8 +246,8 @@ Public Class frmSistemaTPV
     End Sub
 
     Private Sub btNota_Click(sender As Object, e As EventArgs) Handles btNota.Click
-        If dgvComanda.SelectedRows.Count <> 1 Then Return
-        Dim fila As DataGridViewRow = dgvComanda.SelectedRows(0)
+        Dim fila As DataGridViewRow = dgvComanda.CurrentRow
+        If fila Is Nothing Then Return
         Dim f As Form = NewForm(Me, Formulario.frmNotasComanda, Texto:=fila.Tag)
         ' Un ingrediente o elemento de menú lleva la nota en su propia fila
         If fila.Cells("colIdLineaComanda").Value = 0 Then
@@ -262,7 +262,7 @@ Public Class frmSistemaTPV
         Dim linea As Integer = LineaElegida()
         If linea = 0 Then Return
         ' Ingredientes opcionales del kit
-        Dim f As Form = NewForm(Me, Formulario.frmIngredientes, dgvComanda.SelectedRows(0).Cells("colIdArticulo").Value, 0)
+        Dim f As Form = NewForm(Me, Formulario.frmIngredientes, dgvComanda.CurrentRow.Cells("colIdArticulo").Value, 0)
         If TypeOf f.Tag Is Integer Then
             db.InsertIngredientePoner(linea, f.Tag, _ticket.ID, _ticket.ImpuestosIncluidos)
             CargaComanda()
@@ -273,7 +273,7 @@ Public Class frmSistemaTPV
         Dim linea As Integer = LineaElegida()
         If linea = 0 Then Return
         ' Ingredientes base del kit
-        Dim f As Form = NewForm(Me, Formulario.frmIngredientes, 0, dgvComanda.SelectedRows(0).Cells("colIdArticulo").Value)
+        Dim f As Form = NewForm(Me, Formulario.frmIngredientes, 0, dgvComanda.CurrentRow.Cells("colIdArticulo").Value)
         If TypeOf f.Tag Is Integer Then
             db.InsertIngredienteQuitar(linea, f.Tag, _ticket.ID, _ticket.ImpuestosIncluidos)
             CargaComanda()
@@ -319,8 +319,11 @@ Public Class frmSistemaTPV
     End Sub
 
     Private Sub btCobrar_Click(sender As Object, e As EventArgs) Handles btCobrar.Click
-        ' Tras el cobro frmCuenta cierra esta pantalla, su Owner
-        NewForm(Me, Formulario.frmCuenta, oTicket:=_ticket)
+        ' Tras el cobro frmCuenta cierra esta pantalla, su Owner. Con Mono ese cierre no llega (la
+        ' pantalla sigue deshabilitada mientras frmCuenta es modal): se cierra aquí si quedó cobrado.
+        ' frmCuenta se libera ya: con Mono, finalizarla después de cerrar su Owner aborta el proceso.
+        NewForm(Me, Formulario.frmCuenta, oTicket:=_ticket).Dispose()
+        If _ticket.Activo = 0 Then Me.Close()
     End Sub
 
 #End Region

@@ -90,7 +90,9 @@ Public Class Modal
     Private Sub reloj_Tick(sender As Object, e As EventArgs) Handles reloj.Tick
         Dim f As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal AndAlso x.Visible AndAlso Not atendidos.Contains(x))
         If f Is Nothing Then
-            espera = 0
+            ' Nothing left to answer and no window open for 3 s: the handler has finished.
+            espera = If(pendientes.Count = 0, espera + 1, 0)
+            If espera > 30 Then reloj.Stop()
             Return
         End If
         If pendientes.Count = 0 Then

@@ -109,6 +109,7 @@ Public Class SistemaTPVTests
                                Modal.Control(Of Button)(d, "btnAceptar").PerformClick()
                            End Sub)
         Manejador(f, "btDescuentoEuros_Click")
+        m.Termina()
         Assert.Equal(1.2D, CDec(Valor("SELECT Importe FROM tpv_tickets WHERE id = ?p0", IdTicket())))
 
         m = New Modal(Sub(d)
@@ -116,6 +117,7 @@ Public Class SistemaTPVTests
                           Modal.Control(Of Button)(d, "btnAceptar").PerformClick()
                       End Sub)
         Manejador(f, "btDescuentoPorcentaje_Click")
+        m.Termina()
         ' 2,20 - 50 % (1,10) - 1,00
         Assert.Equal(0.1D, CDec(Valor("SELECT Importe FROM tpv_tickets WHERE id = ?p0", IdTicket())))
         Assert.Equal(1.1D, CDec(Valor("SELECT DescuentoPorcentajeAplicado FROM tpv_tickets WHERE id = ?p0", IdTicket())))
@@ -137,11 +139,12 @@ Public Class SistemaTPVTests
                                c.Close()
                            End Sub, Modal.Si)
         Manejador(f, "btCobrar_Click")
+        m.Termina()
 
         Assert.Equal(0, CInt(Valor("SELECT Activo FROM tpv_tickets WHERE id = ?p0", IdTicket())))
         Assert.Equal(2.2D, CDec(Valor("SELECT ImporteTicket FROM tpv_cobros WHERE idTicket = ?p0", IdTicket())))
         Assert.Equal(3, CInt(Valor("SELECT Estado FROM tpv_planos_detalle WHERE GUID = ?p0", guidMesa)))
-        Assert.False(f.Visible)
+        Assert.True(f.IsDisposed)
     End Sub
 
 End Class
