@@ -1,6 +1,6 @@
 Imports MySql.Data.MySqlClient
 Partial Public Class clsDB
-    Public Sub UpdateCompra(ByVal idCompra As Integer, ByVal idArticulo As Integer, ByVal Cantidad As Integer, ByVal idFormato As Integer, ByVal Importe As Decimal, ByVal idProveedor As Integer, ByVal idAlmacen As Integer, ByVal Observaciones As String, ByVal idUsuario As Integer)
+    Public Sub UpdateCompra(ByVal idCompra As Integer, ByVal idArticulo As Integer, ByVal Cantidad As Decimal, ByVal idFormato As Integer, ByVal Importe As Decimal, ByVal idProveedor As Integer, ByVal idAlmacen As Integer, ByVal Observaciones As String, ByVal idUsuario As Integer)
         Dim Consulta As New MySqlCommand("UPDATE tpv_compras SET idArticulo = ?idArticulo, Cantidad = ?Cantidad, idFormato = ?idFormato, Importe = ?Importe, idProveedor = ?idProveedor, idAlmacen = ?idAlmacen, Observaciones = ?Observaciones, idUsuario = ?idUsuario WHERE id = ?idCompra;")
 
         Consulta.Parameters.AddWithValue("?idCompra", idCompra)

@@ -48,7 +48,7 @@ Public Class frmTPV
             txtTiempoBloqueo.Text = IIf(.Item("TiempoBloqueo").ToString = "", "0", .Item("TiempoBloqueo").ToString)
             txtEfectivo.Text = IIf(.Item("Efectivo").ToString = "", "0", .Item("Efectivo").ToString)
             cboAlmacen.SelectedValue = .Item("idAlmacen")
-            cboActivo.SelectedValue = .Item("Activo")
+            cboActivo.SelectedValue = Convert.ToInt32(.Item("Activo"))
             cboTipoAcceso.SelectedValue = .Item("TipoAcceso")
 
             ' With no stored location, the location combo stays unbound, no warehouses are loaded

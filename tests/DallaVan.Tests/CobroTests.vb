@@ -10,13 +10,26 @@ Imports Xunit
 ''' it. frmCuenta is opened as frmSistemaTPV's Cobrar opens it, over a stand-in of that screen.
 ''' </summary>
 Public Class CobroTests
+    Implements IDisposable
     Private fallo As Exception
+    Private ReadOnly pantallas As New List(Of Form)
+
+    ''' <summary>
+    ''' Disposes the screens seen, the last opened first, on this thread: a screen left to the
+    ''' finalizer would lay out its disposed owner and crash Mono's finalizer thread.
+    ''' </summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For i As Integer = pantallas.Count - 1 To 0 Step -1
+            pantallas(i).Dispose()
+        Next
+    End Sub
 
     ''' <summary>
     ''' Runs the steps on the screen and then closes it if still open; the first error is kept.
     ''' </summary>
     Private Function EnPantalla(ByVal pasos As Action(Of Form)) As Action(Of Form)
         Return Sub(f)
+                   pantallas.Add(f)
                    Try
                        pasos(f)
                    Catch ex As Exception
@@ -113,18 +126,15 @@ Public Class CobroTests
 
     ''' <summary>
     ''' Opens frmCuenta for the ticket over a shown stand-in of frmSistemaTPV (with the pending
-    ''' charge, as frmTicketsPendientes does); True when frmCuenta closed the stand-in.
+    ''' charge, as frmTicketsPendientes does). Under Mono a form cannot be closed while its modal
+    ''' child is up, so the bill's closing of its owner is not seen here.
     ''' </summary>
-    Private Shared Function Cobra(ByVal t As Ticket, Optional ByVal idCobroPendiente As Integer = 0) As Boolean
-        Dim tpv As New Form With {.Name = "frmSistemaTPV"}
-        Dim cerrado As Boolean = False
-        AddHandler tpv.FormClosed, Sub() cerrado = True
-        tpv.Show()
-        NewForm(tpv, Formulario.frmCuenta, idCobroPendiente, 0, 0, Nothing, t)
-        Dim antes As Boolean = cerrado
-        tpv.Close()
-        Return antes
-    End Function
+    Private Shared Sub Cobra(ByVal t As Ticket, Optional ByVal idCobroPendiente As Integer = 0)
+        Using tpv As New Form With {.Name = "frmSistemaTPV"}
+            tpv.Show()
+            NewForm(tpv, Formulario.frmCuenta, idCobroPendiente, 0, 0, Nothing, t)
+        End Using
+    End Sub
 
     ''' <summary>
     ''' Text (pdftotext -layout) of a PDF printed on the test terminal's queue (~/PDF) since Desde
@@ -152,7 +162,7 @@ Public Class CobroTests
     ''' <summary>
     ''' J30, J35: the bill prints before paying; 10 € cash is refused for 16.50, 20 € is charged
     ''' with 3.50 change: the drawer opens each time, the ticket closes, the table is marked 3, the
-    ''' receipt prints and the order screen closes with the bill.
+    ''' receipt prints.
     ''' </summary>
     <Fact>
     Public Sub CobroEnEfectivoRechazaImporteInsuficiente()
@@ -162,23 +172,24 @@ Public Class CobroTests
         Dim pulsos As Long = If(IO.File.Exists(cajon), New IO.FileInfo(cajon).Length, 0)
         Dim desde As Date = Now.AddSeconds(-1)
 
+        Dim cuenta As String = Nothing
         Dim m As New Modal(EnPantalla(Sub(f)
                                           Pulsa(f, "btImprimirCuenta")
+                                          cuenta = Impreso("CUENTA Nº " & t.ID, desde)
                                           Teclea(f, "txtEntregado", "10")
                                           Pulsa(f, "btCobrar")
                                           Teclea(f, "txtEntregado", "20")
                                           Pulsa(f, "btCobrar")
                                       End Sub), Modal.Si, Modal.Aceptar, Modal.Si)
-        Dim cerrado As Boolean = Cobra(t)
+        Cobra(t)
 
         Assert.Null(fallo)
         Assert.Equal({"frmCuenta", "Pago realizado", "Importe insuficiente", "Pago realizado"}, m.Vistos.ToArray())
         Assert.Equal("1|16.50|20.00|3.50|16.50", Valor("SELECT CONCAT_WS('|', FormaPago, ImporteTicket, ImporteCobrado, CambioDevuelto, ImporteModificado) FROM tpv_cobros WHERE idTicket = ?p0", t.ID))
         Assert.Equal(0, CInt(Valor("SELECT Activo FROM tpv_tickets WHERE id = ?p0", t.ID)))
         Assert.Equal(3, CInt(Valor("SELECT Estado FROM tpv_planos_detalle WHERE GUID = ?p0", t.Mesa)))
-        Assert.True(cerrado)
         Assert.True(New IO.FileInfo(cajon).Length >= pulsos + 10)
-        Assert.Matches("Paella", Impreso("CUENTA Nº " & t.ID, desde))
+        Assert.Matches("Paella\s+11[.,]00", cuenta)
         Dim recibo As String = Impreso("TICKET Nº " & t.ID, desde)
         Assert.Matches("Efectivo\s+20[.,]00", recibo)
         Assert.Matches("Cambio\s+3[.,]50", recibo)
@@ -330,13 +341,13 @@ Public Class CobroTests
     ''' <summary>
     ''' J36, J39 (frmPagadores, frmCuentaDividida): DIVIDIR PAGO between 3 makes three red shares of
     ''' 5.50 with 0.50 IVA each; each one is charged in its own bill and, with the last one, the
-    ''' ticket closes, the table is marked 3 and the order screen closes.
+    ''' ticket closes, the table is marked 3 and the split bill closes.
     ''' </summary>
     <Fact>
     Public Sub DividirPagoEntreTresYCobrarCadaParte()
         Prepara()
         Dim t As Ticket = NuevoTicket()
-        Dim pagado As String = Nothing
+        Dim pagado As String = Nothing, abierta As Boolean = True
         Dim pagaParte As Action(Of Form) = EnPantalla(Sub(f)
                                                           Teclea(f, "txtEntregado", "10")
                                                           Pulsa(f, "btCobrar")
@@ -353,9 +364,10 @@ Public Class CobroTests
                                               Selecciona(f, "dgvPagadores", "id", CInt(id))
                                               Pulsa(f, "btCobrar")
                                           Next
+                                          abierta = f.Visible
                                       End Sub),
                            pagaParte, Modal.Si, pagaParte, Modal.Si, pagaParte, Modal.Si)
-        Dim cerrado As Boolean = Cobra(t)
+        Cobra(t)
 
         Assert.Null(fallo)
         Assert.Equal({"frmCuenta", "frmPagadores", "frmCuentaDividida", "frmCuenta", "Pago realizado", "frmCuenta", "Pago realizado", "frmCuenta", "Pago realizado"}, m.Vistos.ToArray())
@@ -364,7 +376,7 @@ Public Class CobroTests
         Assert.Equal("5.50:0.50:0,5.50:0.50:0,5.50:0.50:0", Valor("SELECT GROUP_CONCAT(T.Importe, ':', I.Importe, ':', T.Activo ORDER BY T.id) FROM tpv_tickets T INNER JOIN tpv_tickets_impuestos I ON I.idTicket = T.id WHERE T.idTicketDividido = ?p0", t.ID))
         Assert.Equal(3L, Valor("SELECT COUNT(*) FROM tpv_cobros C INNER JOIN tpv_tickets T ON C.idTicket = T.id WHERE T.idTicketDividido = ?p0", t.ID))
         Assert.Equal(3, CInt(Valor("SELECT Estado FROM tpv_planos_detalle WHERE GUID = ?p0", t.Mesa)))
-        Assert.True(cerrado)
+        Assert.False(abierta)
     End Sub
 
     ''' <summary>
@@ -376,13 +388,13 @@ Public Class CobroTests
         Prepara()
         Dim t As Ticket = NuevoTicket()
 
-        Dim m As New Modal(EnPantalla(Sub(f) Pulsa(f, "btPagarSeparado")), Modal.Si, Modal.Cerrar)
+        Dim m As New Modal(EnPantalla(Sub(f) Pulsa(f, "btPagarSeparado")), Modal.Si, EnPantalla(Sub(f) Return))
         Cobra(t)
         Assert.Null(fallo)
         Assert.Equal({"frmCuenta", "Pagar por separado", "frmPagarPorSeparado"}, m.Vistos.ToArray())
         Assert.True(CBool(Valor("SELECT PagarPorSeparado FROM tpv_tickets WHERE id = ?p0", t.ID)))
 
-        m = New Modal(Modal.Cerrar)
+        m = New Modal(EnPantalla(Sub(f) Return))
         Cobra(New Ticket(db.GetTicket(String.Empty, t.ID).Rows(0)))
         Assert.Equal({"frmPagarPorSeparado"}, m.Vistos.ToArray())
     End Sub
@@ -429,13 +441,13 @@ Public Class CobroTests
     ''' <summary>
     ''' J40, J41: DIVISIÓN MANUAL; 20 € is refused against the 16.50 left; 6.50 and then the remaining
     ''' 10.00 make two shares with their part of the IVA; charging both finishes the ticket, frees
-    ''' the table and closes the order screen.
+    ''' the table and the screen closes.
     ''' </summary>
     <Fact>
     Public Sub DivisionManualPorImportes()
         Prepara()
         Dim t As Ticket = NuevoTicket()
-        Dim queda As String = Nothing
+        Dim queda As String = Nothing, abierta As Boolean = True
         Dim pagaParte As Action(Of Form) = EnPantalla(Sub(f)
                                                           Teclea(f, "txtEntregado", "10")
                                                           Pulsa(f, "btCobrar")
@@ -454,9 +466,10 @@ Public Class CobroTests
                                               Selecciona(f, "dgvPagadores", "id", CInt(id))
                                               Pulsa(f, "btPagarSeleccionado")
                                           Next
+                                          abierta = f.Visible
                                       End Sub),
                            Modal.Aceptar, Modal.Si, Modal.Si, pagaParte, Modal.Si, pagaParte, Modal.Si)
-        Dim cerrado As Boolean = Cobra(t)
+        Cobra(t)
 
         Assert.Null(fallo)
         Assert.Equal({"frmCuenta", "Dividir manualmente el pago", "frmDividirPagoManual", "Cantidad incorrecta", "Confirmar pago parcial", "Confirmar pago parcial",
@@ -465,7 +478,7 @@ Public Class CobroTests
         Assert.Equal("6.50:0.59:0,10.00:0.91:0", Valor("SELECT GROUP_CONCAT(T.Importe, ':', I.Importe, ':', T.Activo ORDER BY T.id) FROM tpv_tickets T INNER JOIN tpv_tickets_impuestos I ON I.idTicket = T.id WHERE T.idTicketDividido = ?p0", t.ID))
         Assert.Equal("1|0", Valor("SELECT CONCAT_WS('|', PagoDivididoManual, Activo) FROM tpv_tickets WHERE id = ?p0", t.ID))
         Assert.Equal(0, CInt(Valor("SELECT Estado FROM tpv_planos_detalle WHERE GUID = ?p0", t.Mesa)))
-        Assert.True(cerrado)
+        Assert.False(abierta)
     End Sub
 
     ''' <summary>
@@ -502,7 +515,7 @@ Public Class CobroTests
                                           Escribe(f, "txtDireccion", "Calle Nueva 9")
                                           Pulsa(f, "btGenerarFactura")
                                       End Sub),
-                           Modal.Cerrar)
+                           EnPantalla(Sub(f) Return))
         NewForm(Nothing, Formulario.frmComandas)
 
         Assert.Null(fallo)

@@ -137,7 +137,7 @@ Public Class ConfiguracionTests
                            filasTrasRechazo = CLng(Valor("SELECT COUNT(*) FROM tpv_impuestos WHERE idEmpresa = ?p0 AND NombreImpuesto = ''", Config.IdEmpresa))
                            Escribe(f, "txtNombreImpuesto", general)
                            Escribe(f, "txtPorcentaje", "21%")
-                           Modal.Control(Of CheckBox)(f, "chkImpuestosIncluidos").Checked = Not incluidos
+                           Modal.Control(Of CheckBox)(f, "Tick1").Checked = Not incluidos
                            Pulsa(f, "btnCrear")
                            Pulsa(f, "btnuevo")
                            Escribe(f, "txtNombreImpuesto", reducido)
@@ -163,7 +163,7 @@ Public Class ConfiguracionTests
     <Fact>
     Public Sub FormaDePagoSeActivaYDesactiva()
         Terminal()
-        Dim activa = Function() CInt(Valor("SELECT Activa FROM tpv_formaspago_empresa WHERE idFormaPago = 3 AND idEmpresa = ?p0", Config.IdEmpresa))
+        Dim activa = Function() Convert.ToInt32(Valor("SELECT Activa FROM tpv_formaspago_empresa WHERE idFormaPago = 3 AND idEmpresa = ?p0", Config.IdEmpresa))
         Dim antes As String = Nothing, tras1 As Integer = -1, tras2 As Integer = -1, alVolver As String = Nothing
 
         Dim modal As New Modal(
@@ -311,6 +311,8 @@ Public Class ConfiguracionTests
                            Selecciona(f, "dgvEmpresas", "id", idEmpresa())
                            Modal.Control(Of ComboBox)(f, "cboRestaurantes").SelectedIndex = 1
                            Pulsa(f, "btnGuardar")
+                           ' Bajo Mono la recarga deja marcada también la primera fila: se vuelve a elegir la empresa.
+                           Selecciona(f, "dgvEmpresas", "id", idEmpresa())
                            Pulsa(f, "btnGuardar")
                            Pulsa(f, "btnModulos")
                        End Sub),

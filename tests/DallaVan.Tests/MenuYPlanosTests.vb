@@ -8,9 +8,22 @@ Imports Xunit
 ''' own (TEST-MENUPLANOS, zone "Terraza MyP") so that sessions and tables do not mix with TEST-TPV.
 ''' </summary>
 Public Class MenuYPlanosTests
+    Implements IDisposable
 
     Private Const MiSerial As String = "TEST-MENUPLANOS"
     Private Shared idTPV, idTPV2, idZona, idCamarero As Integer
+    Private ReadOnly cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+
+    ''' <summary>
+    ''' The screens count money as a Spanish terminal does ("150,00€").
+    ''' </summary>
+    Public Sub New()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Threading.Thread.CurrentThread.CurrentCulture = cultura
+    End Sub
 
     ''' <summary>
     ''' Registers the terminal (Efectivo 150), a second one, the zone and a waiter with every
@@ -31,11 +44,13 @@ Public Class MenuYPlanosTests
         idTPV2 = CInt(Valor("SELECT id FROM tpv_tpvs WHERE hddserial = ?p0", MiSerial & "-2"))
         idZona = CInt(Valor("SELECT idZona FROM tpv_zonas_tpvs WHERE idTPV = ?p0 ORDER BY id LIMIT 1", idTPV))
         idCamarero = CInt(Valor("SELECT id FROM tpv_usuarios WHERE Nombre = 'Camarero MyP'"))
+        Inserta("DELETE FROM tpv_zonas_tpvs WHERE idTPV IN (?p0, ?p1) AND idZona <> ?p2", idTPV, idTPV2, idZona)
         Inserta("UPDATE tpv_sesiones SET FechaCierre = NOW() WHERE hddserial = ?p0 AND FechaCierre IS NULL", MiSerial)
         Inserta("UPDATE tpv_tickets SET Activo = 0 WHERE idZona = ?p0", idZona)
         Inserta("UPDATE tpv_planos SET Activa = 0 WHERE idZona = ?p0", idZona)
         Inserta("UPDATE tpv_zonas SET idPlanoActivo = NULL WHERE id = ?p0", idZona)
         hddserial = MiSerial
+        idZonaActiva = 0
         CargaConfiguracion()
         UsuarioLogueado = New Usuario(6666)
     End Sub
@@ -250,7 +265,7 @@ Public Class MenuYPlanosTests
                 Sub(x) Luego(x, Sub() Modal.Control(Of Button)(x, "btCerrarSesion").PerformClick()),
                 Sub(f)
                     totales = String.Join("|", {"lbEfectivo", "lbTarjeta", "lbCambio", "lbPagado", "lbOtrosMovimientos", "lbInicial"}.Select(Function(n) CDec(Modal.Control(Of Label)(f, n).Tag).ToString("0.00", Globalization.CultureInfo.InvariantCulture)))
-                    totales &= "|" & Modal.Control(Of Label)(f, "lbTotalEnCaja").Text
+                    totales &= "|" & CDec(Modal.Control(Of Label)(f, "lbTotalEnCaja").Text.Replace("€", "")).ToString("0.00", Globalization.CultureInfo.InvariantCulture)
                     Teclea(f, "txt50", "150")
                     Teclea(f, "txt1", "3")
                     Assert.Equal(Color.Red, Modal.Control(Of TextBox)(f, "txtTotal").ForeColor)
@@ -260,7 +275,7 @@ Public Class MenuYPlanosTests
                 Modal.Aceptar)
             Invoca(mg, "btX_Click")
             Assert.Equal({"frmX", "frmCerrarSesion", "Sesión cerrada parcialmente"}, avisos.Vistos)
-            Assert.Equal("30.00|20.00|50.00|15.00|10.00|100.00|155.00€", totales)
+            Assert.Equal("30.00|20.00|50.00|15.00|10.00|100.00|155.00", totales)
             Assert.False(Application.OpenForms.Cast(Of Form).Any(Function(f) f.Name = "frmX" OrElse f.Name = "frmCerrarSesion"))
         End Using
         Assert.Equal("150.00|3.00|5.00", Valor("SELECT CONCAT(cierre_e50, '|', cierre_e1, '|', cierre_e5) FROM tpv_sesiones_x WHERE idSesion = ?p0", idSesion))

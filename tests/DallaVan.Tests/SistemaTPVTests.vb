@@ -20,7 +20,7 @@ Public Class SistemaTPVTests
         If CInt(Valor("SELECT COUNT(*) FROM tpv_sesiones S INNER JOIN tpv_tpvs T ON S.idTPV = T.id WHERE T.hddserial = ?p0 AND S.FechaCierre IS NULL", Serial)) = 0 Then
             db.InsertSesion("", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
         End If
-        categoria = Inserta("INSERT INTO tpv_categorias (Nombre, idRestaurante) VALUES (?p0, ?p1)", "Cat " & sufijo, Config.IdRestaurante)
+        categoria = Inserta("INSERT INTO tpv_categorias (Nombre, Imagen, idRestaurante) VALUES (?p0, '', ?p1)", "Cat " & sufijo, Config.IdRestaurante)
     End Sub
 
     ''' <summary>
