@@ -320,10 +320,11 @@ Public Class frmSistemaTPV
 
     Private Sub btCobrar_Click(sender As Object, e As EventArgs) Handles btCobrar.Click
         ' Tras el cobro frmCuenta cierra esta pantalla, su Owner. Con Mono ese cierre no llega (la
-        ' pantalla sigue deshabilitada mientras frmCuenta es modal): se cierra aquí si quedó cobrado.
-        ' frmCuenta se libera ya: con Mono, finalizarla después de cerrar su Owner aborta el proceso.
+        ' pantalla sigue deshabilitada mientras frmCuenta es modal): se cierra aquí si el ticket quedó
+        ' cerrado, también tras una división. frmCuenta se libera ya: con Mono, finalizarla después de
+        ' cerrar su Owner aborta el proceso.
         NewForm(Me, Formulario.frmCuenta, oTicket:=_ticket).Dispose()
-        If _ticket.Activo = 0 Then Me.Close()
+        If CInt(db.GetTicket("", _ticket.ID).Rows(0)("Activo")) = 0 Then Me.Close()
     End Sub
 
 #End Region

@@ -6,13 +6,6 @@
 Public Class frmUsuarios
     Dim dv As DataView = Nothing ' Para el buscador por nombre
 
-    Public Sub New()
-
-        ' Llamada necesaria para el diseñador.
-        InitializeComponent()
-
-    End Sub
-
     ' Las columnas se ocultan una vez creada la tabla: en Mono no antes.
     Private Sub frmUsuarios_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ActualizarDatos()

@@ -214,6 +214,12 @@ Public Module modGlobal
             f.Location = New Point(pantalla.Left + (pantalla.Width - f.Width) \ 2, pantalla.Top + (pantalla.Height - f.Height) \ 2)
         End If
         f.ShowDialog(Padre)
+        ' Once closed the screen no longer belongs to its owner (nor its message boxes to it): under
+        ' Mono an owned form left to the finalizer fails when the owner is gone.
+        For Each o As Form In f.OwnedForms
+            o.Owner = Nothing
+        Next
+        f.Owner = Nothing
         Return f
     End Function
 

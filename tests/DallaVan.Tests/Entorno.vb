@@ -75,7 +75,12 @@ Public Class Modal
     ''' </summary>
     Public ReadOnly Vistos As New List(Of String)
 
+    Private Shared actual As Modal
+
     Public Sub New(ParamArray acciones() As Action(Of Form))
+        ' Only the newest one answers: one left behind by a failed test must not take these windows.
+        If actual IsNot Nothing Then actual.reloj.Stop()
+        actual = Me
         For Each a As Action(Of Form) In acciones
             pendientes.Enqueue(a)
         Next

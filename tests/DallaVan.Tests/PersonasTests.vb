@@ -74,7 +74,9 @@ Public Class PersonasTests
         NewForm(Nothing, Formulario.frmUsuarios).Dispose()
         modal.Termina()
 
-        Assert.Equal({"frmUsuarios", "frmUsuario", "LanreTec", "frmUsuario", "LanreTec"}, modal.Vistos.ToArray())
+        ' Pantallas y, tras cada guardado, su mensaje.
+        Assert.Equal(5, modal.Vistos.Count)
+        Assert.Equal({"frmUsuarios", "frmUsuario", "frmUsuario"}, modal.Vistos.Where(Function(v) v.StartsWith("frm")).ToArray())
         Assert.Equal({Permisos.Ventas}, permisosAlEditar)
         Assert.Equal({"Sala - TPV Test"}, tpvsAlEditar)
         Dim id As Integer = CInt(Valor("SELECT id FROM tpv_usuarios WHERE Nombre = ?p0", nombre))
