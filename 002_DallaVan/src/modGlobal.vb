@@ -390,10 +390,12 @@ Public Module modGlobal
             Return
         End If
 
+        ' Panels laid over the whole form from above its top edge (frmArticulo's order panel) and
+        ' the printing browsers don't count.
         Dim arriba As Integer = Integer.MaxValue
         For Each c As Control In f.Controls
             If TypeOf c Is MisControles.CabeceraTPV Then Return
-            If Not TypeOf c Is WebBrowser Then arriba = Math.Min(arriba, c.Top)
+            If Not TypeOf c Is WebBrowser AndAlso c.Top >= 0 Then arriba = Math.Min(arriba, c.Top)
         Next
         If arriba < 40 Then Return
 

@@ -22,8 +22,27 @@ Public Class Imagen
     Inherits PictureBox
 End Class
 
+''' <summary>
+''' Grid of the lists. The columns a screen hid stay hidden when the grid builds its bound columns
+''' again (Mono does so when the grid is first shown).
+''' </summary>
 Public Class Tabla
     Inherits DataGridView
+
+    Private ReadOnly ocultas As New HashSet(Of String)
+
+    Protected Overrides Sub OnColumnRemoved(e As DataGridViewColumnEventArgs)
+        If Not e.Column.Visible Then ocultas.Add(e.Column.Name)
+        MyBase.OnColumnRemoved(e)
+    End Sub
+
+    Protected Overrides Sub OnDataBindingComplete(e As DataGridViewBindingCompleteEventArgs)
+        For Each c As DataGridViewColumn In Me.Columns
+            If ocultas.Contains(c.Name) Then c.Visible = False
+        Next
+        ocultas.Clear()
+        MyBase.OnDataBindingComplete(e)
+    End Sub
 End Class
 
 Public Class Tick

@@ -112,4 +112,22 @@ Public Class ControlesTests
             Assert.Equal("7", caja.Text)
         End Using
     End Sub
+    <Fact>
+    Public Sub TablaMantieneOcultasLasColumnasQueLaPantallaOculta()
+        Using f As New Form()
+            Dim dgv As New MisControles.Tabla()
+            f.Controls.Add(dgv)
+            Dim dt As New DataTable()
+            dt.Columns.Add("id", GetType(Integer))
+            dt.Columns.Add("Nombre", GetType(String))
+            dt.Rows.Add(1, "Sala")
+            ' Como hacen las pantallas en su constructor, antes de mostrarse.
+            dgv.DataSource = dt
+            dgv.Columns("id").Visible = False
+            f.Show()
+            Application.DoEvents()
+            Assert.False(dgv.Columns("id").Visible)
+            Assert.True(dgv.Columns("Nombre").Visible)
+        End Using
+    End Sub
 End Class
