@@ -41,7 +41,7 @@ Public Class frmPagarPorSeparado
     End Function
 
     Private Function Precio(ByVal r As DataRow) As Decimal
-        Return If(IsDBNull(r("PrecioCalculado")), 0D, CDec(r("PrecioCalculado")))
+        Return If(IsDBNull(r("PrecioCalculado")), 0D, Math.Round(CDec(r("PrecioCalculado")), 2))
     End Function
 
     ''' <summary>
@@ -64,6 +64,7 @@ Public Class frmPagarPorSeparado
         dgvPagadores.Columns("id").Visible = False
         dgvPagadores.Columns("Impuestos").Visible = False
         dgvPagadores.Columns("Canon").Visible = False
+        dgvPagadores.Columns("Cliente").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
 
         _restante = _ticketOriginal.Importe - dt.Rows.Cast(Of DataRow)().Sum(Function(r) CDec(r("Importe")))
         lbRestante.Text = String.Format("Queda por dividir: {0}€", FormatNumber(_restante, 2))

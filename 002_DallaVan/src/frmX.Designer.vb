@@ -106,6 +106,7 @@ Partial Class frmX
         Me.dgvTotales.Name = "dgvTotales"
         Me.dgvTotales.ReadOnly = True
         Me.dgvTotales.RowHeadersVisible = False
+        Me.dgvTotales.RowTemplate.Height = 30
         Me.dgvTotales.Size = New System.Drawing.Size(368, 465)
         Me.dgvTotales.TabIndex = 3
         '
