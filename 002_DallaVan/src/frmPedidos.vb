@@ -161,17 +161,17 @@ Public Class frmPedidos
         With cboArticulos
             Select Case .Text
                 Case "Artículos de venta directa"
-                    dgvPedidos.Columns("Consumir en Local").Visible = False
+                    dgvPedidos.Columns("Consumir en local").Visible = False
                 Case "Artículos de consumo"
-                    dgvPedidos.Columns("Consumir en Local").Visible = False
+                    dgvPedidos.Columns("Consumir en local").Visible = False
                 Case "Kits envasados"
-                    dgvPedidos.Columns("Consumir en Local").Visible = True
+                    dgvPedidos.Columns("Consumir en local").Visible = True
                 Case "Elaboraciones consumo local"
-                    dgvPedidos.Columns("Consumir en Local").Visible = True
+                    dgvPedidos.Columns("Consumir en local").Visible = True
                 Case "Elaboraciones encargos"
-                    dgvPedidos.Columns("Consumir en Local").Visible = True
+                    dgvPedidos.Columns("Consumir en local").Visible = True
                 Case Else
-                    dgvPedidos.Columns("Consumir en Local").Visible = True
+                    dgvPedidos.Columns("Consumir en local").Visible = True
             End Select
 
         End With

@@ -162,10 +162,10 @@ Public Class frmPedidosPendientesDetalle
         End With
         ' Only the units box is validated before saving. The email field is not needed to save.
         If txtUnidades.IsValid Then
-            ' Only the destination store, supplier, date and notes are sent. Changes to units,
-            ' format, origin or event are not saved here.
+            ' Only the store kept in idAlmacen (the destination for types 1 and 2, the origin for 4
+            ' and 5), supplier, date and notes are sent. Units, format or event are not saved here.
             db.UpdatePedido(CInt(txtPedido.Text), _
-                            CType(cboAlmacen.SelectedValue, Integer), _
+                            CType(If(_tipo >= 4, cboOrigen, cboAlmacen).SelectedValue, Integer), _
                             CType(cboProveedor.SelectedValue, Integer), _
                             fecha, _
                             txtObservaciones.Text)
