@@ -738,11 +738,11 @@ CREATE OR REPLACE VIEW _vw_proveedores_con_todos AS
 
 -- Artículos con stock: base de venta directa o consumo (idFormato 0) y formatos estocables (id 0)
 CREATE OR REPLACE VIEW _vw_articulosparastock AS
-  SELECT B.id, 0 idFormato, B.Descripcion, T.Tipo Clasificacion, COALESCE(B.Imagen, '') Foto
+  SELECT B.id, 0 idFormato, B.Descripcion, T.Tipo Clasificacion, B.Imagen Foto
   FROM tpv_articulos_base B INNER JOIN tpv_articulos_tipos T ON B.TipoArticulo = T.id
   WHERE B.Borrado = 0 AND B.TipoArticulo IN (1, 2)
   UNION ALL
-  SELECT 0, A.id, A.Descripcion, T.Tipo, COALESCE(A.Foto, B.Imagen, '')
+  SELECT 0, A.id, A.Descripcion, T.Tipo, COALESCE(A.Foto, B.Imagen)
   FROM tpv_articulos A
   INNER JOIN tpv_articulos_base B ON A.id_articulo = B.id
   INNER JOIN tpv_articulos_tipos T ON B.TipoArticulo = T.id

@@ -700,10 +700,11 @@ Public Class frmStock
         ' Start.
         SetTitle()
 
-        SetButtons()
         ' This must run before any ShowKeyboard, because it saves the designer size and position
-        ' that ShowKeyboard restores.
+        ' that ShowKeyboard restores. It runs before SetButtons hides buttons: a hidden anchored
+        ' button is not moved when the panel shrinks (Mono) and would reappear behind the grid.
         HideKeyboard()
+        SetButtons()
         CompruebaPermisosBoton(Permisos.Almacenes, Me.btnAlmacenes, "", "")
         CompruebaPermisosBoton(Permisos.Articulos, Me.btnNuevoArticulo, "", "")
 
