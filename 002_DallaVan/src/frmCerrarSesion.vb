@@ -295,7 +295,7 @@ Public Class frmCerrarSesion
             ' cannot be read as a number.
             If IsNumeric(txtTotal.Text.Replace("€", String.Empty)) AndAlso IsNumeric(lbTotalEnCaja.Text.Replace("€", String.Empty)) Then
 
-                If Math.Round((CType(txtTotal.Text.Replace("€", String.Empty), Decimal) + (CType(iValue, Decimal) * iFactor)), 2) < CType(lbTotalEnCaja.Text.Replace("€", String.Empty), Double) Then
+                If CType(txtTotal.Text.Replace("€", String.Empty), Decimal) < CType(lbTotalEnCaja.Text.Replace("€", String.Empty), Double) Then
                     txtTotal.ForeColor = Color.Red
                     lbTotalEnCaja.ForeColor = Color.Red
                 Else
@@ -357,8 +357,8 @@ Public Class frmCerrarSesion
             MessageBox.Show("Se ha cerrado la sesión parcialmente", "Sesión cerrada parcialmente", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
 
-        ' Owned forms close with their owner. This form is moved to frmX's owner before frmX is
-        ' closed so it is not closed along with it; then both end up closed.
+        ' Owned forms close with their owner. This form is moved to frmX's owner and closed first,
+        ' since frmX, disabled while this dialog is open, ignores Close; then both end up closed.
         If Owner.Name = "frmX" Then
 
             Dim frm As Form = CType(Owner, Form)
@@ -368,9 +368,9 @@ Public Class frmCerrarSesion
 
             Owner = ownerForm
 
-            frm.Close()
-
             Close()
+
+            frm.Close()
 
         ElseIf Owner.Name = "frmMenuGeneral" Then
             Close()

@@ -103,12 +103,24 @@ Public Class MenuYPlanosTests
     End Sub
 
     ''' <summary>
-    ''' Runs accion once the modal window now being answered is back in its own message loop, so
-    ''' that the windows accion opens get answered too.
+    ''' Runs the handler of the menu; True when frmX was still open 8 s later, which then is closed
+    ''' so that the test ends.
     ''' </summary>
-    Private Shared Sub Luego(ByVal f As Form, ByVal accion As Action)
-        f.BeginInvoke(accion)
-    End Sub
+    Private Shared Function QuedaFrmXAbierto(ByVal mg As Form, ByVal Metodo As String) As Boolean
+        Dim abierto As Boolean = False
+        Using reloj As New Timer With {.Interval = 8000}
+            AddHandler reloj.Tick, Sub()
+                                       reloj.Stop()
+                                       For Each x As Form In Application.OpenForms.Cast(Of Form)().Where(Function(o) o.Name = "frmX").ToList()
+                                           abierto = True
+                                           x.Close()
+                                       Next
+                                   End Sub
+            reloj.Start()
+            Invoca(mg, Metodo)
+        End Using
+        Return abierto
+    End Function
 
     Private Shared Sub Teclea(ByVal f As Form, ByVal Caja As String, ByVal Texto As String)
         Dim t As TextBox = Modal.Control(Of TextBox)(f, Caja)
@@ -125,15 +137,17 @@ Public Class MenuYPlanosTests
         Using mg As New frmMenuGeneral()
             mg.Show()
             Dim zonas As New List(Of String)
+            Dim colores As New List(Of Color)
+            Dim total As String = Nothing
             Dim avisos As New Modal(
                 Sub(f)
                     Teclea(f, "txt2", "20")
                     Teclea(f, "txt50", "100")
-                    Assert.Equal(Color.Crimson, Modal.Control(Of TextBox)(f, "txtObjetivo").ForeColor)
+                    colores.Add(Modal.Control(Of TextBox)(f, "txtObjetivo").ForeColor)
                     Teclea(f, "txt10", "30")
-                    Assert.Equal(String.Format("{0}€", FormatNumber(150, 2)), Modal.Control(Of TextBox)(f, "txtTotal").Text)
-                    Assert.Equal(Color.FromArgb(54, 69, 88), Modal.Control(Of TextBox)(f, "txtObjetivo").ForeColor)
-                    Luego(f, Sub() Modal.Control(Of Button)(f, "btGuardar").PerformClick())
+                    total = Modal.Control(Of TextBox)(f, "txtTotal").Text
+                    colores.Add(Modal.Control(Of TextBox)(f, "txtObjetivo").ForeColor)
+                    Modal.Control(Of Button)(f, "btGuardar").PerformClick()
                 End Sub,
                 Modal.Aceptar,
                 Sub(f)
@@ -141,13 +155,18 @@ Public Class MenuYPlanosTests
                     f.Close()
                 End Sub)
             Invoca(mg, "btAbrirSesion_Click")
+            avisos.Termina()
             Assert.Equal({"frmAbrirSesion", "Sesión abierta", "frmMenuTPV"}, avisos.Vistos)
+            ' 120 € contados frente a los 150 € del TPV, en rojo; 150 €, ya no.
+            Assert.Equal({Color.Crimson, Color.FromArgb(54, 69, 88)}, colores)
+            Assert.Equal(String.Format("{0}€", FormatNumber(150, 2)), total)
             Assert.Equal({"Terraza MyP"}, zonas)
             Assert.Equal("20.00|30.00|100.00|" & idCamarero, Valor("SELECT CONCAT(e2, '|', e10, '|', e50, '|', idUsuario) FROM tpv_sesiones WHERE hddserial = ?p0 AND FechaCierre IS NULL", MiSerial))
 
             ' Una segunda sesión en la misma máquina se rechaza.
             avisos = New Modal(Modal.Aceptar)
             Invoca(mg, "btAbrirSesion_Click")
+            avisos.Termina()
             Assert.Equal({"No se puede abrir otra sesión"}, avisos.Vistos)
             Assert.Equal(1L, Valor("SELECT COUNT(*) FROM tpv_sesiones WHERE hddserial = ?p0 AND FechaCierre IS NULL", MiSerial))
         End Using
@@ -163,12 +182,14 @@ Public Class MenuYPlanosTests
             Invoca(mg, "btX_Click")
             Invoca(mg, "btZ_Click")
             Invoca(mg, "btAbrirCajon_Click")
+            avisos.Termina()
             Assert.Equal({"No hay sesiones", "No hay sesiones", "No hay sesiones"}, avisos.Vistos)
 
             AbreSesion()
             ' La mesa 1 está ocupada y ningún otro TPV de la zona tiene sesión abierta.
             avisos = New Modal(Modal.Aceptar)
             Invoca(mg, "btZ_Click")
+            avisos.Termina()
             Assert.Equal({"Mesas no finalizadas"}, avisos.Vistos)
 
             ' Libre y bloqueada cuentan como terminadas: la Z abre el informe con el cierre completo.
@@ -179,6 +200,7 @@ Public Class MenuYPlanosTests
                                   f.Close()
                               End Sub)
             Invoca(mg, "btZ_Click")
+            avisos.Termina()
             Assert.Equal({"frmX"}, avisos.Vistos)
             Assert.Equal("Cerrar sesión", boton)
         End Using
@@ -192,8 +214,9 @@ Public Class MenuYPlanosTests
         Dim antes As Long = If(cajon.Exists, cajon.Length, 0)
         Using mg As New frmMenuGeneral()
             mg.Show()
-            Dim avisos As New Modal(Sub(f) Luego(f, Sub() Modal.Control(Of Button)(f, "btOtros").PerformClick()), Modal.Cerrar)
+            Dim avisos As New Modal(Sub(f) Modal.Control(Of Button)(f, "btOtros").PerformClick(), Modal.Cerrar)
             Invoca(mg, "btAbrirCajon_Click")
+            avisos.Termina()
             Assert.Equal({"frmAbrirCajon", "frmOtroMotivo"}, avisos.Vistos)
         End Using
         cajon.Refresh()
@@ -201,40 +224,44 @@ Public Class MenuYPlanosTests
     End Sub
 
     <Fact>
-    Public Sub OtroMotivoGuardaEntradasYSalidasConComentario()
+    Public Sub OtroMotivoGuardaSalidasYAperturasConComentario()
         Terminal()
         Dim idSesion As Integer = AbreSesion()
         Using f As New frmOtroMotivo()
             f.Show()
-            Dim entrada As TextBox = Modal.Control(Of TextBox)(f, "txtImporteEntrada")
+            ' Sólo se ve "Importe retirado": el grupo "Entrada" está oculto en el diseñador.
             Dim salida As TextBox = Modal.Control(Of TextBox)(f, "txtImporteSalida")
             Dim comentario As TextBox = Modal.Control(Of TextBox)(f, "txtComentarios")
             Dim guardar As Button = Modal.Control(Of Button)(f, "btGuardar")
 
-            entrada.Text = "25"
+            salida.Text = "10"
             Dim avisos As New Modal(Modal.Aceptar)
             guardar.PerformClick()
+            avisos.Termina()
             Assert.Equal({"Comentario obligatorio"}, avisos.Vistos)
 
-            comentario.Text = "Cambio del banco"
-            avisos = New Modal(Modal.Si, Modal.Aceptar)
-            guardar.PerformClick()
-            Assert.Equal({"Confirmar entrada", "Apertura registrada"}, avisos.Vistos)
-
-            salida.Text = "10"
             comentario.Text = "Compra de hielo"
             avisos = New Modal(Modal.Si, Modal.Aceptar)
             guardar.PerformClick()
+            avisos.Termina()
             Assert.Equal({"Confirmar salida", "Apertura registrada"}, avisos.Vistos)
 
-            entrada.Text = "5"
-            salida.Text = "5"
-            comentario.Text = "Las dos"
+            salida.Text = "0"
+            comentario.Text = "Cero"
             avisos = New Modal(Modal.Aceptar)
             guardar.PerformClick()
-            Assert.Equal({"Sólo un movimiento a la vez"}, avisos.Vistos)
+            avisos.Termina()
+            Assert.Equal({"Sólo valores positivos"}, avisos.Vistos)
+
+            ' Sin importe, una apertura sin movimiento.
+            salida.Text = ""
+            comentario.Text = "Dar cambio"
+            avisos = New Modal(Modal.Si, Modal.Aceptar)
+            guardar.PerformClick()
+            avisos.Termina()
+            Assert.Equal({"Confirmar apertura", "Apertura registrada"}, avisos.Vistos)
         End Using
-        Assert.Equal("25.00 Cambio del banco|-10.00 Compra de hielo", Valor("SELECT GROUP_CONCAT(CONCAT(Importe, ' ', Comentario) ORDER BY id SEPARATOR '|') FROM tpv_otros WHERE idSesion = ?p0", idSesion))
+        Assert.Equal("-10.00 Compra de hielo|0.00 Dar cambio", Valor("SELECT GROUP_CONCAT(CONCAT(Importe, ' ', Comentario) ORDER BY id SEPARATOR '|') FROM tpv_otros WHERE idSesion = ?p0", idSesion))
     End Sub
 
     ''' <summary>
@@ -261,24 +288,29 @@ Public Class MenuYPlanosTests
         Using mg As New frmMenuGeneral()
             mg.Show()
             Dim totales As String = Nothing
+            Dim colores As New List(Of Color)
             Dim avisos As New Modal(
-                Sub(x) Luego(x, Sub() Modal.Control(Of Button)(x, "btCerrarSesion").PerformClick()),
+                Sub(x) Modal.Control(Of Button)(x, "btCerrarSesion").PerformClick(),
                 Sub(f)
                     totales = String.Join("|", {"lbEfectivo", "lbTarjeta", "lbCambio", "lbPagado", "lbOtrosMovimientos", "lbInicial"}.Select(Function(n) CDec(Modal.Control(Of Label)(f, n).Tag).ToString("0.00", Globalization.CultureInfo.InvariantCulture)))
                     totales &= "|" & CDec(Modal.Control(Of Label)(f, "lbTotalEnCaja").Text.Replace("€", "")).ToString("0.00", Globalization.CultureInfo.InvariantCulture)
-                    Teclea(f, "txt50", "150")
+                    Teclea(f, "txt500", "100")
+                    Teclea(f, "txt50", "50")
                     Teclea(f, "txt1", "3")
-                    Assert.Equal(Color.Red, Modal.Control(Of TextBox)(f, "txtTotal").ForeColor)
+                    colores.Add(Modal.Control(Of TextBox)(f, "txtTotal").ForeColor)
                     Teclea(f, "txt5", "5")
-                    Luego(f, Sub() Modal.Control(Of Button)(f, "btGuardar").PerformClick())
+                    colores.Add(Modal.Control(Of TextBox)(f, "txtTotal").ForeColor)
+                    Modal.Control(Of Button)(f, "btGuardar").PerformClick()
                 End Sub,
                 Modal.Aceptar)
-            Invoca(mg, "btX_Click")
+            Assert.False(QuedaFrmXAbierto(mg, "btX_Click"))
+            avisos.Termina()
             Assert.Equal({"frmX", "frmCerrarSesion", "Sesión cerrada parcialmente"}, avisos.Vistos)
             Assert.Equal("30.00|20.00|50.00|15.00|10.00|100.00|155.00", totales)
-            Assert.False(Application.OpenForms.Cast(Of Form).Any(Function(f) f.Name = "frmX" OrElse f.Name = "frmCerrarSesion"))
+            ' 153 € contados frente a 155 € esperados, en rojo; 158 €, ya no.
+            Assert.Equal({Color.Red, Color.FromArgb(54, 69, 88)}, colores)
         End Using
-        Assert.Equal("150.00|3.00|5.00", Valor("SELECT CONCAT(cierre_e50, '|', cierre_e1, '|', cierre_e5) FROM tpv_sesiones_x WHERE idSesion = ?p0", idSesion))
+        Assert.Equal("100.00|50.00|3.00|5.00", Valor("SELECT CONCAT(cierre_e500, '|', cierre_e50, '|', cierre_e1, '|', cierre_e5) FROM tpv_sesiones_x WHERE idSesion = ?p0", idSesion))
         Assert.Equal(0L, Valor("SELECT COUNT(*) FROM tpv_sesiones WHERE id = ?p0 AND FechaCierre IS NOT NULL", idSesion))
     End Sub
 
@@ -289,14 +321,15 @@ Public Class MenuYPlanosTests
         Using mg As New frmMenuGeneral()
             mg.Show()
             Dim avisos As New Modal(
-                Sub(x) Luego(x, Sub() Modal.Control(Of Button)(x, "btCerrarSesion").PerformClick()),
+                Sub(x) Modal.Control(Of Button)(x, "btCerrarSesion").PerformClick(),
                 Sub(f)
                     Teclea(f, "txt50", "155")
                     Modal.Control(Of TextBox)(f, "txtIncidencias").Text = "Sin novedad"
-                    Luego(f, Sub() Modal.Control(Of Button)(f, "btGuardar").PerformClick())
+                    Modal.Control(Of Button)(f, "btGuardar").PerformClick()
                 End Sub,
                 Modal.Aceptar)
-            Invoca(mg, "btZ_Click")
+            Assert.False(QuedaFrmXAbierto(mg, "btZ_Click"))
+            avisos.Termina()
             Assert.Equal({"frmX", "frmCerrarSesion", "Sesión cerrada"}, avisos.Vistos)
         End Using
         Assert.Equal("155.00|Sin novedad", Valor("SELECT CONCAT(cierre_e50, '|', cierre_incidencias) FROM tpv_sesiones WHERE id = ?p0 AND FechaCierre IS NOT NULL", idSesion))
@@ -304,6 +337,7 @@ Public Class MenuYPlanosTests
         ' Sin sesión abierta la pantalla de cierre avisa y no se abre.
         Dim aviso As New Modal(Modal.Aceptar)
         Assert.True(NewForm(Nothing, Formulario.frmCerrarSesion, 0).IsDisposed)
+        aviso.Termina()
         Assert.Equal({"No hay sesión abierta"}, aviso.Vistos)
     End Sub
 
@@ -323,6 +357,7 @@ Public Class MenuYPlanosTests
             ' Una mesa libre abre la comanda con su ticket; al volver el plano la muestra ocupada.
             Dim avisos As New Modal(Modal.Cerrar)
             Clic(f, 1)
+            avisos.Termina()
             Assert.Equal({"frmSistemaTPV"}, avisos.Vistos)
             Assert.Equal(1L, Valor("SELECT COUNT(*) FROM tpv_tickets WHERE Mesa = ?p0 AND Activo = 1", Guid(idPlano, 1)))
             Assert.Equal({1, 3, 1}, estados())
@@ -330,6 +365,7 @@ Public Class MenuYPlanosTests
             ' Una mesa bloqueada se ofrece como disponible.
             avisos = New Modal(Modal.Si)
             Clic(f, 2)
+            avisos.Termina()
             Assert.Equal({"Pasar mesa a disponible"}, avisos.Vistos)
             Assert.Equal(0, Estado(idPlano, 2))
 
@@ -372,6 +408,7 @@ Public Class MenuYPlanosTests
             Modal.Control(Of Button)(f, "btUnirMesas").PerformClick()
             Clic(f, 1)
             Clic(f, 2)
+            avisos.Termina()
             Assert.Equal({"Guardado finalizado"}, avisos.Vistos)
             Assert.Equal("1:6,3:4", filas())
             Assert.Equal(guid1, Guid(idPlano, 1))
@@ -386,6 +423,7 @@ Public Class MenuYPlanosTests
             avisos = New Modal(Modal.Aceptar)
             Modal.Control(Of Button)(f, "btDividirMesa").PerformClick()
             Clic(f, 1)
+            avisos.Termina()
             Assert.Equal({"Guardado finalizado"}, avisos.Vistos)
             Assert.Equal("1:3,3:4,4:3", filas())
             Assert.Equal(3, Modal.Control(Of MisControles.PanelContenedor)(f, "Zona").Controls.Count)
@@ -407,6 +445,7 @@ Public Class MenuYPlanosTests
             lista.Items(0).Selected = True
             Dim avisos As New Modal(Modal.Cerrar)
             Invoca(f, "lvTickets_ItemActivate")
+            avisos.Termina()
             Assert.Equal({"frmSistemaTPV"}, avisos.Vistos)
         End Using
     End Sub
@@ -429,18 +468,21 @@ Public Class MenuYPlanosTests
                 Dim destino As Integer = paso(1)
                 Dim avisos As New Modal(Modal.Aceptar)
                 Modal.Control(Of Button)(f, "btTicketMesa").PerformClick()
+                avisos.Termina()
                 Assert.Equal({"Seleccione ticket"}, avisos.Vistos)
                 Dim lista As ListView = Modal.Control(Of ListView)(f, "lvTickets")
                 lista.Items.Cast(Of ListViewItem)().First(Function(i) CType(i.Tag, DallaVan.Ticket).ID = paso(0)).Selected = True
                 avisos = New Modal(
-                    Sub(m) Luego(m, Sub() Clic(m, 2)),
+                    Sub(m) Clic(m, 2),
                     Sub(aviso)
                         aviso.DialogResult = DialogResult.OK
                         Dim m As Form = Application.OpenForms.Cast(Of Form)().First(Function(x) x.Name = "frmMesaShow")
-                        Luego(m, Sub() Clic(m, destino))
+                        ' Once the message is gone, so that the picker is enabled again.
+                        m.BeginInvoke(New Action(Sub() Clic(m, destino)))
                     End Sub,
                     Modal.Si)
                 Invoca(f, "lvTickets_ItemActivate")
+                avisos.Termina()
                 Assert.Equal({"frmMesaShow", "Mesa no disponible", "Confirmar mesa"}, avisos.Vistos)
             Next
             Assert.Equal(0, Modal.Control(Of ListView)(f, "lvTickets").Items.Count)
@@ -462,6 +504,7 @@ Public Class MenuYPlanosTests
             Dim guardar As Button = Modal.Control(Of Button)(f, "btnGuardar")
             Dim avisos As New Modal(Modal.Aceptar)
             guardar.PerformClick()
+            avisos.Termina()
             Assert.Equal({"Nombre obligatorio"}, avisos.Vistos)
             Assert.Equal(0L, Valor("SELECT COUNT(*) FROM tpv_planos WHERE idZona = ?p0 AND Activa = 1", idZona))
 
@@ -469,6 +512,7 @@ Public Class MenuYPlanosTests
             Modal.Control(Of TextBox)(f, "txtComensales").Text = "12"
             avisos = New Modal(Modal.Aceptar)
             guardar.PerformClick()
+            avisos.Termina()
             Assert.Equal({"Guardado finalizado"}, avisos.Vistos)
             idPlano = CInt(Valor("SELECT id FROM tpv_planos WHERE idZona = ?p0 AND Activa = 1 AND Nombre = 'Plano nuevo MyP' AND Comensales = 12", idZona))
             Assert.NotEqual(0, idPlano)
@@ -484,6 +528,7 @@ Public Class MenuYPlanosTests
             Assert.Equal("8 de 12", Modal.Control(Of Label)(f, "lbOcupacion").Text)
             avisos = New Modal(Modal.Aceptar)
             guardar.PerformClick()
+            avisos.Termina()
             Assert.Equal("-1:1:6,-1:2:2,2:0:0,3:0:0", Valor("SELECT GROUP_CONCAT(CONCAT(forma, ':', numero, ':', comensales) ORDER BY forma, numero) FROM tpv_planos_detalle WHERE idPlano = ?p0", idPlano))
 
             ' Nombre nuevo y activo; se guarda al cerrar con "Sí".
@@ -491,6 +536,7 @@ Public Class MenuYPlanosTests
             Modal.Control(Of CheckBox)(f, "chkActivo").Checked = True
             avisos = New Modal(Modal.Si, Modal.Aceptar)
             f.Close()
+            avisos.Termina()
             Assert.Equal({"Guardar cambios...", "Guardado finalizado"}, avisos.Vistos)
         End Using
         Assert.Equal("Plano verano MyP", Valor("SELECT Nombre FROM tpv_planos WHERE id = ?p0", idPlano))
@@ -503,6 +549,7 @@ Public Class MenuYPlanosTests
             Dim avisos As New Modal(Modal.Si, Modal.No)
             Modal.Control(Of Button)(f, "btnBorrar").PerformClick()
             f.Close()
+            avisos.Termina()
             Assert.Equal({"Borrar", "Guardar cambios..."}, avisos.Vistos)
         End Using
         Assert.Equal(0, CInt(Valor("SELECT Activa FROM tpv_planos WHERE id = ?p0", idPlano)))
@@ -528,6 +575,7 @@ Public Class MenuYPlanosTests
             Dim avisos As New Modal(Modal.Aceptar, Modal.No)
             Modal.Control(Of Button)(f, "btnGuardar").PerformClick()
             f.Close()
+            avisos.Termina()
             Assert.Equal(String.Format("7:6:300:200:120:{0}:{1}:{2}", Color.Red.ToArgb, zona.Width, zona.Height),
                          Valor("SELECT GROUP_CONCAT(CONCAT_WS(':', numero, comensales, izquierda, arriba, ancho, color, pnlAncho, pnlAlto)) FROM tpv_planos_detalle WHERE idPlano = ?p0", idPlano))
         End Using
@@ -556,6 +604,7 @@ Public Class MenuYPlanosTests
             Modal.Control(Of CheckBox)(f, "chkCanon").Checked = True
             Dim avisos As New Modal(Modal.Aceptar)
             Modal.Control(Of Button)(f, "btnGuardar").PerformClick()
+            avisos.Termina()
             Assert.Equal({"Edición finalizada"}, avisos.Vistos)
             Assert.True(Modal.Control(Of Button)(f, "btPlanos").Visible)
         End Using
@@ -573,6 +622,7 @@ Public Class MenuYPlanosTests
             Modal.Control(Of CheckBox)(f, "chkCanon").Checked = False
             Dim avisos As New Modal(Modal.Aceptar)
             Modal.Control(Of Button)(f, "btnGuardar").PerformClick()
+            avisos.Termina()
         End Using
         Assert.Equal(nombre & " B|2|0", Valor("SELECT CONCAT(Nombre, '|', idTarifa, '|', Canon) FROM tpv_zonas WHERE id = ?p0", idNueva))
         Assert.Equal(idTPV2.ToString, Valor(tpvs, idNueva))
