@@ -288,7 +288,6 @@ Partial Class frmSistemaTPV
         Me.Controls.Add(Me.lbTotal)
         Me.Controls.Add(Me.dgvComanda)
         Me.Controls.Add(Me.Cabecera)
-        Me.Font = New System.Drawing.Font("Segoe UI", 9.0!)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.MinimumSize = New System.Drawing.Size(1024, 726)
         Me.Name = "frmSistemaTPV"
