@@ -154,7 +154,7 @@ Public Class frmFormatos
         dgvFormatos.Columns("DescripcionTPV").Visible = False
         dgvFormatos.Columns("FormatoID").Visible = False
         dgvFormatos.Columns("RendimientoID").Visible = False
-        dgvFormatos.Columns("Foto").Visible = False
+        If dgvFormatos.Columns.Contains("Foto") Then dgvFormatos.Columns("Foto").Visible = False
         dgvFormatos.Columns("EnKit").Visible = False
         dgvFormatos.Columns("EnTPV").Visible = False
 
@@ -234,8 +234,8 @@ Public Class frmFormatos
 
             ' Only a byte array replaces the picture; otherwise pbFoto keeps the image it was
             ' showing.
-            If TypeOf CurrentRow.Cells("Foto").Value Is Byte() Then
-                Image = CurrentRow.Cells("Foto").Value
+            If TypeOf CType(CurrentRow.DataBoundItem, DataRowView)("Foto") Is Byte() Then
+                Image = CType(CurrentRow.DataBoundItem, DataRowView)("Foto")
                 Stream = New IO.MemoryStream(Image)
                 pbFoto.Image = System.Drawing.Image.FromStream(Stream)
             End If

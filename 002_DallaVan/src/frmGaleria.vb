@@ -250,7 +250,7 @@ Public Class frmGaleria
 
                     ' This keeps the file name without its folder and extension, so
                     ' "C:\fotos\pan.jpg" is stored as "pan".
-                    Dim nombreFichero As String = fichero.Substring(fichero.LastIndexOf("\") + 1)
+                    Dim nombreFichero As String = IO.Path.GetFileName(fichero)
                     db.InsertGaleria(nombreFichero.Substring(0, nombreFichero.LastIndexOf(".")), CType(Breadcrumb.Peek, Galeria).ID, ms.GetBuffer)
 
                 End If

@@ -35,8 +35,9 @@ Public Class frmInformeCanon
             idZona = CType(Me.cboZonas.SelectedItem, DataRowView)("id")
         End If
 
-        ' Dates are sent as yyyy-MM-dd, so the time of day in the pickers is ignored.
-        Dim dt As DataTable = db.GetInformeCanon(Me.dtFrom.Value.ToString("yyyy-MM-dd"), Me.dtTo.Value.ToString("yyyy-MM-dd"), idZona)
+        ' Whole days, whatever the time of day in the pickers: from the start of Desde to the end
+        ' of Hasta.
+        Dim dt As DataTable = db.GetInformeCanon(Me.dtFrom.Value.ToString("yyyy-MM-dd"), Me.dtTo.Value.ToString("yyyy-MM-dd 23:59:59"), idZona)
 
         Me.dgvCanon.DataSource = dt
 

@@ -140,7 +140,7 @@ Public Class frmKit
         pnlIngredientes.VerticalScroll.Value = 0
         pnlIngredientes.Controls.Add(Ingrediente)
         Ingrediente.Width = pnlIngredientes.Width - 20
-        pnlIngredientes.VerticalScroll.Value = pnlIngredientes.VerticalScroll.Maximum
+        pnlIngredientes.ScrollControlIntoView(Ingrediente)
         Dim Ancho As Integer = 0
         ' Every row takes the width of the first IngredienteKit in the panel, so all rows line up.
         For Each Ctl As Control In pnlIngredientes.Controls
