@@ -93,6 +93,8 @@ Public Class Modal
     Public Shared ReadOnly Cerrar As Action(Of Form) = Sub(f) f.Close()
 
     Private Sub reloj_Tick(sender As Object, e As EventArgs) Handles reloj.Tick
+        ' A window closed since may open again (file dialogs are reused) and is answered anew.
+        atendidos.RemoveAll(Function(x) Not x.Visible)
         Dim f As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal AndAlso x.Visible AndAlso Not atendidos.Contains(x))
         If f Is Nothing Then
             ' Nothing left to answer and no window open for 3 s: the handler has finished.
