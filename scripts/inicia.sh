@@ -7,7 +7,7 @@ export MONO_IOMAP=all
 export LANG=es_ES.UTF-8
 if [ -z "${DISPLAY:-}" ]; then
   export DISPLAY=:99
-  [ -e /tmp/.X11-unix/X99 ] || { Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 & sleep 2; }
+  xdotool getdisplaygeometry >/dev/null 2>&1 || { rm -f /tmp/.X11-unix/X99 /tmp/.X99-lock; Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 & sleep 2; }
 fi
 service mariadb status >/dev/null 2>&1 || service mariadb start >/dev/null
 dotnet build 002_DallaVan/src/DallaVan.vbproj -c Debug 2>&1 | grep -E "error|Build succeeded" | sort -u
