@@ -71,4 +71,46 @@ Public Class ControlesPlanoTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub MenuDeLaMesaCambiaComensalesSoloEnElEditorYAvisaAlPanel()
+        Using f As New Form With {.Size = New Size(1100, 600)}
+            Dim Zona As New MisControles.PanelContenedor With {.Size = New Size(1000, 500)}
+            f.Controls.Add(Zona)
+            f.Show()
+            Dim m As Global.Mesa.Mesa = Nothing
+            Dim menu As ContextMenuStrip = Nothing
+            Dim abreMenu = Sub()
+                               Dim campo = Function(n As String) GetType(Global.Mesa.Mesa).GetField(n, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(m)
+                               menu = CType(campo("cms"), ContextMenuStrip)
+                               menu.Close()
+                               GetType(Global.Mesa.Mesa).GetMethod("lbInfo_MouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(m, {campo("_lbInfo"), New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0)})
+                           End Sub
+
+            ' En el TPV (bloqueada) el doble clic no abre el menú.
+            Zona.LoadPlano(Plano(), , True, True)
+            m = Mesa(Zona, 6)
+            abreMenu()
+            Assert.False(menu.Visible)
+
+            ' En el editor, "Número de comensales" pide el valor y el panel recalcula el aforo.
+            Zona.LoadPlano(Plano(), False, False, False)
+            Dim avisos As Integer = 0
+            AddHandler Zona.AforoModificado, Sub() avisos += 1
+            m = Mesa(Zona, 6)
+            abreMenu()
+            Assert.True(menu.Visible)
+            Dim modal As New Modal(Sub(d)
+                                       d.Controls.OfType(Of ComboBox)().First().SelectedItem = 5
+                                       d.Controls.OfType(Of Button)().First().PerformClick()
+                                   End Sub)
+            CType(menu.Items.Cast(Of ToolStripItem)().First(Function(i) i.Text = "Número de comensales"), ToolStripMenuItem).PerformClick()
+            modal.Termina()
+            Application.DoEvents()
+
+            Assert.Equal(5, m.Comensales)
+            Assert.Equal(9, Zona.Comensales)
+            Assert.True(avisos > 0)
+        End Using
+    End Sub
+
 End Class
