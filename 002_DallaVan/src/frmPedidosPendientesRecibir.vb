@@ -109,8 +109,8 @@ Public Class frmPedidosPendientesRecibir
             txtFamilia.Text = tabla.Rows(0)("Familia").ToString
             txtUnidades.Text = tabla.Rows(0)("Unidades").ToString
             txtObservaciones.Text = tabla.Rows(0)("Observaciones").ToString
-            cboFormatos.SelectedValue = tabla.Rows(0)("idFormato")
-            cboProveedor.SelectedValue = tabla.Rows(0)("Proveedor")
+            cboFormatos.SelectedValue = tabla.Rows(0)("idFormato").ToString
+            cboProveedor.SelectedValue = tabla.Rows(0)("Proveedor").ToString
             dtFecha.Value = Date.Now
             ' cboHora and cboMinutos are DropDownList with items "00".."59", so Text must match an
             ' item exactly. For example, 9 becomes "09".
@@ -122,16 +122,16 @@ Public Class frmPedidosPendientesRecibir
                 Case 1, 2
                     ' For these types idAlmacen is the destination. For types 4 and 5 it is the
                     ' origin, and idAlmacen2 is the destination.
-                    cboAlmacen.SelectedValue = tabla.Rows(0)("idAlmacen")
+                    cboAlmacen.SelectedValue = tabla.Rows(0)("idAlmacen").ToString
                     _idArticulo = CInt(tabla.Rows(0)("idArticuloBase"))
                 Case 4
-                    cboOrigen.SelectedValue = tabla.Rows(0)("idAlmacen")
-                    cboAlmacen.SelectedValue = tabla.Rows(0)("idAlmacen2")
+                    cboOrigen.SelectedValue = tabla.Rows(0)("idAlmacen").ToString
+                    cboAlmacen.SelectedValue = tabla.Rows(0)("idAlmacen2").ToString
                     txtTemperatura.Text = tabla.Rows(0)("Temperatura").ToString
                     _idArticulo = CInt(tabla.Rows(0)("idArticuloFormato"))
                 Case 5
-                    cboOrigen.SelectedValue = tabla.Rows(0)("idAlmacen")
-                    cboAlmacen.SelectedValue = tabla.Rows(0)("idAlmacen2")
+                    cboOrigen.SelectedValue = tabla.Rows(0)("idAlmacen").ToString
+                    cboAlmacen.SelectedValue = tabla.Rows(0)("idAlmacen2").ToString
                     txtTemperatura.Text = tabla.Rows(0)("Temperatura").ToString
                     _idArticulo = CInt(tabla.Rows(0)("idArticuloFormato"))
                     txtEvento.Text = tabla.Rows(0)("EventoCliente").ToString
