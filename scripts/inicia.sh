@@ -3,12 +3,11 @@
 set -euo pipefail
 cd "$(dirname "$0")/.."
 export MONO_IOMAP=all
-# The screens read and write amounts the Spanish way ("150,00€"): run in Spanish, as the tills do.
-export LANG=es_ES.UTF-8
 if [ -z "${DISPLAY:-}" ]; then
   export DISPLAY=:99
   xdotool getdisplaygeometry >/dev/null 2>&1 || { rm -f /tmp/.X11-unix/X99 /tmp/.X99-lock; Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 & sleep 2; }
 fi
 service mariadb status >/dev/null 2>&1 || service mariadb start >/dev/null
-dotnet build 002_DallaVan/src/DallaVan.vbproj -c Debug 2>&1 | grep -E "error|Build succeeded" | sort -u
-mono 002_DallaVan/src/bin/Debug/net48/DallaVan.exe
+dotnet build 002_DallaVan/src/DallaVan.vbproj -c Debug -nologo -v q -clp:ErrorsOnly
+# The screens read and write amounts the Spanish way ("150,00€"): run in Spanish, as the tills do.
+LANG=es_ES.UTF-8 mono 002_DallaVan/src/bin/Debug/net48/DallaVan.exe
