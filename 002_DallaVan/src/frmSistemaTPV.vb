@@ -281,14 +281,16 @@ Public Class frmSistemaTPV
     End Sub
 
     Private Sub btMarchar_Click(sender As Object, e As EventArgs) Handles btMarchar.Click
-        If LineaElegida() = 0 Then Return
-        db.UpdateMarchar(LineaElegida())
+        Dim linea As Integer = LineaElegida()
+        If linea = 0 Then Return
+        db.UpdateMarchar(linea)
         CargaComanda()
     End Sub
 
     Private Sub btServido_Click(sender As Object, e As EventArgs) Handles btServido.Click
-        If LineaElegida() = 0 Then Return
-        db.UpdateServido(LineaElegida())
+        Dim linea As Integer = LineaElegida()
+        If linea = 0 Then Return
+        db.UpdateServido(linea)
         CargaComanda()
     End Sub
 

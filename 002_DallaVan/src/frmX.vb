@@ -109,12 +109,10 @@ Public Class frmX
 
     ''' <summary>
     ''' frmCerrarSesion counts the drawer; its argument is 1 for the partial close of an X and 0 for
-    ''' the full close of a Z. Once saved it closes this form too, but under Mono a form with a modal
-    ''' form over it ignores Close, so after a Z, with no session open, this form closes itself.
+    ''' the full close of a Z. Once saved it closes this form too.
     ''' </summary>
     Private Sub btCerrarSesion_Click(sender As Object, e As EventArgs) Handles btCerrarSesion.Click
         NewForm(Me, Formulario.frmCerrarSesion, If(_modo = 0, 1, 0), 0, 0, Nothing, Nothing, "", "", Nothing, 0D, False, 1, 0, False, "", "")
-        If Not SesionAbierta() Then Close()
     End Sub
 
 End Class
