@@ -165,6 +165,7 @@ Public Class frmPlanos
             ' id.
             If Nuevo Then
                 idPlano = db.InsertPlano(idZona, NombrePlano, _Comensales)
+                If Activo Then db.UpdatePlanoActivo(idZona, idPlano)
             Else
                 db.UpdatePlano(idPlano, NombrePlano, _Comensales, Activo)
             End If

@@ -556,6 +556,28 @@ Public Class MenuYPlanosTests
     End Sub
 
     <Fact>
+    Public Sub PlanoNuevoMarcadoActivoSeMuestraEnLasMesas()
+        Terminal()
+        AbreSesion()
+        Using f As New frmPlanos(idZona)
+            f.Show()
+            Modal.Control(Of TextBox)(f, "txtPlano").Text = "Plano activo MyP"
+            Modal.Control(Of TextBox)(f, "txtComensales").Text = "4"
+            Modal.Control(Of CheckBox)(f, "chkActivo").Checked = True
+            Dim avisos As New Modal(Modal.Aceptar, Modal.Aceptar, Modal.No)
+            Modal.Control(Of Button)(f, "btnGuardar").PerformClick()
+            Modal.Control(Of Button)(f, "btMesa").PerformClick()
+            Modal.Control(Of Button)(f, "btnGuardar").PerformClick()
+            f.Close()
+            avisos.Termina()
+        End Using
+        Using f As New frmMenuTPV()
+            f.Show()
+            Assert.Equal(1, Modal.Control(Of MisControles.PanelContenedor)(f, "Zona").Controls.OfType(Of Global.Mesa.Mesa)().Count())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PlanosGuardaLoQueSeCambiaEnCadaMesa()
         Terminal()
         Dim idPlano As Integer = NuevoPlano("Plano mesas MyP", 10, {1, 4, 0}, {2, 4, 0})
