@@ -192,8 +192,9 @@ Public Module modGlobal
 
     ''' <summary>
     ''' Builds the screen named by Tipo with the arguments its constructor takes, shows it modally
-    ''' over Padre and returns it, so that the caller can read its Tag. A screen that closed itself
-    ''' while it was built is returned without being shown.
+    ''' over Padre and returns it disposed, so that the caller can read its Tag and fields and none
+    ''' is left to the finalizer (under Mono it fails on a form that closed itself from Load). A
+    ''' screen that closed itself while it was built is returned without being shown.
     ''' </summary>
     Public Function NewForm(ByVal Padre As Form, ByVal Tipo As Formulario,
                             Optional ByVal Id1 As Integer = 0, Optional ByVal Id2 As Integer = 0, Optional ByVal Id3 As Integer = 0,
@@ -220,6 +221,7 @@ Public Module modGlobal
             o.Owner = Nothing
         Next
         f.Owner = Nothing
+        f.Dispose()
         Return f
     End Function
 
@@ -454,6 +456,20 @@ Public Module modGlobal
         MessageBox.Show(Mensaje, "Error de base de datos", MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Sub
 
+    ''' <summary>
+    ''' Gives each member ticked "Asignar Mibelor" the Mibelor of its member type's rules, once a
+    ''' day: tpv_mibelor_log keeps the dates already done.
+    ''' </summary>
+    Public Sub AsignaMibelor(ByVal Fecha As String)
+        If db.GetMibelorLog(Fecha).Rows.Count > 0 Then Return
+        For Each socio As DataRow In db.GetSociosConAsignacion(Fecha).Rows
+            For i As Integer = 1 To CInt(socio("Asignacion"))
+                db.InsertOliveiro(CInt(socio("id")), Fecha, 0, CInt(socio("Caducidad")), CInt(socio("TipoSocio")))
+            Next
+        Next
+        db.InsertMibelorLog(Fecha)
+    End Sub
+
     <STAThread>
     Public Sub Main()
         Application.EnableVisualStyles()
@@ -478,6 +494,7 @@ Public Module modGlobal
             UsuarioLogueado = Nothing
             If Not CargaConfiguracion() Then Return
         End If
+        AsignaMibelor(Date.Now.ToString("yyyy-MM-dd"))
 
         Do
             NewForm(Nothing, Formulario.frmLogin, CInt(db.GetConfig().Rows(0)("id")))

@@ -173,6 +173,17 @@ Public Class MenuYPlanosTests
     End Sub
 
     <Fact>
+    Public Sub PantallaRechazadaSeDevuelveYaLiberada()
+        Terminal()
+        AbreSesion()
+        Dim avisos As New Modal(Modal.Aceptar)
+        Dim f As Form = NewForm(Nothing, Formulario.frmAbrirSesion)
+        avisos.Termina()
+        Assert.Equal({"No se puede abrir otra sesión"}, avisos.Vistos)
+        Assert.True(f.IsDisposed)
+    End Sub
+
+    <Fact>
     Public Sub SacarZEsperaALasMesasSinTerminarYSinSesionNoHayXZNiCajon()
         Terminal()
         Dim idPlano As Integer = NuevoPlano("Plano Z MyP", 8, {1, 4, 1}, {2, 4, 3})

@@ -216,4 +216,23 @@ Public Class PersonasTests
         Assert.DoesNotContain(anulado, informe("Disponibles"))
         Assert.Contains(anulado, informe("Anulados"))
     End Sub
+
+    <Fact>
+    Public Sub MibelorDelDiaSoloALosSociosMarcadosYUnaVez()
+        Entorno.Prepara()
+        Dim hoy As String = Date.Now.ToString("yyyy-MM-dd")
+        Inserta("UPDATE tpv_mibelor_asignacion SET Asignacion = 2 WHERE TipoSocio = 2")
+        Inserta("UPDATE tpv_mibelor_caducidad SET Caducidad = 30 WHERE TipoSocio = 2")
+        Inserta("DELETE FROM tpv_mibelor_log WHERE Fecha = ?p0", hoy)
+        Dim marcado As Integer = Inserta("INSERT INTO tpv_clientes (id_empresa, Nombre, TipoSocio, AsignarMibelor) VALUES (?p0, ?p1, 2, 1)", Config.IdEmpresa, Unico("Socio"))
+        Dim otro As Integer = Inserta("INSERT INTO tpv_clientes (id_empresa, Nombre, TipoSocio, AsignarMibelor) VALUES (?p0, ?p1, 2, 0)", Config.IdEmpresa, Unico("Socio"))
+
+        AsignaMibelor(hoy)
+        ' Un segundo arranque el mismo día no da nada más: lo impide el registro del día, no la fecha de los Mibelor.
+        Inserta("UPDATE tpv_mibelor SET Fecha = Fecha - INTERVAL 1 DAY WHERE idCliente = ?p0", marcado)
+        AsignaMibelor(hoy)
+
+        Assert.Equal("2|" & Date.Today.AddDays(30).ToString("yyyy-MM-dd"), Valor("SELECT CONCAT(COUNT(*), '|', MAX(FechaCaducidad)) FROM tpv_mibelor WHERE idCliente = ?p0 AND idUsuario = 0", marcado))
+        Assert.Equal(0L, Valor("SELECT COUNT(*) FROM tpv_mibelor WHERE idCliente = ?p0", otro))
+    End Sub
 End Class
