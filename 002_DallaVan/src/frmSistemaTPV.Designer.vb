@@ -39,6 +39,13 @@ Partial Class frmSistemaTPV
         Me.btDescuentoEuros = New MisControles.BotonAzul()
         Me.btDescuentoPorcentaje = New MisControles.BotonAzul()
         Me.btCobrar = New MisControles.BotonAzul()
+        Me.btReclamar = New MisControles.BotonAzul()
+        Me.btCancelar = New MisControles.BotonAzul()
+        Me.btEnviar = New MisControles.BotonAzul()
+        Me.btImprimirCuenta = New MisControles.BotonAzul()
+        Me.lbReferencia = New MisControles.Etiqueta()
+        Me.txtReferencia = New MisControles.CajaTexto()
+        Me.Teclado = New Teclado.Teclado()
         CType(Me.dgvComanda, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -116,7 +123,7 @@ Partial Class frmSistemaTPV
         Me.lvSelector.HideSelection = False
         Me.lvSelector.Location = New System.Drawing.Point(504, 170)
         Me.lvSelector.Name = "lvSelector"
-        Me.lvSelector.Size = New System.Drawing.Size(508, 432)
+        Me.lvSelector.Size = New System.Drawing.Size(508, 370)
         Me.lvSelector.TabIndex = 4
         Me.lvSelector.TileSize = New System.Drawing.Size(160, 60)
         Me.lvSelector.UseCompatibleStateImageBehavior = False
@@ -253,6 +260,91 @@ Partial Class frmSistemaTPV
         Me.btDescuentoPorcentaje.Text = "DTO. %"
         Me.btDescuentoPorcentaje.UseVisualStyleBackColor = False
         '
+        'btReclamar
+        '
+        Me.btReclamar.BackColor = System.Drawing.Color.FromArgb(CType(CType(222, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(239, Byte), Integer))
+        Me.btReclamar.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btReclamar.Font = New System.Drawing.Font("Segoe UI", 12.0!)
+        Me.btReclamar.ForeColor = System.Drawing.Color.FromArgb(CType(CType(54, Byte), Integer), CType(CType(69, Byte), Integer), CType(CType(88, Byte), Integer))
+        Me.btReclamar.Location = New System.Drawing.Point(504, 546)
+        Me.btReclamar.Name = "btReclamar"
+        Me.btReclamar.Size = New System.Drawing.Size(121, 56)
+        Me.btReclamar.TabIndex = 16
+        Me.btReclamar.Text = "RECLAMAR"
+        Me.btReclamar.UseVisualStyleBackColor = False
+        '
+        'btCancelar
+        '
+        Me.btCancelar.BackColor = System.Drawing.Color.FromArgb(CType(CType(222, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(239, Byte), Integer))
+        Me.btCancelar.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btCancelar.Font = New System.Drawing.Font("Segoe UI", 12.0!)
+        Me.btCancelar.ForeColor = System.Drawing.Color.FromArgb(CType(CType(54, Byte), Integer), CType(CType(69, Byte), Integer), CType(CType(88, Byte), Integer))
+        Me.btCancelar.Location = New System.Drawing.Point(633, 546)
+        Me.btCancelar.Name = "btCancelar"
+        Me.btCancelar.Size = New System.Drawing.Size(121, 56)
+        Me.btCancelar.TabIndex = 17
+        Me.btCancelar.Text = "CANCELAR"
+        Me.btCancelar.UseVisualStyleBackColor = False
+        '
+        'btEnviar
+        '
+        Me.btEnviar.BackColor = System.Drawing.Color.FromArgb(CType(CType(222, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(239, Byte), Integer))
+        Me.btEnviar.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btEnviar.Font = New System.Drawing.Font("Segoe UI", 12.0!)
+        Me.btEnviar.ForeColor = System.Drawing.Color.FromArgb(CType(CType(54, Byte), Integer), CType(CType(69, Byte), Integer), CType(CType(88, Byte), Integer))
+        Me.btEnviar.Location = New System.Drawing.Point(762, 546)
+        Me.btEnviar.Name = "btEnviar"
+        Me.btEnviar.Size = New System.Drawing.Size(121, 56)
+        Me.btEnviar.TabIndex = 18
+        Me.btEnviar.Text = "ENVIAR"
+        Me.btEnviar.UseVisualStyleBackColor = False
+        '
+        'btImprimirCuenta
+        '
+        Me.btImprimirCuenta.BackColor = System.Drawing.Color.FromArgb(CType(CType(222, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(239, Byte), Integer))
+        Me.btImprimirCuenta.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btImprimirCuenta.Font = New System.Drawing.Font("Segoe UI", 12.0!)
+        Me.btImprimirCuenta.ForeColor = System.Drawing.Color.FromArgb(CType(CType(54, Byte), Integer), CType(CType(69, Byte), Integer), CType(CType(88, Byte), Integer))
+        Me.btImprimirCuenta.Location = New System.Drawing.Point(891, 546)
+        Me.btImprimirCuenta.Name = "btImprimirCuenta"
+        Me.btImprimirCuenta.Size = New System.Drawing.Size(121, 56)
+        Me.btImprimirCuenta.TabIndex = 19
+        Me.btImprimirCuenta.Text = "IMPRIMIR CUENTA"
+        Me.btImprimirCuenta.UseVisualStyleBackColor = False
+        '
+        'lbReferencia
+        '
+        Me.lbReferencia.AutoSize = True
+        Me.lbReferencia.Font = New System.Drawing.Font("Segoe UI", 12.0!)
+        Me.lbReferencia.ForeColor = System.Drawing.Color.FromArgb(CType(CType(222, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(239, Byte), Integer))
+        Me.lbReferencia.Location = New System.Drawing.Point(782, 142)
+        Me.lbReferencia.Name = "lbReferencia"
+        Me.lbReferencia.Size = New System.Drawing.Size(82, 21)
+        Me.lbReferencia.TabIndex = 20
+        Me.lbReferencia.Text = "Referencia"
+        '
+        'txtReferencia
+        '
+        Me.txtReferencia.BackColor = System.Drawing.Color.FromArgb(CType(CType(222, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(239, Byte), Integer))
+        Me.txtReferencia.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.txtReferencia.Font = New System.Drawing.Font("Segoe UI", 14.0!)
+        Me.txtReferencia.ForeColor = System.Drawing.Color.FromArgb(CType(CType(54, Byte), Integer), CType(CType(69, Byte), Integer), CType(CType(88, Byte), Integer))
+        Me.txtReferencia.Location = New System.Drawing.Point(872, 137)
+        Me.txtReferencia.Name = "txtReferencia"
+        Me.txtReferencia.Size = New System.Drawing.Size(140, 25)
+        Me.txtReferencia.TabIndex = 21
+        '
+        'Teclado
+        '
+        Me.Teclado.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Teclado.BackColor = System.Drawing.Color.FromArgb(CType(CType(14, Byte), Integer), CType(CType(8, Byte), Integer), CType(CType(8, Byte), Integer))
+        Me.Teclado.Location = New System.Drawing.Point(0, 482)
+        Me.Teclado.Name = "Teclado"
+        Me.Teclado.Size = New System.Drawing.Size(1024, 246)
+        Me.Teclado.TabIndex = 22
+        Me.Teclado.Visible = False
+        '
         'btCobrar
         '
         Me.btCobrar.BackColor = System.Drawing.Color.FromArgb(CType(CType(252, Byte), Integer), CType(CType(151, Byte), Integer), CType(CType(0, Byte), Integer))
@@ -272,6 +364,13 @@ Partial Class frmSistemaTPV
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(54, Byte), Integer), CType(CType(69, Byte), Integer), CType(CType(88, Byte), Integer))
         Me.ClientSize = New System.Drawing.Size(1024, 728)
+        Me.Controls.Add(Me.Teclado)
+        Me.Controls.Add(Me.txtReferencia)
+        Me.Controls.Add(Me.lbReferencia)
+        Me.Controls.Add(Me.btImprimirCuenta)
+        Me.Controls.Add(Me.btEnviar)
+        Me.Controls.Add(Me.btCancelar)
+        Me.Controls.Add(Me.btReclamar)
         Me.Controls.Add(Me.btCobrar)
         Me.Controls.Add(Me.btDescuentoPorcentaje)
         Me.Controls.Add(Me.btDescuentoEuros)
@@ -314,4 +413,11 @@ Partial Class frmSistemaTPV
     Friend WithEvents btDescuentoEuros As MisControles.BotonAzul
     Friend WithEvents btDescuentoPorcentaje As MisControles.BotonAzul
     Friend WithEvents btCobrar As MisControles.BotonAzul
+    Friend WithEvents btReclamar As MisControles.BotonAzul
+    Friend WithEvents btCancelar As MisControles.BotonAzul
+    Friend WithEvents btEnviar As MisControles.BotonAzul
+    Friend WithEvents btImprimirCuenta As MisControles.BotonAzul
+    Friend WithEvents lbReferencia As MisControles.Etiqueta
+    Friend WithEvents txtReferencia As MisControles.CajaTexto
+    Friend WithEvents Teclado As Teclado.Teclado
 End Class

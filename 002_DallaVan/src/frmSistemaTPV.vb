@@ -13,6 +13,11 @@ Public Class frmSistemaTPV
     ''' </summary>
     Private _lineaMenu As Integer = 0
     Private _gruposMenu As New Queue(Of DataRow)
+    ''' <summary>
+    ''' Modifiers offered for the line just added; the one chosen becomes its note.
+    ''' </summary>
+    Private _lineaModificador As Integer = 0
+    Private _modificadores As New DataTable
 
     ''' <summary>
     ''' From a table (Ticket Nothing: zone, number, diners and GUID of the table) or from a ticket.
@@ -72,7 +77,15 @@ Public Class frmSistemaTPV
     Private Sub CargaSelector()
         lvSelector.Items.Clear()
         Dim cat As Categoria = Breadcrumb.Peek
-        If cat.ID > 0 OrElse _gruposMenu.Count > 0 Then lvSelector.Items.Add("Atrás")
+        If cat.ID > 0 OrElse _gruposMenu.Count > 0 OrElse _modificadores.Rows.Count > 0 Then lvSelector.Items.Add("Atrás")
+
+        If _modificadores.Rows.Count > 0 Then
+            lbUbicacion.Text = "Modificadores"
+            For Each r As DataRow In _modificadores.Rows
+                lvSelector.Items.Add(New ListViewItem(r("Modificador").ToString) With {.Tag = r("Modificador").ToString})
+            Next
+            Return
+        End If
 
         If _gruposMenu.Count > 0 Then
             Dim g As Integer = _gruposMenu.Peek()("id")
@@ -95,12 +108,16 @@ Public Class frmSistemaTPV
 
     Private Sub AddArticulos(ByVal dt As DataTable)
         For Each r As DataRow In dt.Rows
-            Dim a As New Articulo(r("id"), r("id_articulo"), r("Referencia").ToString, r("Descripcion").ToString, r("DescripcionTPV").ToString, r("Unidades"), r("Formato"),
-                                  r("Tarifa1"), r("Tarifa2"), r("Tarifa3"), r("Tarifa4"), r("Rendimiento"), If(IsDBNull(r("Foto")), Nothing, r("Foto")), r("Familia"),
-                                  r("Impuesto"), r("NombreImpuesto").ToString, r("TipoArticulo"), Not IsDBNull(r("Barra")) AndAlso r("Barra"), Not IsDBNull(r("Cocina")) AndAlso r("Cocina"))
+            Dim a As Articulo = LeeArticulo(r)
             lvSelector.Items.Add(New ListViewItem(a.DescripcionTPV) With {.Tag = a})
         Next
     End Sub
+
+    Private Function LeeArticulo(ByVal r As DataRow) As Articulo
+        Return New Articulo(r("id"), r("id_articulo"), r("Referencia").ToString, r("Descripcion").ToString, r("DescripcionTPV").ToString, r("Unidades"), r("Formato"),
+                            r("Tarifa1"), r("Tarifa2"), r("Tarifa3"), r("Tarifa4"), r("Rendimiento"), If(IsDBNull(r("Foto")), Nothing, r("Foto")), r("Familia"),
+                            r("Impuesto"), r("NombreImpuesto").ToString, r("TipoArticulo"), Not IsDBNull(r("Barra")) AndAlso r("Barra"), Not IsDBNull(r("Cocina")) AndAlso r("Cocina"))
+    End Function
 
     Private Sub lvSelector_ItemActivate(sender As Object, e As EventArgs) Handles lvSelector.ItemActivate
         If lvSelector.SelectedItems.Count <> 1 Then Return
@@ -109,6 +126,11 @@ Public Class frmSistemaTPV
             Breadcrumb.Push(t)
         ElseIf TypeOf t Is Articulo Then
             AddArticulo(t)
+        ElseIf _modificadores.Rows.Count > 0 Then
+            ' Un modificador, o Atrás sin ninguno
+            If TypeOf t Is String Then db.UpdateNota(_lineaModificador, 0, t)
+            _modificadores.Clear()
+            CargaComanda()
         ElseIf _gruposMenu.Count > 0 Then
             _gruposMenu.Dequeue()
         Else
@@ -119,7 +141,8 @@ Public Class frmSistemaTPV
 
     ''' <summary>
     ''' A new line at the zone's price list (stock moves inside clsDB), or the item of the menu group
-    ''' being filled. A menu line then asks its groups one by one.
+    ''' being filled. A menu line then asks its groups one by one; an article with modifiers first
+    ''' offers them.
     ''' </summary>
     Private Sub AddArticulo(ByVal a As Articulo)
         If _gruposMenu.Count > 0 Then
@@ -127,9 +150,11 @@ Public Class frmSistemaTPV
         Else
             db.InsertArticuloComanda(_ticket.ID, UsuarioLogueado.ID, a.ID, a.DescripcionTPV, {a.Tarifa1, a.Tarifa2, a.Tarifa3, a.Tarifa4}(_tarifa - 1), a.Formato, 0,
                                      a.Impuesto, a.NombreImpuesto, a.Tipo, a.Barra, a.Cocina, _ticket.ImpuestosIncluidos)
+            ' InsertArticuloComanda no devuelve la línea: es la última del ticket
+            _lineaModificador = db.GetComanda(_ticket.ID, True).Compute("MAX(id)", "")
+            _modificadores = db.GetModificadores(a.ID)
             If a.Tipo = Articulo.TipoArticulo.Menu Then
-                ' InsertArticuloComanda no devuelve la línea: es la última del ticket
-                _lineaMenu = db.GetComanda(_ticket.ID, True).Compute("MAX(id)", "")
+                _lineaMenu = _lineaModificador
                 For Each g As DataRow In db.GetGruposMenu(a.ID).DefaultView.ToTable(True, "id", "NombreGrupo").Rows
                     _gruposMenu.Enqueue(g)
                 Next
@@ -138,42 +163,87 @@ Public Class frmSistemaTPV
         CargaComanda()
     End Sub
 
+    ''' <summary>
+    ''' Intro in the reference box (keyboard or on-screen keyboard) adds the article of that reference
+    ''' as its tile does.
+    ''' </summary>
+    Private Sub txtReferencia_KeyDown(sender As Object, e As KeyEventArgs) Handles txtReferencia.KeyDown
+        If e.KeyCode <> Keys.Enter OrElse txtReferencia.Text = "" Then Return
+        e.SuppressKeyPress = True
+        Dim dt As DataTable = db.GetReferencia(txtReferencia.Text)
+        If dt.Rows.Count = 0 Then
+            MessageBox.Show("No hay ningún artículo con la referencia " & txtReferencia.Text, "Referencia", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Return
+        End If
+        txtReferencia.Clear()
+        AddArticulo(LeeArticulo(dt.Rows(0)))
+        CargaSelector()
+    End Sub
+
+    Private Sub txtReferencia_GotFocus(sender As Object, e As EventArgs) Handles txtReferencia.GotFocus
+        Teclado.Visible = True
+    End Sub
+
+    Private Sub txtReferencia_LostFocus(sender As Object, e As EventArgs) Handles txtReferencia.LostFocus
+        Teclado.Visible = False
+    End Sub
+
 #End Region
 
 #Region "Comanda y totales"
 
     ''' <summary>
     ''' Fills the grid through LineaComanda.Save (one row per line, then its ingredients and menu
-    ''' items) and saves the ticket totals.
+    ''' items) and saves the ticket totals. Cancelled lines and sub-lines are struck through and count
+    ''' nothing.
     ''' </summary>
     Private Sub CargaComanda()
         Dim comanda As New Comanda
         Dim bases As New Dictionary(Of String, Decimal)
         Dim cuotas As New Dictionary(Of String, Decimal)
         Dim anterior As Integer = 0
+        Dim canceladas As HashSet(Of Integer) = LineasCanceladas()
+        Dim cancelada As Boolean = False
         dgvComanda.Rows.Clear()
         For Each r As DataRow In db.GetComanda(_ticket.ID, True).Rows
             ' GetComanda da una fila por línea e ingrediente, ordenadas por línea
             If r("id") <> anterior Then
                 anterior = r("id")
                 Dim l As New LineaComanda With {.TipoLinea = LineaComanda.Tipo.Articulo, .id = r("id"), .idArticulo = r("idArticulo"), .FormatoArticulo = r("FormatoArticulo"),
-                    .Nombre = r("Articulo").ToString, .Unidades = If(r("PesoGramos") > 0, r("PesoGramos") & " g", "1"),
+                    .Nombre = r("Articulo").ToString, .Unidades = If(r("PesoGramos") > 0 AndAlso r("Menu") = 0, r("PesoGramos") & " g", "1"),
                     .Precio = If(IsDBNull(r("PrecioCalculado")), 0, r("PrecioCalculado")), .Servido = r("Servido"), .Marchar = r("Marchar"), .Reclamado = r("Reclamado"),
                     .Solicitado = r("Solicitado"), .Grupo = r("Grupo"), .EsKit = r("Kit"), .EsMenu = r("Menu"), .Nota = r("Nota").ToString, .DestinoImpresion = r("DestinoImpresion").ToString}
                 l.Save(comanda, dgvComanda)
-                Suma(bases, cuotas, r("NombreImpuesto").ToString, r("PrecioCalculado"), r("ImpuestosCalculados"))
+                cancelada = canceladas.Contains(r("id"))
+                If cancelada Then Tacha() Else Suma(bases, cuotas, r("NombreImpuesto").ToString, r("PrecioCalculado"), r("ImpuestosCalculados"))
             End If
             If Not IsDBNull(r("idIngrediente")) Then
-                Dim i As New LineaComanda With {.TipoLinea = If(IsDBNull(r("GrupoMenu")), LineaComanda.Tipo.Ingrediente, LineaComanda.Tipo.ElementoMenu),
+                ' Un elemento de menú lleva su estado, formato y peso (Servido, Marchar, Pesar)
+                Dim elemento As Boolean = Not IsDBNull(r("GrupoMenu"))
+                Dim i As New LineaComanda With {.TipoLinea = If(elemento, LineaComanda.Tipo.ElementoMenu, LineaComanda.Tipo.Ingrediente),
                     .id = r("idIngrediente"), .idLineaComanda = r("id"), .Nombre = If(CBool(r("Quitar")), "   SIN ", "   ") & r("Ingrediente").ToString,
-                    .Precio = If(IsDBNull(r("CosteAdicional")), 0, r("CosteAdicional")), .idGrupoMenu = If(IsDBNull(r("GrupoMenu")), 0, r("GrupoMenu")),
-                    .NombreGrupo = r("NombreGrupo").ToString, .Nota = r("NotaIngrediente").ToString}
+                    .Precio = If(IsDBNull(r("CosteAdicional")), 0, r("CosteAdicional")), .idGrupoMenu = If(elemento, r("GrupoMenu"), 0), .idArticuloMenu = r("idArticuloMenu"),
+                    .Servido = elemento AndAlso r("Servido"), .Marchar = elemento AndAlso r("Marchar"), .FormatoArticulo = If(elemento, r("FormatoArticulo"), 0),
+                    .Unidades = If(elemento AndAlso r("PesoGramos") > 0, r("PesoGramos") & " g", ""), .NombreGrupo = r("NombreGrupo").ToString, .Nota = r("NotaIngrediente").ToString}
                 i.Save(comanda, dgvComanda)
-                Suma(bases, cuotas, r("NombreImpuesto").ToString, r("CosteAdicional"), r("ImpuestosCalculadosIngrediente"))
+                If r("IngredienteCancelado") = 1 Then Tacha()
+                If Not cancelada AndAlso r("IngredienteCancelado") = 0 Then Suma(bases, cuotas, r("NombreImpuesto").ToString, r("CosteAdicional"), r("ImpuestosCalculadosIngrediente"))
             End If
         Next
         _ticket.Comanda = comanda
         GuardaTotales(bases, cuotas)
+    End Sub
+
+    ''' <summary>
+    ''' Ids of the cancelled lines. In a menu's rows the full view gives its items' Cancelado; the
+    ''' short one gives the line's.
+    ''' </summary>
+    Private Function LineasCanceladas() As HashSet(Of Integer)
+        Return New HashSet(Of Integer)(db.GetComanda(_ticket.ID, False).Select("Cancelado = 1").Select(Function(x) CInt(x("id"))))
+    End Function
+
+    Private Sub Tacha()
+        dgvComanda.Rows(dgvComanda.RowCount - 1).DefaultCellStyle.Font = New Font(dgvComanda.DefaultCellStyle.Font, FontStyle.Strikeout)
     End Sub
 
     ''' <summary>
@@ -226,23 +296,45 @@ Public Class frmSistemaTPV
         Return dgvComanda.CurrentRow.Cells("colId").Value
     End Function
 
+    ''' <summary>
+    ''' The selected row when it is an item of a menu (its line, article and group are in its cells);
+    ''' Nothing otherwise.
+    ''' </summary>
+    Private Function ElementoMenuElegido() As DataGridViewRow
+        If dgvComanda.CurrentRow Is Nothing OrElse dgvComanda.CurrentRow.Cells("colIdGrupoMenu").Value = 0 Then Return Nothing
+        Return dgvComanda.CurrentRow
+    End Function
+
+    ''' <summary>
+    ''' Deletes the selected line, or the selected ingredient or menu item.
+    ''' </summary>
     Private Sub btBorrar_Click(sender As Object, e As EventArgs) Handles btBorrar.Click
-        Dim linea As Integer = LineaElegida()
-        If linea > 0 AndAlso MessageBox.Show("¿Desea borrar la línea seleccionada?", "Borrar línea", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
-            db.DeleteLineaComanda(linea)
+        Dim fila As DataGridViewRow = dgvComanda.CurrentRow
+        If fila Is Nothing Then Return
+        Dim id As Integer = fila.Cells("colId").Value, subLinea As Boolean = fila.Cells("colIdLineaComanda").Value <> 0
+        If MessageBox.Show("¿Desea borrar la línea seleccionada?", "Borrar línea", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+            If subLinea Then db.DeleteIngredienteComanda(id) Else db.DeleteLineaComanda(id)
             CargaComanda()
         End If
     End Sub
 
+    ''' <summary>
+    ''' Weighs the selected line or menu item sold by weight.
+    ''' </summary>
     Private Sub btPesar_Click(sender As Object, e As EventArgs) Handles btPesar.Click
-        Dim linea As Integer = LineaElegida()
-        If linea = 0 OrElse dgvComanda.CurrentRow.Cells("colFormato").Value <> LineaComanda.Formato.AlPeso Then Return
+        Dim fila As DataGridViewRow = dgvComanda.CurrentRow
+        If fila Is Nothing OrElse fila.Cells("colFormato").Value <> LineaComanda.Formato.AlPeso Then Return
+        Dim id As Integer = fila.Cells("colId").Value, elemento As Boolean = fila.Cells("colIdGrupoMenu").Value <> 0
         Dim f As Form = NewForm(Me, Formulario.frmPesar)
-        If IsNumeric(f.Tag) Then
-            db.UpdateLineaComanda(linea, CInt(f.Tag), _ticket.ImpuestosIncluidos)
-            db.UpdatePesoEnStock(linea, CInt(f.Tag))
-            CargaComanda()
+        If Not IsNumeric(f.Tag) Then Return
+        If elemento Then
+            db.UpdateLineaComanda_menu(id, CInt(f.Tag), _ticket.ImpuestosIncluidos)
+            db.UpdatePesoEnStock_menu(id, CInt(f.Tag))
+        Else
+            db.UpdateLineaComanda(id, CInt(f.Tag), _ticket.ImpuestosIncluidos)
+            db.UpdatePesoEnStock(id, CInt(f.Tag))
         End If
+        CargaComanda()
     End Sub
 
     Private Sub btNota_Click(sender As Object, e As EventArgs) Handles btNota.Click
@@ -281,17 +373,95 @@ Public Class frmSistemaTPV
     End Sub
 
     Private Sub btMarchar_Click(sender As Object, e As EventArgs) Handles btMarchar.Click
-        Dim linea As Integer = LineaElegida()
-        If linea = 0 Then Return
-        db.UpdateMarchar(linea)
+        Dim linea As Integer = LineaElegida(), elemento As DataGridViewRow = ElementoMenuElegido()
+        If elemento IsNot Nothing Then
+            db.UpdateMarcharMenuItem(elemento.Cells("colIdLineaComanda").Value, elemento.Cells("colIdArticuloMenu").Value, elemento.Cells("colIdGrupoMenu").Value)
+        ElseIf linea > 0 Then
+            db.UpdateMarchar(linea)
+        Else
+            Return
+        End If
         CargaComanda()
     End Sub
 
     Private Sub btServido_Click(sender As Object, e As EventArgs) Handles btServido.Click
+        Dim linea As Integer = LineaElegida(), elemento As DataGridViewRow = ElementoMenuElegido()
+        If elemento IsNot Nothing Then
+            db.UpdateServidoMenuItem(elemento.Cells("colIdLineaComanda").Value, elemento.Cells("colIdArticuloMenu").Value, elemento.Cells("colIdGrupoMenu").Value)
+        ElseIf linea > 0 Then
+            db.UpdateServido(linea)
+        Else
+            Return
+        End If
+        CargaComanda()
+    End Sub
+
+    Private Sub btReclamar_Click(sender As Object, e As EventArgs) Handles btReclamar.Click
         Dim linea As Integer = LineaElegida()
         If linea = 0 Then Return
-        db.UpdateServido(linea)
+        db.UpdateReclamado(linea)
         CargaComanda()
+    End Sub
+
+    ''' <summary>
+    ''' Cancels the selected line, ingredient or menu item, or restores it when it is cancelled
+    ''' (struck through).
+    ''' </summary>
+    Private Sub btCancelar_Click(sender As Object, e As EventArgs) Handles btCancelar.Click
+        Dim fila As DataGridViewRow = dgvComanda.CurrentRow
+        If fila Is Nothing Then Return
+        Dim valor As Integer = If(fila.DefaultCellStyle.Font IsNot Nothing AndAlso fila.DefaultCellStyle.Font.Strikeout, 0, 1)
+        If fila.Cells("colIdLineaComanda").Value = 0 Then
+            db.UpdateCancelado(fila.Cells("colId").Value, valor)
+        Else
+            db.UpdateCanceladoIngredienteComanda(fila.Cells("colId").Value, valor)
+        End If
+        CargaComanda()
+    End Sub
+
+    ''' <summary>
+    ''' Prints the lines not yet requested (cancelled ones wait) on the terminal's kitchen and bar
+    ''' printers by their destination (a menu's items by their own), with their notes and
+    ''' ingredients, and marks them requested. A destination without a printer is skipped.
+    ''' </summary>
+    Private Sub btEnviar_Click(sender As Object, e As EventArgs) Handles btEnviar.Click
+        Dim cfg As DataRow = db.GetConfig().Rows(0)
+        Dim canceladas As HashSet(Of Integer) = LineasCanceladas()
+        Dim filas As List(Of DataRow) = db.GetComanda(_ticket.ID, True).Rows.Cast(Of DataRow)().Where(Function(r) r("Solicitado") = 0 AndAlso r("Cancelado") = 0 AndAlso Not canceladas.Contains(r("id"))).ToList()
+        For Each d In {Tuple.Create("Cocina", Config.ImpresoraCocina, CInt(cfg("CopiasCocina"))), Tuple.Create("Barra", Config.ImpresoraBarra, CInt(cfg("CopiasBarra")))}
+            If String.IsNullOrEmpty(d.Item2) Then Continue For
+            Dim lineas = filas.Where(Function(r) IsDBNull(r("GrupoMenu")) AndAlso r("DestinoImpresion").ToString = d.Item1).GroupBy(Function(r) CInt(r("id"))).ToList()
+            Dim elementos = filas.Where(Function(r) Not IsDBNull(r("GrupoMenu")) AndAlso r("DestinoImpresion2").ToString = d.Item1).ToList()
+            If lineas.Count + elementos.Count = 0 Then Continue For
+            Dim tk As New LibPrintTicket.Ticket()
+            tk.AddSubHeaderLine(d.Item1.ToUpper)
+            tk.AddHeaderLine(String.Format("Mesa {0} - {1}", _ticket.NumeroMesa, _ticket.NombreZona))
+            tk.AddHeaderLine("Le atendió: " & _ticket.Usuario)
+            tk.AddHeaderLine(Now.ToString("dd/MM/yyyy HH:mm"))
+            tk.AddSeparador()
+            For Each l In lineas
+                tk.AddItem("1", l.First()("Articulo").ToString, "")
+                If l.First()("Nota").ToString <> "" Then tk.AddItem("", l.First()("Nota").ToString, "")
+                For Each i As DataRow In l.Where(Function(r) Not IsDBNull(r("idIngrediente")) AndAlso r("IngredienteCancelado") = 0)
+                    tk.AddItem("", If(CBool(i("Quitar")), "SIN ", "CON ") & i("Ingrediente").ToString, "")
+                Next
+            Next
+            For Each i As DataRow In elementos
+                tk.AddItem("1", i("Ingrediente").ToString, "")
+                If i("NotaIngrediente").ToString <> "" Then tk.AddItem("", i("NotaIngrediente").ToString, "")
+            Next
+            tk.Print(d.Item2, d.Item3)
+            lineas.ForEach(Sub(l) db.UpdateSolicitado(l.Key, 0))
+            elementos.ForEach(Sub(i) db.UpdateSolicitado(0, i("idIngrediente")))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Prints the bill and marks the table printed (orange in frmMenuTPV).
+    ''' </summary>
+    Private Sub btImprimirCuenta_Click(sender As Object, e As EventArgs) Handles btImprimirCuenta.Click
+        PrintTicket(GeneraTicketImprimible(_ticket, False, ""), False, "")
+        db.UpdateEstadoMesa(_ticket.Mesa, EstadosMesa.Impresa)
     End Sub
 
     Private Sub btDescuentoEuros_Click(sender As Object, e As EventArgs) Handles btDescuentoEuros.Click

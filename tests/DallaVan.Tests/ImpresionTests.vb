@@ -121,7 +121,7 @@ Public Class ImpresionTests
     ''' Text (pdftotext -layout) of the PDF written to ~/PDF since Desde that holds Marca; waits up
     ''' to 30 s for CUPS-PDF.
     ''' </summary>
-    Private Function Pdf(ByVal Marca As String, ByVal Desde As Date) As String
+    Friend Shared Function Pdf(ByVal Marca As String, ByVal Desde As Date) As String
         Dim carpeta As String = IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
         For i As Integer = 1 To 60
             For Each f As String In If(IO.Directory.Exists(carpeta), IO.Directory.GetFiles(carpeta, "*.pdf"), {})

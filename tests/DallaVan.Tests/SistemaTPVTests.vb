@@ -53,8 +53,20 @@ Public Class SistemaTPVTests
         Manejador(f, "lvSelector_ItemActivate")
     End Sub
 
-    Private Shared Sub Manejador(ByVal f As Form, ByVal Nombre As String)
-        f.GetType().GetMethod(Nombre, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {Nothing, EventArgs.Empty})
+    Private Shared Sub Manejador(ByVal f As Form, ByVal Nombre As String, Optional ByVal e As EventArgs = Nothing)
+        f.GetType().GetMethod(Nombre, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {Nothing, If(e, EventArgs.Empty)})
+    End Sub
+
+    Private Shared Function Fila(ByVal f As Form, ByVal Nombre As String) As DataGridViewRow
+        Return Modal.Control(Of DataGridView)(f, "dgvComanda").Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells("colNombre").Value.ToString.Trim = Nombre)
+    End Function
+
+    ''' <summary>
+    ''' Selects the order row named Nombre (sub-lines without their indent) and runs the button's handler.
+    ''' </summary>
+    Private Shared Sub EnFila(ByVal f As Form, ByVal Nombre As String, ByVal Boton As String)
+        Modal.Control(Of DataGridView)(f, "dgvComanda").CurrentCell = Fila(f, Nombre).Cells("colNombre")
+        Manejador(f, Boton)
     End Sub
 
     <Fact>
@@ -94,6 +106,123 @@ Public Class SistemaTPVTests
         Assert.Equal(-1D, CDec(Valor("SELECT Cantidad FROM tpv_stock WHERE idLineaPedido = ?p0 AND idSubLineaPedido = ?p1", linea, elemento)))
         Assert.Equal(12D, CDec(Valor("SELECT Importe FROM tpv_tickets WHERE id = ?p0", IdTicket())))
         Assert.Equal(2, Modal.Control(Of DataGridView)(f, "dgvComanda").Rows.Count)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ReferenciaAñadeSuArticuloYElModificadorQuedaDeNota()
+        Dim art As Integer = NuevoArticulo("Caña " & sufijo, 1, 2.2D)
+        Inserta("UPDATE tpv_articulos SET Referencia = ?p0 WHERE id = ?p1", "R" & sufijo, art)
+        Inserta("INSERT INTO tpv_modificadores (idArticulo, Modificador) VALUES (?p0, 'Sin hielo')", art)
+        Dim f As Form = Mesa()
+
+        Modal.Control(Of TextBox)(f, "txtReferencia").Text = "R" & sufijo
+        Manejador(f, "txtReferencia_KeyDown", New KeyEventArgs(Keys.Enter))
+        ' El selector ofrece ahora los modificadores del artículo
+        Pulsa(f, "Sin hielo")
+
+        Assert.Equal("Sin hielo", Valor("SELECT Nota FROM tpv_comandas WHERE idTicket = ?p0 AND idArticulo = ?p1", IdTicket(), art))
+        Assert.Equal("Sin hielo", Fila(f, "Caña " & sufijo).Tag)
+        Assert.Equal(2.2D, CDec(Valor("SELECT Importe FROM tpv_tickets WHERE id = ?p0", IdTicket())))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ReclamarCancelarYServirElementoDeMenu()
+        Dim caña As Integer = NuevoArticulo("Caña " & sufijo, 1, 2.2D)
+        Dim tapa As Integer = NuevoArticulo("Tapa " & sufijo, 1, 3D)
+        Dim menu As Integer = NuevoArticulo("Menú " & sufijo, 6, 12D)
+        Dim plato As Integer = NuevoArticulo("Plato " & sufijo, 1, 0D)
+        Dim grupo As Integer = Inserta("INSERT INTO tpv_grupos_menu (id_articulo, NombreGrupo) VALUES (?p0, 'Primeros')", menu)
+        Inserta("INSERT INTO tpv_grupos_menu_articulos (idGrupo, idArticulo) VALUES (?p0, ?p1)", grupo, plato)
+        Dim f As Form = Mesa()
+        Pulsa(f, "Cat " & sufijo)
+        For Each a As String In {"Caña ", "Tapa ", "Menú ", "Plato "}
+            Pulsa(f, a & sufijo)
+        Next
+
+        EnFila(f, "Caña " & sufijo, "btReclamar_Click")
+        Assert.True(CBool(Valor("SELECT Reclamado FROM tpv_comandas WHERE idTicket = ?p0 AND idArticulo = ?p1", IdTicket(), caña)))
+        Assert.Equal(New Colores().Reclamado, Fila(f, "Caña " & sufijo).DefaultCellStyle.BackColor)
+
+        EnFila(f, "Tapa " & sufijo, "btCancelar_Click")
+        Assert.True(CBool(Valor("SELECT Cancelado FROM tpv_comandas WHERE idTicket = ?p0 AND idArticulo = ?p1", IdTicket(), tapa)))
+        Assert.True(Fila(f, "Tapa " & sufijo).DefaultCellStyle.Font.Strikeout)
+        Assert.Equal(14.2D, CDec(Valor("SELECT Importe FROM tpv_tickets WHERE id = ?p0", IdTicket())))
+        EnFila(f, "Tapa " & sufijo, "btCancelar_Click")
+        Assert.False(CBool(Valor("SELECT Cancelado FROM tpv_comandas WHERE idTicket = ?p0 AND idArticulo = ?p1", IdTicket(), tapa)))
+        Assert.Equal(17.2D, CDec(Valor("SELECT Importe FROM tpv_tickets WHERE id = ?p0", IdTicket())))
+
+        ' El elemento "Plato" del menú, no la línea
+        EnFila(f, "Plato " & sufijo, "btServido_Click")
+        Assert.True(CBool(Valor("SELECT Servido FROM tpv_comandas_ingredientes WHERE idIngrediente = ?p0 AND GrupoMenu = ?p1", plato, grupo)))
+        Assert.Equal(New Colores().Servido, Fila(f, "Plato " & sufijo).DefaultCellStyle.BackColor)
+        f.Close()
+    End Sub
+
+    ''' <summary>
+    ''' A kitchen line with a note and a bar line, sent with one printer at a time (under Mono every
+    ''' CUPS-PDF file of the queue has the same name, so one Enviar is read per printed ticket).
+    ''' </summary>
+    <Fact>
+    Public Sub EnviarImprimeCocinaYBarraYLuegoSoloLoNuevo()
+        Dim caña As Integer = NuevoArticulo("Caña " & sufijo, 1, 2.2D)
+        Inserta("UPDATE tpv_articulos_base SET Barra = 1, Cocina = 0 WHERE id = (SELECT id_articulo FROM tpv_articulos WHERE id = ?p0)", caña)
+        Dim plato As Integer = NuevoArticulo("Plato " & sufijo, 1, 9D)
+        NuevoArticulo("Postre " & sufijo, 1, 4D)
+        Dim f As Form = Mesa()
+        Pulsa(f, "Cat " & sufijo)
+        Pulsa(f, "Caña " & sufijo)
+        Pulsa(f, "Plato " & sufijo)
+        Inserta("UPDATE tpv_comandas SET Nota = 'Poco hecho' WHERE idTicket = ?p0 AND idArticulo = ?p1", IdTicket(), plato)
+
+        ' Sólo cocina: la barra, sin impresora, queda para luego
+        Dim cocina As String = Enviar(f, "PDF", "", "Plato " & sufijo)
+        Assert.Matches("COCINA[\s\S]*Mesa 7 - Sala[\s\S]*1\s+Plato " & sufijo & "\s+Poco hecho", cocina)
+        Assert.DoesNotContain("Caña " & sufijo, cocina)
+        Assert.False(CBool(Valor("SELECT Solicitado FROM tpv_comandas WHERE idTicket = ?p0 AND idArticulo = ?p1", IdTicket(), caña)))
+
+        Dim barra As String = Enviar(f, "", "PDF", "Caña " & sufijo)
+        Assert.Matches("BARRA[\s\S]*Mesa 7 - Sala[\s\S]*1\s+Caña " & sufijo, barra)
+        Assert.Equal(2, CInt(Valor("SELECT SUM(Solicitado) FROM tpv_comandas WHERE idTicket = ?p0", IdTicket())))
+
+        ' Otro Enviar a cocina lleva sólo la línea nueva
+        Pulsa(f, "Postre " & sufijo)
+        Dim nuevo As String = Enviar(f, "PDF", "", "Postre " & sufijo)
+        Assert.Contains("COCINA", nuevo)
+        Assert.DoesNotContain("Plato " & sufijo, nuevo)
+        f.Close()
+        ' La terminal de prueba vuelve a no tener impresoras de cocina ni barra
+        Enviar(f, "", "", "")
+    End Sub
+
+    ''' <summary>
+    ''' Sets the terminal's kitchen and bar printers, presses Enviar and returns the PDF that holds
+    ''' Marca (none when Marca is empty).
+    ''' </summary>
+    Private Function Enviar(ByVal f As Form, ByVal Cocina As String, ByVal Barra As String, ByVal Marca As String) As String
+        Inserta("UPDATE tpv_tpvs SET ImpresoraCocina = ?p0, ImpresoraBarra = ?p1 WHERE hddserial = ?p2", Cocina, Barra, Serial)
+        Prepara()
+        If Marca = "" Then Return ""
+        Dim desde As Date = Now.AddSeconds(-1)
+        Manejador(f, "btEnviar_Click")
+        Return ImpresionTests.Pdf(Marca, desde)
+    End Function
+
+    <Fact>
+    Public Sub ImprimirCuentaImprimeYLaMesaQuedaImpresa()
+        NuevoArticulo("Caña " & sufijo, 1, 2.2D)
+        Dim f As Form = Mesa()
+        Pulsa(f, "Cat " & sufijo)
+        Pulsa(f, "Caña " & sufijo)
+        Dim desde As Date = Now.AddSeconds(-1)
+
+        Manejador(f, "btImprimirCuenta_Click")
+
+        Dim texto As String = ImpresionTests.Pdf("Caña " & sufijo, desde)
+        Assert.Contains("CUENTA Nº " & IdTicket(), texto)
+        Assert.Matches("TOTAL\s+2[.,]20", texto)
+        Assert.Equal(2, CInt(Valor("SELECT Estado FROM tpv_planos_detalle WHERE GUID = ?p0", guidMesa)))
         f.Close()
     End Sub
 
