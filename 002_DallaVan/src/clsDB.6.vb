@@ -130,10 +130,20 @@ Partial Public Class clsDB
     End Function
 
     ''' <summary>
-    ''' An empty table means no article of the terminal's company, on sale in the TPV, has this
-    ''' reference. The columns are those of GetArticulosCategoria, so the order screen adds it as a tile.
+    ''' An empty table means no article has this reference.
     ''' </summary>
     Public Function GetReferencia(ByVal Referencia As String) As DataTable
+        Dim sql As New MySqlCommand("SELECT Referencia FROM tpv_articulos WHERE Referencia = ?Referencia;")
+        sql.Parameters.AddWithValue("?hddserial", modGlobal.hddserial)
+        sql.Parameters.AddWithValue("?Referencia", Referencia)
+        Return GetGenerico(sql)
+    End Function
+
+    ''' <summary>
+    ''' The article of this reference, of the terminal's company and on sale in the TPV, with the
+    ''' columns of GetArticulosCategoria, so that the order screen adds it as a tile.
+    ''' </summary>
+    Public Function GetArticuloReferencia(ByVal Referencia As String) As DataTable
         Dim sql As New MySqlCommand("SELECT A.id, A.DescripcionTPV, B.Familia, A.Foto, Tarifa1, Tarifa2, Tarifa3, Tarifa4, A.id_articulo, A.Referencia, A.Descripcion, A.Unidades, A.Formato, A.Rendimiento, I.Porcentaje Impuesto, I.NombreImpuesto, B.TipoArticulo, B.Barra, B.Cocina FROM tpv_articulos A INNER JOIN tpv_articulos_base B ON A.id_articulo = B.id INNER JOIN tpv_impuestos I ON B.Impuesto = I.id WHERE A.Referencia = ?Referencia AND A.Borrado = 0 AND B.Borrado = 0 AND A.EnTPV = 1 AND B.idEmpresa = (SELECT id_empresa FROM tpv_tpvs WHERE hddserial = ?hddserial);")
         sql.Parameters.AddWithValue("?hddserial", modGlobal.hddserial)
         sql.Parameters.AddWithValue("?Referencia", Referencia)

@@ -170,7 +170,7 @@ Public Class frmSistemaTPV
     Private Sub txtReferencia_KeyDown(sender As Object, e As KeyEventArgs) Handles txtReferencia.KeyDown
         If e.KeyCode <> Keys.Enter OrElse txtReferencia.Text = "" Then Return
         e.SuppressKeyPress = True
-        Dim dt As DataTable = db.GetReferencia(txtReferencia.Text)
+        Dim dt As DataTable = If(db.GetReferencia(txtReferencia.Text).Rows.Count = 0, New DataTable, db.GetArticuloReferencia(txtReferencia.Text))
         If dt.Rows.Count = 0 Then
             MessageBox.Show("No hay ningún artículo con la referencia " & txtReferencia.Text, "Referencia", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return
