@@ -21,9 +21,12 @@ Partial Module modGlobal
 
     ''' <summary>
     ''' The customer's receipt: restaurant header, "CUENTA" (not charged yet) or "TICKET", the lines
-    ''' of the ticket, taxes and totals and, once charged, how it was paid.
+    ''' of the ticket, taxes and totals and, once charged, how it was paid. A charged ticket with
+    ''' its invoice stored gives the invoice.
     ''' </summary>
     Public Function GeneraTicketImprimible(ByVal t As Ticket, ByVal Cobrado As Boolean, ByVal Texto As String) As LibPrintTicket.Ticket
+        Dim factura As DataTable = If(Cobrado AndAlso t.IdFactura > 0, db.GetFactura(t.IdFactura), Nothing)
+        If factura IsNot Nothing AndAlso factura.Rows.Count = 1 Then Return GeneraFactura(t, factura.Rows(0))
         Dim tk As LibPrintTicket.Ticket = NuevoTicket(Config.NombreRestaurante, Config.DireccionRestaurante, Config.DireccionRestaurante2, Config.DireccionRestaurante3, "CIF " & Config.CIFRestaurante)
         tk.AddSubHeaderLine(String.Format("{0} Nº {1}", If(Cobrado, "TICKET", "CUENTA"), t.ID))
         tk.AddHeaderLine(String.Format("Mesa {0} - {1}", t.NumeroMesa, t.NombreZona))
@@ -54,23 +57,22 @@ Partial Module modGlobal
         t.Print(If(Impresora <> "", Impresora, Config.Impresora), If(cfg.Rows.Count = 1, CInt(cfg.Rows(0)("Copias")), 1))
     End Sub
 
+    ''' <summary>
+    ''' The invoice of the ticket or, without invoice, its charged receipt.
+    ''' </summary>
     Public Sub ShowFactura(ByVal idTicket As Integer)
-        GeneraFactura(idTicket).Preview()
+        GeneraTicketImprimible(New Ticket(db.GetTicket("", idTicket).Rows(0)), True, "").Preview()
     End Sub
 
     Public Sub PrintFactura(ByVal idTicket As Integer)
-        PrintTicket(GeneraFactura(idTicket), False, "")
+        PrintTicket(GeneraTicketImprimible(New Ticket(db.GetTicket("", idTicket).Rows(0)), True, ""), False, "")
     End Sub
 
     ''' <summary>
-    ''' The invoice of the ticket (issuer, number, date and client from tpv_facturas, then the lines
-    ''' as on the receipt); a ticket without invoice gives its charged receipt.
+    ''' The invoice f of the ticket (issuer, number, date and client from tpv_facturas, then the
+    ''' lines as on the receipt).
     ''' </summary>
-    Private Function GeneraFactura(ByVal idTicket As Integer) As LibPrintTicket.Ticket
-        Dim t As New Ticket(db.GetTicket("", idTicket).Rows(0))
-        Dim dt As DataTable = db.GetFactura(t.IdFactura)
-        If dt.Rows.Count = 0 Then Return GeneraTicketImprimible(t, True, "")
-        Dim f As DataRow = dt.Rows(0)
+    Private Function GeneraFactura(ByVal t As Ticket, ByVal f As DataRow) As LibPrintTicket.Ticket
         Dim tk As LibPrintTicket.Ticket = NuevoTicket(f("Proveedor").ToString(), f("Direccion_proveedor").ToString(), "CIF " & f("CIF_proveedor").ToString())
         tk.AddSubHeaderLine(String.Format("FACTURA {0}{1}", f("Prefijo"), f("Numero")))
         tk.AddHeaderLine(CDate(f("Fecha")).ToString("dd/MM/yyyy"))

@@ -402,7 +402,7 @@ Public Class CobroTests
     ''' <summary>
     ''' J38, J28: IMPRIMIR FACTURA refuses a ticket not yet paid; once paid, frmFactura comes filled
     ''' from the client, refuses an empty CIF and stores the invoice with the next number of the
-    ''' restaurant's prefix, linked to the ticket.
+    ''' restaurant's prefix, linked to the ticket, and prints as that invoice.
     ''' </summary>
     <Fact>
     Public Sub FacturaDeUnTicketCobrado()
@@ -410,6 +410,7 @@ Public Class CobroTests
         Dim nombre As String = Unico("Cliente factura")
         Dim t As Ticket = NuevoTicket(NuevoCliente(nombre))
         Dim datos As String = Nothing, sinCIF As Long = -1
+        Dim desde As Date = Now.AddSeconds(-1)
 
         Dim m As New Modal(EnPantalla(Sub(f)
                                           Pulsa(f, "btImprimirFactura")
@@ -436,6 +437,7 @@ Public Class CobroTests
         Assert.Equal(nombre & "|B87654321|" & Valor("SELECT Nombre FROM tpv_restaurante WHERE id = ?p0", Config.IdRestaurante).ToString(),
                      Valor("SELECT CONCAT_WS('|', Cliente, CIF_cliente, Proveedor) FROM tpv_facturas WHERE id = ?p0", idFactura))
         Assert.Equal(1, CInt(Valor("SELECT F.Numero - COALESCE((SELECT MAX(Numero) FROM tpv_facturas WHERE Prefijo = F.Prefijo AND id < F.id), 0) FROM tpv_facturas F WHERE F.id = ?p0 AND F.Prefijo = ?p1", idFactura, "FR" & Config.IdRestaurante & "_")))
+        Assert.Contains("FACTURA " & Valor("SELECT CONCAT(Prefijo, Numero) FROM tpv_facturas WHERE id = ?p0", idFactura).ToString(), Impreso("B87654321", desde))
     End Sub
 
     ''' <summary>
