@@ -22,6 +22,16 @@ Partial Public Class clsDB
     End Sub
 
     ''' <summary>
+    ''' The destination store (idAlmacen2) of a kit or elaboration order.
+    ''' </summary>
+    Public Sub UpdatePedidoDestino(ByVal idPedido As Integer, ByVal Almacen As Integer)
+        Dim mysqlCmd As New MySqlCommand("UPDATE tpv_pedidos SET idAlmacen2 = ?Almacen WHERE id = ?idPedido;")
+        mysqlCmd.Parameters.AddWithValue("?idPedido", idPedido)
+        mysqlCmd.Parameters.AddWithValue("?Almacen", Almacen)
+        VoidGenerico(mysqlCmd)
+    End Sub
+
+    ''' <summary>
     ''' Records a purchase reception. The order is marked Estado 2 with its prices, then the
     ''' purchase is inserted with the same warehouse, supplier and PrecioTotal. UsuarioLogueado must
     ''' be set.

@@ -162,13 +162,15 @@ Public Class frmPedidosPendientesDetalle
         End With
         ' Only the units box is validated before saving. The email field is not needed to save.
         If txtUnidades.IsValid Then
-            ' Only the store kept in idAlmacen (the destination for types 1 and 2, the origin for 4
-            ' and 5), supplier, date and notes are sent. Units, format or event are not saved here.
+            ' The store kept in idAlmacen (the destination for types 1 and 2, the origin for 4 and
+            ' 5), supplier, date and notes are sent, and for 4 and 5 the destination (idAlmacen2).
+            ' Units, format or event are not saved here.
             db.UpdatePedido(CInt(txtPedido.Text), _
                             CType(If(_tipo >= 4, cboOrigen, cboAlmacen).SelectedValue, Integer), _
                             CType(cboProveedor.SelectedValue, Integer), _
                             fecha, _
                             txtObservaciones.Text)
+            If _tipo >= 4 Then db.UpdatePedidoDestino(CInt(txtPedido.Text), CType(cboAlmacen.SelectedValue, Integer))
             MessageBox.Show("El pedido ha sido actualizado", "Pedido actualizado", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             MessageBox.Show("Rellene los campos obligatorios", "Campos obligatorios", MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -385,14 +385,15 @@ Public Class StockTests
         Assert.Contains("Por la puerta trasera", Correo("Pedido nº " & id & "<", desde))
         f.Close()
 
-        ' Elaboración: guardar no cambia el almacén de origen; Marcar enviado.
-        Dim huevos As Integer
+        ' Elaboración: guardar no cambia el almacén de origen y guarda el nuevo destino; Marcar enviado.
+        Dim huevos As Integer, c As Integer = Almacen(Unico("Terraza"))
         Dim encargo As Integer = PedidoElaboracion(Elaboracion(Unico("Tarta"), huevos), 1, a, b)
         f = New frmPedidosPendientesDetalle(encargo, 5)
         f.Show()
         PulsaCon(f, "btEnviado_Click")
+        Lista(f, "cboAlmacen").SelectedValue = c
         PulsaCon(f, "btnGuardar_Click", Modal.Aceptar)
-        Assert.Equal(a & " " & b & " 1 0", Valor("SELECT CONCAT(idAlmacen, ' ', idAlmacen2, ' ', Estado, ' ', Proveedor) FROM tpv_pedidos WHERE id = ?p0", encargo).ToString())
+        Assert.Equal(a & " " & c & " 1 0", Valor("SELECT CONCAT(idAlmacen, ' ', idAlmacen2, ' ', Estado, ' ', Proveedor) FROM tpv_pedidos WHERE id = ?p0", encargo).ToString())
         f.Close()
     End Sub
 
