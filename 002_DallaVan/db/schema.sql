@@ -835,7 +835,8 @@ CREATE OR REPLACE VIEW _vw_coste_unitario_articulos_kit AS
     A.CosteElaboracion / NULLIF(A.Unidades * CASE WHEN F.Kilos > 0 THEN F.Kilos WHEN F.Litros > 0 THEN F.Litros ELSE 1 END, 0) CosteUnitario
   FROM tpv_articulos A INNER JOIN tpv_formatos F ON A.Formato = F.id;
 
--- Pedidos, una fila por cada TPV de la empresa del artículo (hddserial)
+-- Pedidos, una fila por cada TPV de la empresa del artículo (hddserial); en los de compra (tipos 1 y 2)
+-- idAlmacen es el destino y no hay origen, en los demás idAlmacen es el origen e idAlmacen2 el destino
 CREATE OR REPLACE VIEW _vw_pedidos AS
   SELECT P.id `Nº de pedido`, U.Nombre `Usuario`, P.Fecha `Fecha de pedido`, P.idArticuloBase, P.idArticuloFormato,
     CASE WHEN P.idArticuloBase > 0 THEN B.Descripcion ELSE A.Descripcion END `Artículo`,
@@ -850,8 +851,8 @@ CREATE OR REPLACE VIEW _vw_pedidos AS
   INNER JOIN tpv_tpvs T ON B.idEmpresa = T.id_empresa
   LEFT JOIN usuarios_con_administradores U ON P.idUsuario = U.id
   LEFT JOIN tpv_proveedores PR ON P.Proveedor = PR.id
-  LEFT JOIN almacenes_con_general_full AO ON P.idAlmacen = AO.id
-  LEFT JOIN almacenes_con_general_full AD ON P.idAlmacen2 = AD.id;
+  LEFT JOIN almacenes_con_general_full AO ON P.idAlmacen = AO.id AND B.TipoArticulo NOT IN (1, 2)
+  LEFT JOIN almacenes_con_general_full AD ON AD.id = IF(B.TipoArticulo IN (1, 2), P.idAlmacen, P.idAlmacen2);
 
 CREATE OR REPLACE VIEW pedidos_pendientes_venta_directa AS
   SELECT `Nº de pedido`, `Usuario`, `Fecha de pedido`, idArticuloBase, idArticuloFormato, `Artículo`, `Unidades de formato`,

@@ -337,6 +337,9 @@ Public Class StockTests
         Lista(f, "cboArticulos").SelectedIndex = 2  ' Artículos de consumo
         Lista(f, "cboPedidos").SelectedIndex = 0    ' solicitados
         Assert.Equal({solicitado}, Vistos())
+        ' Un pedido de compra va a su almacén: destino, sin origen.
+        Dim compra As DataGridViewRow = Fila(Modal.Control(Of DataGridView)(f, "dgvPedidos"), "Nº de pedido", solicitado)
+        Assert.Equal("|" & Valor("SELECT Almacen FROM almacenes_con_general_full WHERE id = ?p0", a).ToString(), compra.Cells("Almacén de Origen").Value.ToString() & "|" & compra.Cells("Almacén de Destino").Value.ToString())
         Lista(f, "cboPedidos").SelectedIndex = 2    ' servidos
         Assert.Equal({servido}, Vistos())
         Lista(f, "cboPedidos").SelectedIndex = 3    ' todos
