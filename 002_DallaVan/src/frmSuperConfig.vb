@@ -182,6 +182,10 @@ Public Class frmSuperConfig
                 End If
                 index += 1
             Next
+            ' Y las copias guardadas, tras las impresoras: una impresora vacía deja sus copias a 0
+            cboCopiasTickets.SelectedItem = currentConfig.Rows(0)("Copias").ToString
+            cboCopiasCocina.SelectedItem = currentConfig.Rows(0)("CopiasCocina").ToString
+            cboCopiasBarra.SelectedItem = currentConfig.Rows(0)("CopiasBarra").ToString
 
 
             ' Buscamos los restaurantes que tiene la empresa (salvo pequeña excepción, uno solo)

@@ -341,6 +341,31 @@ Public Class ConfiguracionTests
         Assert.Equal(idEmpresa() & "|Restaurante 2|1", Valor("SELECT CONCAT_WS('|', T.id_empresa, R.Nombre, COUNT(*)) FROM tpv_tpvs T INNER JOIN tpv_restaurante R ON T.idRestaurante = R.id WHERE T.hddserial = ?p0", hddserial))
     End Sub
 
+    ''' <summary>
+    ''' J61: a registered terminal shows its stored copies and saving it again keeps them.
+    ''' </summary>
+    <Fact>
+    Public Sub TerminalRegistradoMuestraYGuardaSusCopias()
+        Terminal()
+        hddserial = Unico("TEST-COPIAS").Replace(" ", "-")
+        Inserta("INSERT INTO tpv_tpvs (id_empresa, idRestaurante, hddserial, Impresora, ImpresoraCocina, Copias, CopiasCocina, CopiasBarra) VALUES (?p0, ?p1, ?p2, 'PDF', 'PDF', 2, 3, 0)", Config.IdEmpresa, Config.IdRestaurante, hddserial)
+        Dim copias As String = Nothing
+
+        Dim modal As New Modal(
+            EnPantalla(Sub(f)
+                           copias = String.Join("|", {"cboCopiasTickets", "cboCopiasCocina", "cboCopiasBarra"}.Select(Function(c) Caja(f, c)))
+                           Selecciona(f, "dgvEmpresas", "id", Config.IdEmpresa)
+                           Pulsa(f, "btnGuardar")
+                       End Sub),
+            Modal.Aceptar)
+        NewForm(Nothing, Formulario.frmSuperConfig)
+
+        Assert.Null(fallo)
+        Assert.Equal({"frmSuperConfig", "Guardado OK"}, modal.Vistos.ToArray())
+        Assert.Equal("2|3|0", copias)
+        Assert.Equal("2|3|0", Valor("SELECT CONCAT_WS('|', Copias, CopiasCocina, CopiasBarra) FROM tpv_tpvs WHERE hddserial = ?p0", hddserial))
+    End Sub
+
     <Fact>
     Public Sub EmpresaEditadaSoloPorElSuperadministrador()
         Terminal()
