@@ -1,6 +1,6 @@
 ''' <summary>
-''' Lists the users of this terminal (and the two administrators). Choosing one asks for the
-''' password; when it is right, that user is logged in and the screen closes.
+''' Lists the active users of this terminal (and the two administrators). Choosing one asks for
+''' the password; when it is right, that user is logged in and the screen closes.
 ''' </summary>
 Public Class frmLogin
 
@@ -13,7 +13,7 @@ Public Class frmLogin
         lstUsuarios.Items.Add(New ComboItem(6666, "Administrador"))
         lstUsuarios.Items.Add(New ComboItem(9999, "Superadministrador"))
         For Each dr As DataRow In db.GetUsuariosConPermisos(idTPV).Rows
-            lstUsuarios.Items.Add(New ComboItem(CInt(dr("id")), dr("Nombre").ToString, dr("Password").ToString))
+            If CBool(db.GetUsuario(CInt(dr("id"))).Rows(0)("Activo")) Then lstUsuarios.Items.Add(New ComboItem(CInt(dr("id")), dr("Nombre").ToString, dr("Password").ToString))
         Next
     End Sub
 

@@ -85,6 +85,37 @@ Public Class PersonasTests
         Assert.Equal(1L, Valor("SELECT COUNT(*) FROM tpv_usuarios_tpv WHERE idUsuario = ?p0", id))
     End Sub
 
+    ''' <summary>
+    ''' J154: a user deactivated in frmUsuarios is no longer offered by frmLogin.
+    ''' </summary>
+    <Fact>
+    Public Sub UsuarioDesactivadoNoSaleEnElLogin()
+        Entorno.Prepara()
+        Dim idTPV As Integer = CInt(Valor("SELECT id FROM tpv_tpvs WHERE hddserial = ?p0", Entorno.Serial))
+        Dim id As Integer = Inserta("INSERT INTO tpv_usuarios (id_empresa, Nombre, `Password`) VALUES (?p0, ?p1, '1')", Config.IdEmpresa, Unico("Camarero baja"))
+        Inserta("INSERT INTO tpv_usuarios_tpv (idUsuario, idTPV) SELECT ?p0, id FROM tpv_zonas_tpvs WHERE idTPV = ?p1", id, idTPV)
+        Dim ofrecido As New List(Of Boolean)
+        Dim enLogin As Action(Of Form) = Sub(f)
+                                             ofrecido.Add(Modal.Control(Of ListBox)(f, "lstUsuarios").Items.Cast(Of ComboItem)().Any(Function(c) c.id = id))
+                                             f.Close()
+                                         End Sub
+
+        Dim m As New Modal(enLogin,
+            Sub(f)
+                Selecciona(f, "dgvUsuarios", id)
+                Pulsa(f, "btActivar")
+                f.Close()
+            End Sub, enLogin)
+        NewForm(Nothing, Formulario.frmLogin, idTPV)
+        NewForm(Nothing, Formulario.frmUsuarios).Dispose()
+        NewForm(Nothing, Formulario.frmLogin, idTPV)
+        m.Termina()
+
+        Assert.Equal({"frmLogin", "frmUsuarios", "frmLogin"}, m.Vistos.ToArray())
+        Assert.Equal({True, False}, ofrecido.ToArray())
+        Assert.Equal(0, CInt(Valor("SELECT Activo FROM tpv_usuarios WHERE id = ?p0", id)))
+    End Sub
+
     <Fact>
     Public Sub ClienteNuevoEditadoYBorradoSoloSiEsValido()
         Entorno.Prepara()
