@@ -24,12 +24,26 @@ End Class
 
 ''' <summary>
 ''' Grid of the lists. The columns a screen hid stay hidden when the grid builds its bound columns
-''' again (Mono does so when the grid is first shown).
+''' again (Mono does so when the grid is first shown), and the visible ones fill its width.
 ''' </summary>
 Public Class Tabla
     Inherits DataGridView
 
     Private ReadOnly ocultas As New HashSet(Of String)
+    Private repartidas As New List(Of DataGridViewColumn)
+
+    ''' <summary>
+    ''' Mono shares the width among the Fill columns when they are added, not again when some are
+    ''' hidden: the first paint after the visible columns change lays them out, as .NET does.
+    ''' </summary>
+    Protected Overrides Sub OnPaint(e As PaintEventArgs)
+        Dim visibles As List(Of DataGridViewColumn) = Me.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).ToList()
+        If Not visibles.SequenceEqual(repartidas) Then
+            repartidas = visibles
+            Me.PerformLayout()
+        End If
+        MyBase.OnPaint(e)
+    End Sub
 
     Protected Overrides Sub OnColumnRemoved(e As DataGridViewColumnEventArgs)
         If Not e.Column.Visible Then ocultas.Add(e.Column.Name)

@@ -130,4 +130,26 @@ Public Class ControlesTests
             Assert.True(dgv.Columns("Nombre").Visible)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub TablaRepartePorSuAnchoLasColumnasVisibles()
+        Using f As New Form()
+            Dim dgv As New MisControles.Tabla() With {.Dock = DockStyle.Fill, .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill, .RowHeadersVisible = False}
+            f.Controls.Add(dgv)
+            Dim dt As New DataTable()
+            For Each c As String In {"id", "Nombre", "Poblacion", "CIF", "Telefono", "Email", "Web", "Horario"}
+                dt.Columns.Add(c)
+            Next
+            ' Como frmRestaurantes: enlaza y oculta al cargar.
+            AddHandler f.Load, Sub()
+                                   dgv.DataSource = dt
+                                   For Each c As DataGridViewColumn In dgv.Columns
+                                       c.Visible = (c.Name = "Nombre" OrElse c.Name = "Poblacion")
+                                   Next
+                               End Sub
+            f.Show()
+            dgv.Refresh()
+            Assert.InRange(dgv.Columns("Nombre").Width * 2, dgv.ClientSize.Width - 4, dgv.ClientSize.Width)
+        End Using
+    End Sub
 End Class
