@@ -20,6 +20,8 @@ fi
 cmp -s scripts/fuentes.conf /etc/fonts/local.conf || { cp scripts/fuentes.conf /etc/fonts/local.conf; fc-cache -f >/dev/null; }
 
 service mariadb start >/dev/null
+# Each printed job its own PDF (job id in the name): without it every ticket overwrites the last.
+grep -q '^Label 1' /etc/cups/cups-pdf.conf || { sed -i 's/^#\?Label .*/Label 1/' /etc/cups/cups-pdf.conf; service cups stop >/dev/null 2>&1 || true; }
 service cups start >/dev/null
 lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_noopt.ppd -E
 bash stubs/correo.sh
