@@ -161,8 +161,8 @@ Public Class SistemaTPVTests
     End Sub
 
     ''' <summary>
-    ''' A kitchen line with a note and a bar line, sent with one printer at a time (under Mono every
-    ''' CUPS-PDF file of the queue has the same name, so one Enviar is read per printed ticket).
+    ''' A kitchen line with a note and a bar line, sent with one printer at a time: a destination
+    ''' without a printer is skipped and its lines wait for the next Enviar.
     ''' </summary>
     <Fact>
     Public Sub EnviarImprimeCocinaYBarraYLuegoSoloLoNuevo()
