@@ -150,9 +150,11 @@ Public Class frmSistemaTPV
         Else
             db.InsertArticuloComanda(_ticket.ID, UsuarioLogueado.ID, a.ID, a.DescripcionTPV, {a.Tarifa1, a.Tarifa2, a.Tarifa3, a.Tarifa4}(_tarifa - 1), a.Formato, 0,
                                      a.Impuesto, a.NombreImpuesto, a.Tipo, a.Barra, a.Cocina, _ticket.ImpuestosIncluidos)
-            ' InsertArticuloComanda no devuelve la línea: es la última del ticket
-            _lineaModificador = db.GetComanda(_ticket.ID, True).Compute("MAX(id)", "")
             _modificadores = db.GetModificadores(a.ID)
+            If _modificadores.Rows.Count > 0 OrElse a.Tipo = Articulo.TipoArticulo.Menu Then
+                ' InsertArticuloComanda no devuelve la línea: es la última del ticket
+                _lineaModificador = db.GetComanda(_ticket.ID, True).Compute("MAX(id)", "")
+            End If
             If a.Tipo = Articulo.TipoArticulo.Menu Then
                 _lineaMenu = _lineaModificador
                 For Each g As DataRow In db.GetGruposMenu(a.ID).DefaultView.ToTable(True, "id", "NombreGrupo").Rows
