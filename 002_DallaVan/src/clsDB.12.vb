@@ -60,11 +60,14 @@ Partial Public Class clsDB
         Next
 
 
-        ' The delete runs only when the list had at least one item. With an empty list, the zone
-        ' keeps every link it already had.
+        ' With an empty list, every link the zone had is removed.
         If Not String.IsNullOrEmpty(IDsRoles) Then
             ' The ids are joined into the SQL text, e.g. items 3 and 7 give "NOT IN (3, 7)".
             Consulta = New MySqlCommand("DELETE FROM tpv_zonas_tpvs WHERE idZona = ?idZona AND idTPV NOT IN (" & IDsRoles & ");")
+            Consulta.Parameters.AddWithValue("?idZona", iZona)
+            VoidGenerico(Consulta, 0)
+        Else
+            Consulta = New MySqlCommand("DELETE FROM tpv_zonas_tpvs WHERE idZona = ?idZona;")
             Consulta.Parameters.AddWithValue("?idZona", iZona)
             VoidGenerico(Consulta, 0)
         End If
