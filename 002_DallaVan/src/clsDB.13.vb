@@ -113,10 +113,10 @@ Partial Public Class clsDB
     Public Sub UpdateTicket(ByVal Ticket As Ticket)
         Dim mysqlCmd As New MySqlCommand
         ' MySQL evaluates single-table UPDATE assignments left to right.
-        ' DescuentoPorcentajeAplicado is therefore computed from the stored ImporteBase, not from
-        ' ?ImporteBase set later in the same statement. For example, stored 50, new 80 and 10%
-        ' gives 5.00. Reordering the SET list changes this result.
-        mysqlCmd = New MySqlCommand("UPDATE tpv_tickets SET idCliente = ?idCliente, Impuestos = ?Impuestos, idTicketDividido = ?idTicketDividido, idRestaurante = ?idRestaurante, DescuentoEuros = ?DescuentoEuros, DescuentoPorcentaje = ?DescuentoPorcentaje, DescuentoPorcentajeAplicado = ((ImporteBase * ?DescuentoPorcentaje) / 100), Mesa = ?Mesa, Comensales = ?Comensales, Enviado = ?Enviado, Activo = ?Activo, Pagadores = ?Pagadores, ImporteBase = ?ImporteBase, Importe = ?Importe, NumeroMesa = ?NumeroMesa, PagarPorSeparado = ?PagarPorSeparado, TipoEvento = ?TipoEvento, Canon = ?Canon, Bloqueado = ?Bloqueado, ImpuestosIncluidos = ?ImpuestosIncluidos, PagoDivididoManual = ?PagoDivididoManual, idFactura = ?idFactura WHERE id = ?ID;")
+        ' DescuentoPorcentajeAplicado is therefore computed from the new ?ImporteBase parameter,
+        ' not from the stored column. For example, stored 50, new 80 and 10%
+        ' gives 8.00. The order of the SET list does not change this result.
+        mysqlCmd = New MySqlCommand("UPDATE tpv_tickets SET idCliente = ?idCliente, Impuestos = ?Impuestos, idTicketDividido = ?idTicketDividido, idRestaurante = ?idRestaurante, DescuentoEuros = ?DescuentoEuros, DescuentoPorcentaje = ?DescuentoPorcentaje, DescuentoPorcentajeAplicado = ((?ImporteBase * ?DescuentoPorcentaje) / 100), Mesa = ?Mesa, Comensales = ?Comensales, Enviado = ?Enviado, Activo = ?Activo, Pagadores = ?Pagadores, ImporteBase = ?ImporteBase, Importe = ?Importe, NumeroMesa = ?NumeroMesa, PagarPorSeparado = ?PagarPorSeparado, TipoEvento = ?TipoEvento, Canon = ?Canon, Bloqueado = ?Bloqueado, ImpuestosIncluidos = ?ImpuestosIncluidos, PagoDivididoManual = ?PagoDivididoManual, idFactura = ?idFactura WHERE id = ?ID;")
         mysqlCmd.Parameters.AddWithValue("?Activo", Ticket.Activo)
         mysqlCmd.Parameters.AddWithValue("?Bloqueado", Ticket.Bloqueado)
         mysqlCmd.Parameters.AddWithValue("?Canon", Ticket.Canon)
@@ -163,7 +163,7 @@ Partial Public Class clsDB
             Dim ImporteImpuesto As Decimal
             Dim PromediaImpuestos As Decimal
             ' The counter starts at 1 so that it equals Rows.Count exactly on the last tax line.
-            ' Only that line is rewritten, and it absorbs the rounding.
+            ' Every line gets its scaled tax; that last line absorbs the rounding and gets its base.
             Dim SumaImpuestosTickets As Integer = 1
             Dim ImpuestosLineaTickets As DataTable
             Dim mysqlCmd2 As New MySqlCommand
@@ -206,6 +206,12 @@ Partial Public Class clsDB
                     mysqlCmd3.Parameters.AddWithValue("?impuestoNuevo", ImporteGeneraImpuestos)
                     mysqlCmd3.Parameters.AddWithValue("?baseNueva", baseNueva)
                     VoidGenerico(mysqlCmd3)
+                Else
+                    Dim mysqlCmd6 As New MySqlCommand
+                    mysqlCmd6 = New MySqlCommand("UPDATE tpv_tickets_impuestos SET Importe = ?impuestoNuevo WHERE id = ?id;")
+                    mysqlCmd6.Parameters.AddWithValue("?id", CInt(MiRowDistribucionTickets("id")))
+                    mysqlCmd6.Parameters.AddWithValue("?impuestoNuevo", ImporteGeneraImpuestos)
+                    VoidGenerico(mysqlCmd6)
                 End If
                 SumaImpuestosTickets = SumaImpuestosTickets + 1
             Next

@@ -275,7 +275,7 @@ Public Class frmSistemaTPV
             .Impuestos = Math.Round(cuotas.Values.Sum() * factor, 2)
             .Importe = Math.Round(.ImporteBase - .DescuentoPorcentajeAplicado - .DescuentoEuros + .Canon + If(.ImpuestosIncluidos, 0D, .Impuestos), 2)
             db.UpdateTicket(_ticket)
-            ' UpdateTicket calcula el descuento aplicado con el ImporteBase anterior: se guarda el de ahora
+            ' UpdateTicket redondea el descuento aplicado en SQL: se guarda el redondeado aquí
             db.UpdateDescuentoPorcentaje(.ID, .DescuentoPorcentaje, .DescuentoPorcentajeAplicado)
             db.DeleteImpuestosTicket(.ID)
             For Each nombre As String In cuotas.Keys
