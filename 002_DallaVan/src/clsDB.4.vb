@@ -15,8 +15,8 @@ Partial Public Class clsDB
         ' true and the empty-stock test decides. Stock is put into common units before comparing:
         ' 'Unitario' counts as is, 'Peso' is multiplied by Kilos and 'Volumen' by Litros, so 3
         ' packs of a format with Kilos 5 count as 15. Any other Tipo gives NULL, which SUM
-        ' ignores. The warehouse list adds a row with id 0 per restaurant, and a minimum stored
-        ' with idAlmacen 0 matches every warehouse.
+        ' ignores. The warehouse list adds a row with id 0 per restaurant, and each minimum is
+        ' compared with the stock of its own warehouse.
         Dim cmd As MySqlCommand = New MySqlCommand("SELECT id_articulo, id, Referencia, Descripcion, Familia, Desestocaje, MIN(`Status`) `Status`, TipoArticulo FROM (
 	SELECT A.id_articulo,
 	A.id,
@@ -76,7 +76,8 @@ Partial Public Class clsDB
 				END Calculado
 				FROM tpv_stock S
 				INNER JOIN tpv_formatos F ON S.idFormato = F.id
-				INNER JOIN tpv_articulos_base B ON S.idArticuloFormato = B.id
+				INNER JOIN tpv_articulos A ON S.idArticuloFormato = A.id
+				INNER JOIN tpv_articulos_base B ON A.id_articulo = B.id
 				WHERE S.idArticuloFormato > 0 AND B.idEmpresa = ?idEmpresa
 			) X GROUP BY idArticuloFormato, idAlmacen
 		) SUB  ON A.id = SUB.idArticuloFormato AND AL.id = SUB.idAlmacen AND B.idEmpresa = ?idEmpresa
@@ -98,7 +99,7 @@ Partial Public Class clsDB
 		INNER JOIN tpv_articulos_base B ON AR.id_articulo = B.id
 		LEFT JOIN tpv_almacenes AL2 ON SM.idAlmacen = AL2.id
 		WHERE B.idEmpresa = ?idEmpresa
-	) StockMinimo ON A.id = StockMinimo.idArticuloFormato
+	) StockMinimo ON A.id = StockMinimo.idArticuloFormato AND StockActual.idAlmacen = StockMinimo.idAlmacen
 	WHERE A.Borrado = 0 AND B.Borrado = 0 AND A.EnTPV = 1 AND B.idEmpresa = ?idEmpresa
 ) X GROUP BY id_articulo , id , Referencia , Descripcion , Familia , Desestocaje ORDER BY Descripcion;")
         ' This one named parameter fills every ?idEmpresa in the query.
@@ -554,7 +555,7 @@ FROM
 		INNER JOIN _vw_minimos_stock M ON B.id = M.idArticuloBase
 		INNER JOIN tpv_formatos F ON M.idFormato = F.id
             INNER JOIN almacenes_con_general_full A ON M.idAlmacen = A.id
-		WHERE B.Borrado = 0
+		WHERE B.Borrado = 0 AND B.idEmpresa = (SELECT id_empresa FROM tpv_tpvs WHERE hddserial = ?hddserial)
 		UNION ALL 
 		SELECT 
 		LPAD(CAST(A.id AS CHAR),10,'0') Referencia,
@@ -578,7 +579,7 @@ FROM
             INNER JOIN _vw_minimos_stock M ON A.id = M.idArticuloFormato
             INNER JOIN tpv_formatos F ON M.idFormato = F.id
             INNER JOIN almacenes_con_general_full AL ON M.idAlmacen = AL.id
-            WHERE A.Borrado = 0) Movimientos
+            WHERE A.Borrado = 0 AND B.idEmpresa = (SELECT id_empresa FROM tpv_tpvs WHERE hddserial = ?hddserial)) Movimientos
         	GROUP BY Referencia,
 		`Artículo`,
 		`Tipo de Artículo`,
@@ -594,7 +595,7 @@ FROM
 	idAlmacen
     ) S
     LEFT JOIN _vw_minimos_stock M ON S.idArticuloBase = M.idArticuloBase AND S.idArticuloFormato = M.idArticuloFormato AND S.idAlmacen = M.idAlmacen AND S.idFormato = M.idFormato;")
-        ' One parameter fills all three ?hddserial uses.
+        ' One parameter fills every ?hddserial use.
         cmd.Parameters.AddWithValue("?hddserial", hddserial)
         Return GetGenerico(cmd)
     End Function
