@@ -6,7 +6,7 @@ Partial Public Class clsDB
     ''' <summary>
     ''' Records one stock movement for the till identified by hddserial and returns iResult after
     ''' VoidGenerico. An origin or destination of -1 (or any negative value) means that warehouse is
-    ''' absent, and the three SQL variants differ only in which of those columns they fill.
+    ''' absent, and the four SQL variants differ only in which of those columns they fill.
     ''' </summary>
     Public Function InsertStock(ByVal idArticulo As Integer, ByVal idArticuloFormato As Integer, ByVal Cantidad As Decimal, ByVal idFormato As Integer, ByVal idAlmacen As Integer, ByVal Observaciones As String, ByVal idUsuario As Integer, Optional ByVal idAlmacenOrigen As Integer = -1, Optional ByVal idAlmacenDestino As Integer = -1, Optional ByVal Movimiento As String = "", Optional ByVal Elaboracion As Date = Nothing, Optional ByVal Caducidad As Date = Nothing, Optional ByVal Lote As String = "", Optional ByVal EsLocal As Boolean = False, Optional ByVal Pedido As Integer = 0) As Integer
         Dim cteCreate As MySqlCommand = Nothing
@@ -38,12 +38,16 @@ Partial Public Class clsDB
                 cteCreate = New MySqlCommand("INSERT INTO tpv_stock (idUsuario, idArticuloBase, idArticuloFormato, idAlmacen, idFormato, Cantidad, Observaciones, Fecha, idEmpresa, Movimiento, Elaboracion, Caducidad, Lote, Local, Pedido, idAlmacenOrigen) VALUES(?idUsuario, ?idArticulo, ?idArticuloFormato, ?idAlmacen, ?idFormato, ?Cantidad, ?Observaciones, ?Fecha, (SELECT id_empresa FROM tpv_tpvs WHERE hddserial = ?hddserial), ?Movimiento, ?Elaboracion, ?Caducidad, ?Lote, ?Local, ?Pedido, ?idAlmacenOrigen);")
 
                 cteCreate.Parameters.AddWithValue("?idAlmacenOrigen", idAlmacenOrigen)
+            ElseIf idAlmacenDestino > -1 Then
+                cteCreate = New MySqlCommand("INSERT INTO tpv_stock (idUsuario, idArticuloBase, idArticuloFormato, idAlmacen, idFormato, Cantidad, Observaciones, Fecha, idEmpresa, Movimiento, Elaboracion, Caducidad, Lote, Local, Pedido, idAlmacenDestino) VALUES(?idUsuario, ?idArticulo, ?idArticuloFormato, ?idAlmacen, ?idFormato, ?Cantidad, ?Observaciones, ?Fecha, (SELECT id_empresa FROM tpv_tpvs WHERE hddserial = ?hddserial), ?Movimiento, ?Elaboracion, ?Caducidad, ?Lote, ?Local, ?Pedido, ?idAlmacenDestino);")
+
+                cteCreate.Parameters.AddWithValue("?idAlmacenDestino", idAlmacenDestino)
             Else
                 cteCreate = New MySqlCommand("INSERT INTO tpv_stock (idUsuario, idArticuloBase, idArticuloFormato, idAlmacen, idFormato, Cantidad, Observaciones, Fecha, idEmpresa, Movimiento, Elaboracion, Caducidad, Lote, Local, Pedido) VALUES(?idUsuario, ?idArticulo, ?idArticuloFormato, ?idAlmacen, ?idFormato, ?Cantidad, ?Observaciones, ?Fecha, (SELECT id_empresa FROM tpv_tpvs WHERE hddserial = ?hddserial), ?Movimiento, ?Elaboracion, ?Caducidad, ?Lote, ?Local, ?Pedido);")
             End If
         End If
 
-        ' These parameters are shared by all three variants. The ones a variant does not name in
+        ' These parameters are shared by all four variants. The ones a variant does not name in
         ' its SQL are simply not referenced by it.
         cteCreate.Parameters.AddWithValue("?idUsuario", idUsuario)
         cteCreate.Parameters.AddWithValue("?idArticulo", idArticulo)
