@@ -240,7 +240,7 @@ Partial Public Class clsDB
         cmd.Parameters.AddWithValue("?hddserial", modGlobal.hddserial)
         dt = GetGenerico(cmd)
         ' Returns 0 when the serial matches no terminal or more than one.
-        If dt.Rows.Count = 1 Then
+        If dt IsNot Nothing AndAlso dt.Rows.Count = 1 Then
             Return CInt(dt.Rows(0).Item("idRestaurante"))
         Else
             Return 0
