@@ -64,11 +64,11 @@ Public Class clsMailer
     Public Function SendMail(ByVal fromAddress As String, ByVal toAddress As String, ByVal subject As String, ByVal body As String, Optional ByVal fromEmailName As String = "", Optional ByVal useSSL As Boolean = True, Optional ByRef errMsg As String = "") As Boolean
         ' Sends one HTML e-mail. It returns False and fills errMsg when anything inside the Try
         ' fails. errMsg is left untouched on success.
-        Dim mail As New MailMessage()
-        Dim client As New SmtpClient 'System.Net.Mail.SmtpClient
         ' Built before the Try, so a null, empty or malformed fromAddress throws to the caller
         ' instead of returning False.
         Dim addressFrom As New MailAddress(fromAddress, fromEmailName)
+        Dim mail As New MailMessage()
+        Dim client As New SmtpClient 'System.Net.Mail.SmtpClient
         Dim credentials As New Net.NetworkCredential()
 
         Try
@@ -104,6 +104,9 @@ Public Class clsMailer
         Catch ex As Exception
             errMsg = ex.Message
             Return False
+        Finally
+            mail.Dispose()
+            client.Dispose()
         End Try
 
         Return True
