@@ -30,7 +30,7 @@ Public Class frmAbrirSesion
                     Objetivo = 0
                 End If
 
-                txtObjetivo.Text = String.Format("{0}€", Objetivo.ToString)
+                txtObjetivo.Text = String.Format("{0}€", FormatNumber(Objetivo, 2))
             End If
 
         End If
