@@ -57,6 +57,8 @@ Public Class frmAlmacenes
                 If dgvAlmacenes.SelectedRows.Count = 1 Then
                     db.UpdateAlmacen(CInt(dgvAlmacenes.SelectedRows(0).Cells("id").Value), txtNombre.Text, _
                                      txtObservaciones.Text)
+                Else
+                    Return
                 End If
             End If
 
@@ -98,6 +100,7 @@ Public Class frmAlmacenes
 
     Private Sub LoadRestaurantes()
 
+        Dim idInicial As Integer = _idRestaurante
         cboRestaurantes.DataSource = Nothing
         Dim dt As DataTable = db.GetRestaurantes
 
@@ -105,7 +108,7 @@ Public Class frmAlmacenes
         cboRestaurantes.DisplayMember = "Nombre"
         cboRestaurantes.ValueMember = "id"
 
-        If _idRestaurante > 0 Then cboRestaurantes.SelectedValue = _idRestaurante
+        If idInicial > 0 Then cboRestaurantes.SelectedValue = idInicial
     End Sub
 
     Private Sub cboRestaurantes_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboRestaurantes.SelectedIndexChanged
