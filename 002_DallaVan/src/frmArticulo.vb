@@ -273,14 +273,14 @@ Public Class frmArticulo
                             ' A positive id updates the existing article. Otherwise a new one is
                             ' inserted, and its new code is used for the restaurant links.
                             If _idArticulo > 0 Then
-                                db.UpdateArticuloBase(_idArticulo, txtDescripcion.Text, DirectCast(btnFamilia.Tag, Categoria).ID, (cboImpuesto.SelectedItem(0)), optBarra.Checked, optCocina.Checked, mstream.GetBuffer(), cboTipoArticulo.SelectedItem(0), optSi.Checked, cboRendimiento.SelectedValue, txtTemperatura.Text, cboTipoArticulo.Text, formatoCompra)
+                                db.UpdateArticuloBase(_idArticulo, txtDescripcion.Text, DirectCast(btnFamilia.Tag, Categoria).ID, (cboImpuesto.SelectedItem(0)), optBarra.Checked, optCocina.Checked, mstream.ToArray(), cboTipoArticulo.SelectedItem(0), optSi.Checked, cboRendimiento.SelectedValue, txtTemperatura.Text, cboTipoArticulo.Text, formatoCompra)
                                 db.UpdateArticuloBaseRestaurante(_idArticulo, lstRestaurantes.CheckedItems)
                                 MessageBox.Show("Artículo guardado correctamente", "Artículo guardado correctamente", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                                 If cboFormatoCompra.Visible = True Then
                                     btnFormatos.Enabled = True
                                 End If
                             Else
-                                codigo = db.InsertArticuloBase(txtDescripcion.Text, DirectCast(btnFamilia.Tag, Categoria).ID, (cboImpuesto.SelectedItem(0)), optBarra.Checked, optCocina.Checked, mstream.GetBuffer(), cboTipoArticulo.SelectedItem(0), optSi.Checked, cboRendimiento.SelectedValue, txtTemperatura.Text, cboTipoArticulo.Text, formatoCompra)
+                                codigo = db.InsertArticuloBase(txtDescripcion.Text, DirectCast(btnFamilia.Tag, Categoria).ID, (cboImpuesto.SelectedItem(0)), optBarra.Checked, optCocina.Checked, mstream.ToArray(), cboTipoArticulo.SelectedItem(0), optSi.Checked, cboRendimiento.SelectedValue, txtTemperatura.Text, cboTipoArticulo.Text, formatoCompra)
                                 db.UpdateArticuloBaseRestaurante(codigo, lstRestaurantes.CheckedItems)
                                 MessageBox.Show("Artículo guardado correctamente", "Artículo guardado correctamente", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                                 ' After the first save the form behaves as an edit: the type is
@@ -331,10 +331,8 @@ Public Class frmArticulo
         Dim nueva As System.Drawing.Bitmap, g As System.Drawing.Graphics, g2 As System.Drawing.Graphics
         Dim alto As Integer, ancho As Integer
 
-        ofdFoto.ShowDialog()
-
-        ' The picture is replaced only when the dialog holds a file name.
-        If Not ofdFoto.FileName = String.Empty Then
+        ' The picture is replaced only when the dialog is accepted with a file name.
+        If ofdFoto.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso Not ofdFoto.FileName = String.Empty Then
             alto = -1 : ancho = -1
 
             local = ofdFoto.FileName
@@ -366,6 +364,9 @@ Public Class frmArticulo
                 alto = ((laux.Height * 250) / laux.Width)
                 g2.DrawImage(laux, 0, CInt(((250 - alto) / 2)), ancho + 1, alto + 1)
             End If
+            g2.Dispose()
+            g.Dispose()
+            laux.Dispose()
             pbFoto.Image = nueva
         End If
     End Sub
@@ -382,6 +383,7 @@ Public Class frmArticulo
             local = New System.IO.MemoryStream()
             ' The gallery bytes go through the same 250x250 crop as pictures from disk.
             local.Write(DirectCast(frm.Tag, Galeria).Imagen, 0, DirectCast(frm.Tag, Galeria).Imagen.Length)
+            local.Position = 0
 
             alto = -1 : ancho = -1
 
@@ -406,6 +408,9 @@ Public Class frmArticulo
                 alto = ((laux.Height * 250) / laux.Width)
                 g2.DrawImage(laux, 0, CInt(((250 - alto) / 2)), ancho + 1, alto + 1)
             End If
+            g2.Dispose()
+            g.Dispose()
+            laux.Dispose()
             pbFoto.Image = nueva
         End If
 
