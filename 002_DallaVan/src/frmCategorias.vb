@@ -4,10 +4,13 @@ Public Class frmCategorias
 
     Private il As New ImageList
     Private Breadcrumb As New Stack
+    Private imgVacia As Image = My.Resources.Empty
 
     Private Sub frmCategorias_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         il.ColorDepth = ColorDepth.Depth32Bit
         il.Images.Add("0", My.Resources.Empty)
+        pbImagen.Image = imgVacia
+        pbImagenNew.Image = imgVacia
 
         ' The root entry has ID 0, so the first load shows the top level. Because no back tile
         ' appears at the root, a Pop never removes this entry.
@@ -47,6 +50,7 @@ Public Class frmCategorias
                 If DirectCast(dr("Imagen"), Byte()).Length > 0 Then
                     Dim str As New MemoryStream()
                     str.Write(DirectCast(dr.ItemArray(3), Byte()), 0, DirectCast(dr.ItemArray(3), Byte()).Length)
+                    str.Position = 0
                     ' The image key is the category ID as text, and the tile below refers to its
                     ' picture by that key.
                     il.Images.Add(dr.ItemArray(0).ToString(), New Bitmap(str))
@@ -62,6 +66,7 @@ Public Class frmCategorias
                 lvSelector.Items.Add(lvi)
             Next
         End If
+        il.Images.Add("0", My.Resources.Empty)
 
         ' Carga la ruta en la etiqueta ubicación
         Dim c As Integer = 0
@@ -89,7 +94,7 @@ Public Class frmCategorias
             ' After the push or pop, the top of the breadcrumb is the level to show.
             LoadCategorias(CType(Breadcrumb.Peek(), Categoria).ID)
             txtName.Clear()
-            pbImagen.Image = My.Resources.Empty
+            pbImagen.Image = imgVacia
         End If
     End Sub
 
@@ -103,16 +108,17 @@ Public Class frmCategorias
             If c.Imagen IsNot Nothing Then
                 Dim str As New MemoryStream()
                 str.Write(c.Imagen, 0, c.Imagen.Length)
+                str.Position = 0
                 pbImagen.Image = New Bitmap(str)
             Else
-                pbImagen.Image = My.Resources.Empty
+                pbImagen.Image = imgVacia
             End If
             txtName.Text = c.Nombre
 
             c = Nothing
         Else
             txtName.Clear()
-            pbImagen.Image = My.Resources.Empty
+            pbImagen.Image = imgVacia
         End If
     End Sub
 
@@ -120,16 +126,16 @@ Public Class frmCategorias
         ' An empty name does nothing and shows no message.
         If Not String.IsNullOrEmpty(txtNameNew.Text) Then
             Dim m As New MemoryStream()
-            If pbImagenNew.Image IsNot Nothing Then
+            If pbImagenNew.Image IsNot Nothing AndAlso pbImagenNew.Image IsNot imgVacia Then
                 pbImagenNew.Image.Save(m, System.Drawing.Imaging.ImageFormat.Jpeg)
             End If
 
             ' The new category goes under the level on top of the breadcrumb. When there is no
-            ' image, GetBuffer returns an empty array, which is later shown as the default tile.
-            db.InsertCategoria(txtNameNew.Text, DirectCast(Breadcrumb.Peek, Categoria).ID, m.GetBuffer())
+            ' image, ToArray returns an empty array, which is later shown as the default tile.
+            db.InsertCategoria(txtNameNew.Text, DirectCast(Breadcrumb.Peek, Categoria).ID, m.ToArray())
             LoadCategorias(CType(Breadcrumb.Peek(), Categoria).ID)
             txtNameNew.Clear()
-            pbImagenNew.Image = My.Resources.Empty
+            pbImagenNew.Image = imgVacia
         End If
     End Sub
 
@@ -138,16 +144,16 @@ Public Class frmCategorias
         If lvSelector.SelectedItems.Count = 1 Then
             If Not String.IsNullOrEmpty(txtName.Text) Then
                 Dim m As New MemoryStream()
-                If pbImagen.Image IsNot Nothing Then
+                If pbImagen.Image IsNot Nothing AndAlso pbImagen.Image IsNot imgVacia Then
                     pbImagen.Image.Save(m, System.Drawing.Imaging.ImageFormat.Jpeg)
                 End If
 
                 ' The current level is passed as the parent, so an edit never moves the category
                 ' to another level.
-                db.UpdateCategoria(DirectCast(lvSelector.SelectedItems(0).Tag, Categoria).ID, DirectCast(Breadcrumb.Peek, Categoria).ID, txtName.Text, m.GetBuffer())
+                db.UpdateCategoria(DirectCast(lvSelector.SelectedItems(0).Tag, Categoria).ID, DirectCast(Breadcrumb.Peek, Categoria).ID, txtName.Text, m.ToArray())
                 LoadCategorias(CType(Breadcrumb.Peek(), Categoria).ID)
                 txtName.Clear()
-                pbImagen.Image = My.Resources.Empty
+                pbImagen.Image = imgVacia
             End If
         Else
             MessageBox.Show("Debe seleccionar una categoría", "No hay categoría seleccionada", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -162,7 +168,7 @@ Public Class frmCategorias
     End Sub
 
     Private Sub EditarDesdeDisco()
-        ofdFileSelector.ShowDialog()
+        If ofdFileSelector.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
 
         If ofdFileSelector.FileName <> String.Empty Then
             Dim auxW As Integer = -1
@@ -191,12 +197,15 @@ Public Class frmCategorias
                 auxH = img.Height * 250 / img.Width
                 ga.DrawImage(img, 0, (250 - auxH) \ 2, auxW + 1, auxH + 1)
             End If
+            ga.Dispose()
+            g.Dispose()
+            img.Dispose()
             pbImagen.Image = imgDest
         End If
     End Sub
 
     Private Sub InsertarDesdeDisco()
-        ofdFileSelector.ShowDialog()
+        If ofdFileSelector.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
 
         If ofdFileSelector.FileName <> String.Empty Then
             Dim auxW As Integer = -1
@@ -218,6 +227,9 @@ Public Class frmCategorias
                 auxH = img.Height * 250 / img.Width
                 ga.DrawImage(img, 0, (250 - auxH) \ 2, auxW + 1, auxH + 1)
             End If
+            ga.Dispose()
+            g.Dispose()
+            img.Dispose()
             pbImagenNew.Image = imgDest
         End If
     End Sub
@@ -253,6 +265,7 @@ Public Class frmCategorias
             Dim str As New MemoryStream()
             ' The bytes are copied before the form is disposed below.
             str.Write(DirectCast(f.Tag, Galeria).Imagen, 0, DirectCast(f.Tag, Galeria).Imagen.Length)
+            str.Position = 0
 
             Dim auxW As Integer = -1
             Dim auxH As Integer = -1
@@ -273,6 +286,9 @@ Public Class frmCategorias
                 auxH = img.Height * 250 / img.Width
                 ga.DrawImage(img, 0, (250 - auxH) \ 2, auxW + 1, auxH + 1)
             End If
+            ga.Dispose()
+            g.Dispose()
+            img.Dispose()
             pbImagenNew.Image = imgDest
         End If
         f.Dispose()
@@ -283,6 +299,7 @@ Public Class frmCategorias
         If f.Tag IsNot Nothing AndAlso TypeOf (f.Tag) Is Galeria Then
             Dim str As New MemoryStream()
             str.Write(DirectCast(f.Tag, Galeria).Imagen, 0, DirectCast(f.Tag, Galeria).Imagen.Length)
+            str.Position = 0
 
             Dim auxW As Integer = -1
             Dim auxH As Integer = -1
@@ -303,6 +320,9 @@ Public Class frmCategorias
                 auxH = img.Height * 250 / img.Width
                 ga.DrawImage(img, 0, (250 - auxH) \ 2, auxW + 1, auxH + 1)
             End If
+            ga.Dispose()
+            g.Dispose()
+            img.Dispose()
             pbImagen.Image = imgDest
         End If
         f.Dispose()
