@@ -43,16 +43,21 @@ Public Class frmCategoriasShow
                 lvSelector.Items.Add(NewLVi)
             End If
 
+            il.Images.Add("0", My.Resources.Empty)
 
             For Each r As DataRow In Cats.Rows
                 Dim LVi As ListViewItem = Nothing
 
                 If DirectCast(r("Imagen"), Byte()).Length > 0 Then
-                    Dim ImgStr As New IO.MemoryStream
-                    ImgStr.Write(DirectCast(r.ItemArray(3), Byte()), 0, DirectCast(r.ItemArray(3), Byte()).Length)
-                    ' The image is stored under the category ID so the tile on the next line can
-                    ' refer to it by that key.
-                    il.Images.Add(r.ItemArray(0).ToString, New Bitmap(ImgStr))
+                    Using ImgStr As New IO.MemoryStream
+                        ImgStr.Write(DirectCast(r.ItemArray(3), Byte()), 0, DirectCast(r.ItemArray(3), Byte()).Length)
+                        ImgStr.Position = 0
+                        Using Bmp As New Bitmap(ImgStr)
+                            ' The image is stored under the category ID so the tile below can
+                            ' refer to it by that key.
+                            il.Images.Add(r.ItemArray(0).ToString, New Bitmap(Bmp))
+                        End Using
+                    End Using
                     LVi = New ListViewItem(r.ItemArray(1).ToString, r.ItemArray(0).ToString)
                     LVi.Tag = New Categoria(CInt(r.ItemArray(0)), r.ItemArray(1).ToString, ID_Padre, DirectCast(r.ItemArray(3), Byte()))
                     c += 1
@@ -96,6 +101,9 @@ Public Class frmCategoriasShow
     Private Sub btnEditar_Click(sender As Object, e As EventArgs) Handles btnEditar.Click
         Dim F As Form = NewForm(Me, Formulario.frmCategorias)
 
+        While Breadcrumb.Count > 1
+            Breadcrumb.Pop()
+        End While
         LoadCategorias()
     End Sub
 
