@@ -60,15 +60,16 @@ Public Class frmClientesShow
 
     Private Sub txtBuscar_KeyUp(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles txtBuscar.KeyUp
 
-        ' Apostrophes are doubled so a name like O'Neil becomes O''Neil and does not break the
-        ' filter expression. The column name with spaces needs the backticks.
-        dv.RowFilter = String.Format("Nombre LIKE '%{0}%' OR Empresa LIKE '%{0}%' OR `Persona de contacto` LIKE '%{0}%' OR Telefono LIKE '%{0}%'", txtBuscar.Text.Replace("'", "''"))
+        ' EscaparFiltro doubles apostrophes, so a name like O'Neil becomes O''Neil and does not
+        ' break the filter expression, and brackets the LIKE wildcards. The column name with
+        ' spaces needs the backticks.
+        dv.RowFilter = String.Format("Nombre LIKE '%{0}%' OR Empresa LIKE '%{0}%' OR `Persona de contacto` LIKE '%{0}%' OR Telefono LIKE '%{0}%'", EscaparFiltro(txtBuscar.Text))
 
     End Sub
 
     Private Sub dgvClientes_CellClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvClientes.CellClick
 
-        If dgvClientes.SelectedRows.Count = 1 Then
+        If e.RowIndex >= 0 AndAlso dgvClientes.SelectedRows.Count = 1 Then
             With dgvClientes.SelectedRows.Item(0)
                 Dim msg As String = String.Format("'{0}'{1}{1}¿Confirmar?", .Cells("Nombre").Value, vbCrLf)
 

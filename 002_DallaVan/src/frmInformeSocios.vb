@@ -89,26 +89,4 @@ Public Class frmInformeSocios
 
     End Sub
 
-    ''' <summary>
-    ''' Escapes text for a DataView filter literal. "*" and "%" go in brackets so they match
-    ''' themselves instead of acting as wildcards, and "[" and "]" are bracketed too. A quote is
-    ''' doubled so it cannot end the literal: "50%" becomes "50[%]".
-    ''' </summary>
-    Private Function EscaparFiltro(texto As String) As String
-
-        Dim sb As New System.Text.StringBuilder()
-        For Each c As Char In texto
-            Select Case c
-                Case "*"c, "%"c, "["c, "]"c
-                    sb.Append("[").Append(c).Append("]")
-                Case "'"c
-                    sb.Append("''")
-                Case Else
-                    sb.Append(c)
-            End Select
-        Next
-        Return sb.ToString()
-
-    End Function
-
 End Class

@@ -184,6 +184,28 @@ Public Module modGlobal
     End Function
 
     ''' <summary>
+    ''' Escapes text for a DataView filter literal. "*" and "%" go in brackets so they match
+    ''' themselves instead of acting as wildcards, and "[" and "]" are bracketed too. A quote is
+    ''' doubled so it cannot end the literal: "50%" becomes "50[%]".
+    ''' </summary>
+    Public Function EscaparFiltro(texto As String) As String
+
+        Dim sb As New System.Text.StringBuilder()
+        For Each c As Char In texto
+            Select Case c
+                Case "*"c, "%"c, "["c, "]"c
+                    sb.Append("[").Append(c).Append("]")
+                Case "'"c
+                    sb.Append("''")
+                Case Else
+                    sb.Append(c)
+            End Select
+        Next
+        Return sb.ToString()
+
+    End Function
+
+    ''' <summary>
     ''' True when this terminal has an open cash session; Sesion receives its label.
     ''' </summary>
     Public Function SesionAbierta(Optional ByRef Sesion As String = "") As Boolean
