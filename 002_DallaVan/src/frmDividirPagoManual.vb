@@ -22,9 +22,9 @@ Public Class frmDividirPagoManual
 
     Public Shared Sub SetListViewSpacing(ByVal lst As ListView, ByVal x As Integer, ByVal y As Integer)
 
-        ' The icon spacing goes in one lParam, with x in the high word and y in the low word. For
-        ' example, x=100 and y=80 give 100*65536+80 = 6553680.
-        SendMessage(lst.Handle(), LVM_SETICONSPACING, 0, (x * 65536) + y)
+        ' The icon spacing goes in one lParam, with x in the low word and y in the high word. For
+        ' example, x=100 and y=80 give 80*65536+100 = 5242980.
+        SendMessage(lst.Handle(), LVM_SETICONSPACING, 0, (y * 65536) + x)
 
     End Sub
 
@@ -177,10 +177,11 @@ Public Class frmDividirPagoManual
                 Dim CorreccionImporte As Decimal = sRowPagador.Cells("Importe").Value + (_ticketOriginal.Importe - ImporteSubtickets)
 
                 db.UpdateTicketFixAmounts(sRowPagador.Cells("id").Value, CorreccionImpuestos, CorreccionCanon, CorreccionImporte)
-                ' The grid is reloaded so the paid check below sees the corrected rows. This call
-                ' enters this same method again.
+                ' The grid is reloaded by entering this same method again, which runs the paid
+                ' check on the corrected rows.
                 GetPagadores()
                 sRowPagador = Nothing
+                Return
             End If
 
             'Si no hay ninguna persona por pagar, cerramos la mesa para dejarla libre
