@@ -47,7 +47,7 @@ Public Class frmFactura
 
 
             If String.IsNullOrEmpty(_cif_restaurante) OrElse _
-                String.IsNullOrEmpty(_direccion_restaurante) OrElse _
+                String.IsNullOrEmpty(_direccion_restaurante.Trim) OrElse _
                     String.IsNullOrEmpty(_nombre_restaurante) Then
 
                 MessageBox.Show("Antes de poder generar facturas debe rellenar los datos obligatorios del restaurante", "Faltan datos del restaurante", _
@@ -64,6 +64,16 @@ Public Class frmFactura
     End Sub
 
     Private Sub btGenerarFactura_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btGenerarFactura.Click
+
+        If String.IsNullOrEmpty(_cif_restaurante) OrElse _
+            String.IsNullOrEmpty(_direccion_restaurante.Trim) OrElse _
+                String.IsNullOrEmpty(_nombre_restaurante) Then
+
+            MessageBox.Show("Antes de poder generar facturas debe rellenar los datos obligatorios del restaurante", "Faltan datos del restaurante", _
+                            MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+
+        End If
 
         ' If any field is invalid, nothing is saved and the form stays open.
         If txtCIF.IsValid And txtDireccion.IsValid And txtCliente.IsValid Then
