@@ -24,7 +24,8 @@ Public Class frmFechaHora
     Private Sub frmFechaHora_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' Milliseconds are dropped so the offset works in whole seconds, as on save.
-        Dim dt As DateTime = New DateTime(Date.Now.Year, Date.Now.Month, Date.Now.Day, Date.Now.Hour, Date.Now.Minute, Date.Now.Second)
+        Dim ahora As DateTime = Date.Now
+        Dim dt As DateTime = New DateTime(ahora.Year, ahora.Month, ahora.Day, ahora.Hour, ahora.Minute, ahora.Second)
         dt = dt.AddSeconds(DiferenciaHoraria)
 
         dtCalendar.Value = dt
@@ -34,7 +35,8 @@ Public Class frmFechaHora
     End Sub
 
     Private Sub btGuardar_Click(sender As Object, e As EventArgs) Handles btGuardar.Click
-        Dim dtDif As DateTime = New DateTime(Date.Now.Year, Date.Now.Month, Date.Now.Day, Date.Now.Hour, Date.Now.Minute, Date.Now.Second)
+        Dim ahora As DateTime = Date.Now
+        Dim dtDif As DateTime = New DateTime(ahora.Year, ahora.Month, ahora.Day, ahora.Hour, ahora.Minute, ahora.Second)
         ' The date comes only from dtCalendar and the time only from dtHour.
         Dim dtdtTrabajo As DateTime = New DateTime(dtCalendar.Value.Year, dtCalendar.Value.Month, dtCalendar.Value.Day, dtHour.Value.Hour, dtHour.Value.Minute, dtHour.Value.Second)
 
