@@ -333,14 +333,14 @@ Public Class frmFormatos
             If btnGuardar.Text = "Insertar" Then
 
                 ' Units are passed as text and are not converted here.
-                db.InsertArticulo(_articulo, txtDescripcion.Text, txtDescripcionTPV.Text, txtUnidades.Text, CInt(cboFormato.SelectedValue), CInt(cboRendimiento.SelectedValue), Stream.GetBuffer, CDec(txtTarifa1.Text), CDec(txtTarifa2.Text), CDec(txtTarifa3.Text), CDec(txtTarifa4.Text), chkKit.Checked, chkEstocable.Checked, chkEnTPV.Checked)
+                db.InsertArticulo(_articulo, txtDescripcion.Text, txtDescripcionTPV.Text, txtUnidades.Text, CInt(cboFormato.SelectedValue), CInt(cboRendimiento.SelectedValue), Stream.ToArray, CDec(txtTarifa1.Text), CDec(txtTarifa2.Text), CDec(txtTarifa3.Text), CDec(txtTarifa4.Text), chkKit.Checked, chkEstocable.Checked, chkEnTPV.Checked)
                 CargaArticulos()
 
             Else
 
                 ' The update takes its id from the selected row, so this branch depends on a row
                 ' being selected whenever the caption is not "Insertar".
-                db.UpdateArticulo(CInt(dgvFormatos.SelectedRows(0).Cells("id").Value), _articulo, txtDescripcion.Text, txtDescripcionTPV.Text, txtUnidades.Text, CInt(cboFormato.SelectedValue), CInt(cboRendimiento.SelectedValue), Stream.GetBuffer, CDec(txtTarifa1.Text), CDec(txtTarifa2.Text), CDec(txtTarifa3.Text), CDec(txtTarifa4.Text), chkKit.Checked, chkEstocable.Checked, chkEnTPV.Checked)
+                db.UpdateArticulo(CInt(dgvFormatos.SelectedRows(0).Cells("id").Value), _articulo, txtDescripcion.Text, txtDescripcionTPV.Text, txtUnidades.Text, CInt(cboFormato.SelectedValue), CInt(cboRendimiento.SelectedValue), Stream.ToArray, CDec(txtTarifa1.Text), CDec(txtTarifa2.Text), CDec(txtTarifa3.Text), CDec(txtTarifa4.Text), chkKit.Checked, chkEstocable.Checked, chkEnTPV.Checked)
                 CargaArticulos()
 
             End If
@@ -420,7 +420,9 @@ Public Class frmFormatos
     Private Sub btnMenu_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnMenu.Click
 
         Dim f As Form
-        f = NewForm(Me, Formulario.frmMenu, CInt(dgvFormatos.SelectedRows(0).Cells("id").Value), 0, 0, Nothing, Nothing, "", "", Nothing, 0D, False, 1, 0, False, "", "")
+        If dgvFormatos.SelectedRows.Count = 1 Then
+            f = NewForm(Me, Formulario.frmMenu, CInt(dgvFormatos.SelectedRows(0).Cells("id").Value), 0, 0, Nothing, Nothing, "", "", Nothing, 0D, False, 1, 0, False, "", "")
+        End If
 
     End Sub
 
@@ -524,9 +526,7 @@ Public Class frmFormatos
     ''' </history>
     Private Sub DesdeDiscoDuro()
 
-        ofdFoto.ShowDialog()
-
-        If ofdFoto.FileName <> String.Empty Then
+        If ofdFoto.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso ofdFoto.FileName <> String.Empty Then
 
             Dim Ancho As Integer = -1
             Dim Alto As Integer = -1
@@ -553,6 +553,10 @@ Public Class frmFormatos
                 Alto = (imagen.Height * 250) / imagen.Width
                 G.DrawImage(imagen, 0, CInt((250 - Alto) / 2), Ancho + 1, Alto + 1)
             End If
+
+            G.Dispose()
+            g2.Dispose()
+            imagen.Dispose()
 
             pbFoto.Image = bmp
 
@@ -590,6 +594,7 @@ Public Class frmFormatos
             Dim corriente As System.IO.MemoryStream = New System.IO.MemoryStream
 
             corriente.Write(CType(f.Tag, Galeria).Imagen, 0, CType(f.Tag, Galeria).Imagen.Length)
+            corriente.Position = 0
 
             Dim Alto As Integer = -1
             Dim Ancho As Integer = -1
@@ -613,6 +618,10 @@ Public Class frmFormatos
                 Alto = (imagen.Height * 250) / imagen.Width
                 G.DrawImage(imagen, 0, CInt((250 - Alto) / 2), Ancho + 1, Alto + 1)
             End If
+
+            G.Dispose()
+            g2.Dispose()
+            imagen.Dispose()
 
             pbFoto.Image = bmp
 
