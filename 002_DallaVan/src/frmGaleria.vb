@@ -49,6 +49,8 @@ Public Class frmGaleria
                 lvSelector.Items.Add(lvi)
             End If
 
+            il.Images.Add("0", My.Resources.Empty)
+
             For Each dr As DataRow In dt.Rows
                 Dim lvi As ListViewItem = Nothing
                 ' The item fields are read by position: column 0 is the ID, 1 the name, 3 the
@@ -57,6 +59,7 @@ Public Class frmGaleria
                 If CType(dr("Imagen"), Byte()).Length > 0 Then
                     Dim ms As New MemoryStream
                     ms.Write(dr.ItemArray(3), 0, CType(dr.ItemArray(3), Byte()).Length)
+                    ms.Position = 0
 
                     ' The picture is keyed by the row ID as text, and the tile on the next line
                     ' finds it by that same key rather than by an index.
@@ -114,6 +117,7 @@ Public Class frmGaleria
             If gal.Imagen IsNot Nothing Then
                 Dim ms As New MemoryStream
                 ms.Write(gal.Imagen, 0, gal.Imagen.Length)
+                ms.Position = 0
 
                 pbImagen.Image = New Drawing.Bitmap(ms)
             Else
@@ -151,7 +155,7 @@ Public Class frmGaleria
     End Sub
 
     Private Sub pbImagen_Click(ByVal sender As Object, ByVal e As EventArgs) Handles pbImagen.Click
-        ofdFileSelector.ShowDialog()
+        If ofdFileSelector.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
 
         If ofdFileSelector.FileName <> String.Empty Then
             Dim ancho As Integer = -1
@@ -176,12 +180,15 @@ Public Class frmGaleria
 
                 gdi.DrawImage(img_, 0, CInt((250 - ancho) / 2), alto + 1, ancho + 1)
             End If
+            gdi.Dispose()
+            g.Dispose()
+            img_.Dispose()
             pbImagen.Image = img_new
         End If
     End Sub
 
     Private Sub pbImagenNew_Click(ByVal sender As Object, ByVal e As EventArgs) Handles pbImagenNew.Click
-        ofdFileSelector.ShowDialog()
+        If ofdFileSelector.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
 
         If ofdFileSelector.FileName <> String.Empty Then
             Dim ancho As Integer = -1
@@ -203,6 +210,9 @@ Public Class frmGaleria
 
                 gdi.DrawImage(img_, 0, CInt((250 - ancho) / 2), alto + 1, ancho + 1)
             End If
+            gdi.Dispose()
+            g.Dispose()
+            img_.Dispose()
             pbImagenNew.Image = img_new
         End If
     End Sub
@@ -219,10 +229,15 @@ Public Class frmGaleria
 
                 Dim pb As New PictureBox
 
-                ' Files ending in "psd" are skipped; every other file in the folder is opened as a
-                ' bitmap.
-                If Not fichero.EndsWith("psd") Then
-                    Dim img_ = New Bitmap(fichero)
+                ' Files ending in "psd", in any case, are skipped, and so is any other file that
+                ' does not open as a bitmap.
+                If Not fichero.EndsWith("psd", StringComparison.OrdinalIgnoreCase) Then
+                    Dim img_ As Bitmap = Nothing
+                    Try
+                        img_ = New Bitmap(fichero)
+                    Catch ex As ArgumentException
+                        Continue For
+                    End Try
                     Dim img_new As New Bitmap(250, 250)
                     Dim g As Drawing.Graphics = Drawing.Graphics.FromImage(img_new)
                     g.Clear(Drawing.Color.White)
@@ -239,6 +254,9 @@ Public Class frmGaleria
 
                         gdi.DrawImage(img_, 0, CInt((250 - ancho) / 2), alto + 1, ancho + 1)
                     End If
+                    gdi.Dispose()
+                    g.Dispose()
+                    img_.Dispose()
                     pb.Image = img_new
 
 
@@ -251,7 +269,7 @@ Public Class frmGaleria
                     ' This keeps the file name without its folder and extension, so
                     ' "C:\fotos\pan.jpg" is stored as "pan".
                     Dim nombreFichero As String = IO.Path.GetFileName(fichero)
-                    db.InsertGaleria(nombreFichero.Substring(0, nombreFichero.LastIndexOf(".")), CType(Breadcrumb.Peek, Galeria).ID, ms.GetBuffer)
+                    db.InsertGaleria(nombreFichero.Substring(0, nombreFichero.LastIndexOf(".")), CType(Breadcrumb.Peek, Galeria).ID, ms.ToArray)
 
                 End If
             Next
@@ -283,7 +301,7 @@ Public Class frmGaleria
 
                 ' The item is saved under the folder now on screen, with the picture shown in
                 ' pbImagen encoded as JPEG.
-                db.UpdateGaleria(CType(lvSelector.SelectedItems.Item(0).Tag, Galeria).ID, CType(Breadcrumb.Peek, Galeria).ID, txtName.Text, ms.GetBuffer)
+                db.UpdateGaleria(CType(lvSelector.SelectedItems.Item(0).Tag, Galeria).ID, CType(Breadcrumb.Peek, Galeria).ID, txtName.Text, ms.ToArray)
 
                 LoadGaleria(CType(Breadcrumb.Peek, Galeria).ID)
 
@@ -304,7 +322,7 @@ Public Class frmGaleria
             End If
 
             ' The new item goes into the folder at the top of the breadcrumb.
-            db.InsertGaleria(txtNameNew.Text, CType(Breadcrumb.Peek, Galeria).ID, ms.GetBuffer)
+            db.InsertGaleria(txtNameNew.Text, CType(Breadcrumb.Peek, Galeria).ID, ms.ToArray)
 
             LoadGaleria(CType(Breadcrumb.Peek, Galeria).ID)
 
