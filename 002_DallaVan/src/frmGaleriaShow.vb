@@ -23,6 +23,7 @@ Public Class frmGaleriaShow
 
         Me.lvSelector.Items.Clear()
         il.Images.Clear()
+        il.Images.Add("0", My.Resources.Empty)
 
         Me.il.ImageSize = New Size(80, 80)
         Me.lvSelector.StateImageList = il
@@ -30,7 +31,7 @@ Public Class frmGaleriaShow
         Me.lvSelector.SmallImageList = il
 
         If (Not dtReg Is Nothing) Then
-            Dim ix As Integer = 0
+            Dim ix As Integer = il.Images.Count
             If ID_Padre <> 0 Then
                 il.Images.Add(My.Resources.Resources.Atras)
 
@@ -51,6 +52,7 @@ Public Class frmGaleriaShow
                     ' ms is left open because a Bitmap built from a stream reads from it for as
                     ' long as the Bitmap lives.
                     ms.Write(CType(row.ItemArray(3), Byte()), 0, CType(row.ItemArray(3), Byte()).Length)
+                    ms.Position = 0
 
                     'Añadimos la imagen del producto a la lista de imagenes
                     il.Images.Add(row.ItemArray(0).ToString(), New Bitmap(ms))
@@ -97,6 +99,8 @@ Public Class frmGaleriaShow
 
     Private Sub btnEditar_Click(sender As System.Object, e As System.EventArgs) Handles btnEditar.Click
         Dim frm As System.Windows.Forms.Form = NewForm(Me, Formulario.frmGaleria, 0, 0, 0, Nothing, Nothing, "", "", Nothing, 0D, False, 1, 0, False, "", "")
+        Breadcrumb.Clear()
+        Breadcrumb.Push(New Galeria(0, "Inicio", -1, Nothing, 0))
         LoadGalerias()
     End Sub
 
