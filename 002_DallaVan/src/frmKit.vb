@@ -89,7 +89,14 @@ Public Class frmKit
     ''' always ends with a blank row (ID 0, format -1) used to add a new ingredient.
     ''' </summary>
     Private Sub CargaIngredientes()
+        Dim anteriores(pnlIngredientes.Controls.Count - 1) As Control
+        pnlIngredientes.Controls.CopyTo(anteriores, 0)
         pnlIngredientes.Controls.Clear()
+        ' The previous rows are disposed once the current event has finished, because the row
+        ' that raised it may still be running its own code.
+        If anteriores.Length > 0 Then
+            Me.BeginInvoke(New Action(Of Control())(AddressOf LiberaControles), New Object() {anteriores})
+        End If
         Dim dtIngredientes As DataTable = db.GetIngredientesKit(_idArticulo)
         Dim auxIngredienteKit As MisControles.IngredienteKit
         Dim ub As Integer = 0
@@ -100,6 +107,11 @@ Public Class frmKit
         Next
         auxIngredienteKit = New MisControles.IngredienteKit(ub, _ingredientes, _unidades, 0, 0, 0, "", -1, 0, 0)
         AddIngrediente(auxIngredienteKit)
+    End Sub
+    Private Sub LiberaControles(ByVal controles As Control())
+        For Each ctl As Control In controles
+            ctl.Dispose()
+        Next
     End Sub
     ''' <summary>
     ''' An ID above 0 means the row already exists and is updated; otherwise it is inserted and
@@ -358,17 +370,18 @@ Public Class frmKit
             Dim Precio2 As Decimal = 0
             Dim Precio3 As Decimal = 0
             Dim Precio4 As Decimal = 0
+            Dim Unidades As Integer = If(IsNumeric(txtUnidades.Text), CInt(txtUnidades.Text), 1)
             If IsNumeric(rdr("Tarifa1")) Then
-                Precio1 = CDec(rdr("Tarifa1")) * CInt(txtUnidades.Text)
+                Precio1 = CDec(rdr("Tarifa1")) * Unidades
             End If
             If IsNumeric(rdr("Tarifa2")) Then
-                Precio2 = CDec(rdr("Tarifa2")) * CInt(txtUnidades.Text)
+                Precio2 = CDec(rdr("Tarifa2")) * Unidades
             End If
             If IsNumeric(rdr("Tarifa3")) Then
-                Precio3 = CDec(rdr("Tarifa3")) * CInt(txtUnidades.Text)
+                Precio3 = CDec(rdr("Tarifa3")) * Unidades
             End If
             If IsNumeric(rdr("Tarifa4")) Then
-                Precio4 = CDec(rdr("Tarifa4")) * CInt(txtUnidades.Text)
+                Precio4 = CDec(rdr("Tarifa4")) * Unidades
             End If
             ' A non-numeric or zero tariff counts as 0. When all four are 0, the grid is hidden
             ' instead of listing them.
