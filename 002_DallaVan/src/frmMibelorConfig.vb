@@ -85,8 +85,8 @@ Public Class frmMibelorConfig
         If Me.dgvCanon.SelectedRows.Count = 1 Then
             If Me.txtValorCanon.IsValid Then
                 Dim id As Integer = Me.dgvCanon.SelectedRows(0).Cells("id").Value
-                ' The fee is rounded the same way: "12.5" becomes 12 and "13.5" becomes 14.
-                db.UpdateCanon(id, CInt(Me.txtValorCanon.Text))
+                ' The fee uses CDec like the value, so it keeps its decimals.
+                db.UpdateCanon(id, CDec(Me.txtValorCanon.Text))
                 LoadCanon()
             Else
                 MessageBox.Show("Los datos no son correctos, por favor revíselos", "Datos incorrectos", MessageBoxButtons.OK, MessageBoxIcon.Error)
