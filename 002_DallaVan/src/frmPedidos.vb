@@ -11,12 +11,14 @@ Public Class frmPedidos
     End Sub
     ''' <summary>
     ''' Saves the keyboard's and panel's current layout before collapsing them, so ShowKeyboard
-    ''' restores whatever the last call here captured.
+    ''' restores the layout captured while the keyboard was last visible.
     ''' </summary>
     Private Sub HideKeyboard()
-        KeyboardLocation = Me.Teclado.Location
-        KeyboardHeight = Me.Teclado.Height
-        PanelHeight = Me.Panel1.Height
+        If Me.Teclado.Height > 0 Then
+            KeyboardLocation = Me.Teclado.Location
+            KeyboardHeight = Me.Teclado.Height
+            PanelHeight = Me.Panel1.Height
+        End If
         ' Moving the keyboard to the form's height pushes it below the visible area.
         Teclado.Top = Me.Height
         Teclado.Height = 0
