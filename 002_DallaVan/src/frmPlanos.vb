@@ -152,6 +152,7 @@ Public Class frmPlanos
             Com = CInt(txtComensales.Text)
         End If
         GuardarPlano(_idZona, txtPlano.Text, Com, nuevo, chkActivo.Checked, Zona, _idPlano)
+        If String.IsNullOrEmpty(txtPlano.Text) Then Exit Sub
         CargaCombo()
         If cboPlanos.SelectedItem IsNot Nothing Then
             Dim d As DataTable = db.GetDetallePlano(DirectCast(cboPlanos.SelectedItem, objPlano).id)
@@ -165,6 +166,7 @@ Public Class frmPlanos
             ' id.
             If Nuevo Then
                 idPlano = db.InsertPlano(idZona, NombrePlano, _Comensales)
+                _idPlano = idPlano
                 If Activo Then db.UpdatePlanoActivo(idZona, idPlano)
             Else
                 db.UpdatePlano(idPlano, NombrePlano, _Comensales, Activo)
