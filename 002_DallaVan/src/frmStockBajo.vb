@@ -164,18 +164,18 @@ Public Class frmStockBajo
         If ((cboAlmacen.SelectedItem Is Nothing OrElse cboAlmacen.SelectedValue = -1) And (cboFamilia.SelectedItem Is Nothing OrElse cboFamilia.Text = String.Empty)) Then
             html += "<h2>Stocks bajo mínimos en todos los almacenes / Todas las familias</h2>"
         ElseIf (cboAlmacen.SelectedItem Is Nothing OrElse cboAlmacen.SelectedValue = -1) Then
-            html += String.Format("<h2>Stocks bajo mínimos en todos los almacenes / Familia '{0}'</h2>", cboFamilia.Text)
+            html += String.Format("<h2>Stocks bajo mínimos en todos los almacenes / Familia '{0}'</h2>", System.Net.WebUtility.HtmlEncode(cboFamilia.Text))
         ElseIf (cboFamilia.SelectedItem Is Nothing OrElse cboFamilia.Text = String.Empty) Then
-            html += String.Format("<h2>Stocks bajo mínimos en el almacén '{0}' / Todas las familias</h2>", cboAlmacen.Text)
+            html += String.Format("<h2>Stocks bajo mínimos en el almacén '{0}' / Todas las familias</h2>", System.Net.WebUtility.HtmlEncode(cboAlmacen.Text))
         Else
-            html += String.Format("<h2>Stocks bajo mínimos en el almacén '{0}' / Familia '{1}'</h2>", cboAlmacen.Text, cboFamilia.Text)
+            html += String.Format("<h2>Stocks bajo mínimos en el almacén '{0}' / Familia '{1}'</h2>", System.Net.WebUtility.HtmlEncode(cboAlmacen.Text), System.Net.WebUtility.HtmlEncode(cboFamilia.Text))
         End If
 
         html += "<table><thead><tr><th>Artículo</th><th>Familia</th><th>Almacén</th><th>Stock actual</th><th>Stock mínimo</th></tr></thead><tbody>"
 
         ' Grid rows follow the current RowFilter, so the printout holds only what is on screen.
         For Each r As DataGridViewRow In dgvStock.Rows
-            html += String.Format("<tr><td>{0}</td><td>{1}</td><td>{2}</td><td>{3}</td><td>{4}</td></tr>", r.Cells("Descripcion").Value, r.Cells("Familia").Value, r.Cells("Almacen").Value, r.Cells("Stock Actual").Value, r.Cells("Stock Mínimo").Value)
+            html += String.Format("<tr><td>{0}</td><td>{1}</td><td>{2}</td><td>{3}</td><td>{4}</td></tr>", System.Net.WebUtility.HtmlEncode(Convert.ToString(r.Cells("Descripcion").Value)), System.Net.WebUtility.HtmlEncode(Convert.ToString(r.Cells("Familia").Value)), System.Net.WebUtility.HtmlEncode(Convert.ToString(r.Cells("Almacen").Value)), r.Cells("Stock Actual").Value, r.Cells("Stock Mínimo").Value)
         Next
 
         html += "</tbody></table>"
