@@ -30,6 +30,7 @@ Public Class frmStockMinimos
         LoadArticulos()
         LoadAlmacenes()
         cargado = True
+        Dim idFormatoBuscado As Integer = _idArticuloFormato
 
         If _idArticulo > 0 Then
             Dim i As Integer = 0
@@ -44,10 +45,10 @@ Public Class frmStockMinimos
 
         ' This runs after the article search, so when both ids are given, the article-format match
         ' decides the selection.
-        If _idArticuloFormato > 0 Then
+        If idFormatoBuscado > 0 Then
             Dim i As Integer = 0
             For Each item As ArticuloEstocable In Me.cboArticulos.Items
-                If item.idArticuloFormato = _idArticuloFormato Then
+                If item.idArticuloFormato = idFormatoBuscado Then
                     Me.cboArticulos.SelectedIndex = i
                     Exit For
                 End If
@@ -126,8 +127,7 @@ Public Class frmStockMinimos
             End Select
         Next
 
-        ' On an empty grid, or an unknown Tipo, no case matches, so lbMinimo keeps its previous
-        ' text.
+        ' On an empty grid, or an unknown Tipo, no case matches, so lbMinimo is cleared.
         Select Case tipo
             Case "Unitario"
                 lbMinimo.Text = String.Format("{0} unidades", FormatNumber(suma, 2))
@@ -135,6 +135,8 @@ Public Class frmStockMinimos
                 lbMinimo.Text = String.Format("{0} kilos", FormatNumber(suma, 2))
             Case "Volumen"
                 lbMinimo.Text = String.Format("{0} litros", FormatNumber(suma, 2))
+            Case Else
+                lbMinimo.Text = String.Empty
         End Select
     End Sub
 
