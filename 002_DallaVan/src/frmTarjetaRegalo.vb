@@ -174,6 +174,7 @@ Public Class frmTarjetaRegalo
         If frm.Tag IsNot Nothing AndAlso TypeOf frm.Tag Is Integer Then
             AddArticulo(frm.Tag)
             LoadArticulos()
+            CalcularCoste()
         End If
         frm.Dispose()
     End Sub
@@ -207,6 +208,7 @@ Public Class frmTarjetaRegalo
         If dgvArticulos.SelectedRows.Count = 1 Then
             DeleteArticulo(dgvArticulos.SelectedRows(0).Cells("idArticulo").Value)
             LoadArticulos()
+            CalcularCoste()
         End If
     End Sub
 End Class
