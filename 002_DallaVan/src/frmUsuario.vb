@@ -101,9 +101,7 @@ Public Class frmUsuario
 
     Private Sub pbFoto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbFoto.Click
 
-        ofdFoto.ShowDialog()
-
-        If ofdFoto.FileName <> String.Empty Then
+        If ofdFoto.ShowDialog() = DialogResult.OK AndAlso ofdFoto.FileName <> String.Empty Then
             Dim bmp As Bitmap
             Dim ancho = -1
             Dim alto = -1
@@ -127,6 +125,10 @@ Public Class frmUsuario
                 alto = CInt((bmp.Height * 250) / bmp.Width)
                 g.DrawImage(bmp, 0, CInt((250 - alto) / 2), ancho + 1, alto + 1)
             End If
+
+            g.Dispose()
+            FondoGr.Dispose()
+            bmp.Dispose()
 
             pbFoto.Image = fondo
 
@@ -180,7 +182,7 @@ Public Class frmUsuario
         If _id = 0 Then
             If txtNombre.IsValid And txtPassword.IsValid Then
 
-                Dim resultadoInsert = db.InsertUsuario(txtNombre.Text, txtTelefono.Text, txtPassword.Text, ms.GetBuffer)
+                Dim resultadoInsert = db.InsertUsuario(txtNombre.Text, txtTelefono.Text, txtPassword.Text, ms.ToArray)
 
                 For Each permiso As Permiso In cklPermisos.CheckedItems
                     db.InsertPermisosUsuario(resultadoInsert, permiso.ID)
@@ -198,7 +200,7 @@ Public Class frmUsuario
             End If
         Else
             If txtNombre.IsValid And txtPassword.IsValid Then
-                db.UpdateUsuario(_id, txtNombre.Text, txtTelefono.Text, txtPassword.Text, ms.GetBuffer)
+                db.UpdateUsuario(_id, txtNombre.Text, txtTelefono.Text, txtPassword.Text, ms.ToArray)
 
                 db.DeletePermisosUsuario(_id)
                 For Each permiso As Permiso In cklPermisos.CheckedItems
