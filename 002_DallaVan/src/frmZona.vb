@@ -55,12 +55,14 @@ Public Class frmZona
                     cboTarifas.SelectedValue = .Item("idTarifa").ToString
                     lbPlano.Text = .Item("Plano activo").ToString
                     chkCanon.Checked = CBool(.Item("Canon"))
-                    ' A null idPlanoActivo leaves _plano unchanged, and the preview loads only
-                    ' when _plano is above 0.
+                    ' A null idPlanoActivo sets _plano to 0, and the preview then shows no plan.
+                    _plano = 0
                     If Not IsDBNull(.Item("idPlanoActivo")) Then _plano = CInt(.Item("idPlanoActivo"))
                     If _plano > 0 Then
                         Dim dtPlano As DataTable = db.GetDetallePlano(_plano)
                         Zona.LoadPlano(dtPlano, False, True)
+                    Else
+                        Zona.LoadPlano(New DataTable(), False, True)
                     End If
 
                 End With
