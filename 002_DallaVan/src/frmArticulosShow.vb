@@ -23,8 +23,8 @@ Public Class frmArticulosShow
     End Sub
 
     Private Sub txtBuscar_KeyUp(sender As Object, e As KeyEventArgs) Handles txtBuscar.KeyUp
-        ' Apostrophes are doubled so the text does not break the filter expression.
-        dv.RowFilter = String.Format("Descripcion LIKE '%{0}%' OR Familia LIKE '%{0}%'", txtBuscar.Text.Replace("'", "''"))
+        ' Apostrophes are doubled and wildcards bracketed so the text does not break the filter.
+        dv.RowFilter = String.Format("Descripcion LIKE '%{0}%' OR Familia LIKE '%{0}%'", EscaparFiltro(txtBuscar.Text))
     End Sub
 
     Private Sub btSeleccionar_Click(sender As Object, e As EventArgs) Handles btSeleccionar.Click

@@ -32,7 +32,7 @@ Public Class frmClientes
     End Sub
 
     Private Sub txtBuscar_KeyUp(sender As Object, e As KeyEventArgs) Handles txtBuscar.KeyUp
-        dv.RowFilter = String.Format("Nombre LIKE '%{0}%' OR Empresa LIKE '%{0}%' OR `Persona de contacto` LIKE '%{0}%' OR Telefono LIKE '%{0}%'", txtBuscar.Text.Replace("'", "''"))
+        dv.RowFilter = String.Format("Nombre LIKE '%{0}%' OR Empresa LIKE '%{0}%' OR `Persona de contacto` LIKE '%{0}%' OR Telefono LIKE '%{0}%'", EscaparFiltro(txtBuscar.Text))
     End Sub
 
     ''' <summary>

@@ -45,7 +45,7 @@ Public Class frmSocios
 
     Private Sub Filtrar() Handles txtBuscar.KeyUp, cboFiltro.SelectedIndexChanged
         If dv Is Nothing Then Exit Sub
-        Dim filtro As String = String.Format("(Nombre LIKE '%{0}%' OR Empresa LIKE '%{0}%' OR `Persona de contacto` LIKE '%{0}%' OR Telefono LIKE '%{0}%')", txtBuscar.Text.Replace("'", "''"))
+        Dim filtro As String = String.Format("(Nombre LIKE '%{0}%' OR Empresa LIKE '%{0}%' OR `Persona de contacto` LIKE '%{0}%' OR Telefono LIKE '%{0}%')", EscaparFiltro(txtBuscar.Text))
         If CInt(cboFiltro.SelectedValue) > 0 Then filtro &= " AND TipoSocio = " & CInt(cboFiltro.SelectedValue)
         dv.RowFilter = filtro
     End Sub

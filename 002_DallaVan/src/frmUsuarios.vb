@@ -20,7 +20,7 @@ Public Class frmUsuarios
     End Sub
 
     Private Sub Filtrar()
-        Dim filtro As String = String.Format("Nombre LIKE '%{0}%'", txtBuscar.Text.Replace("'", "''"))
+        Dim filtro As String = String.Format("Nombre LIKE '%{0}%'", EscaparFiltro(txtBuscar.Text))
         If UsuarioLogueado.ID < 6666 AndAlso Not CompruebaPermisos(Permisos.VerUsuariosSuperiores) Then filtro &= " AND Superior = 'No'"
         dv.RowFilter = filtro
     End Sub
