@@ -122,11 +122,11 @@ Public Class frmCaducados
         If (cboAlmacen.SelectedItem Is Nothing OrElse cboAlmacen.SelectedValue = -1) And (cboFamilia.SelectedItem Is Nothing OrElse cboFamilia.Text = String.Empty) Then
             s += "<h2>Elaboraciones caducadas o próximas a caducar en todos los almacenes / Todas las familias</h2>"
         ElseIf cboAlmacen.SelectedItem Is Nothing OrElse cboAlmacen.SelectedValue = -1 Then
-            s += String.Format("<h2>Elaboraciones caducadas o próximas a caducar en todos los almacenes / Familia '{0}'</h2>", cboFamilia.Text)
+            s += String.Format("<h2>Elaboraciones caducadas o próximas a caducar en todos los almacenes / Familia '{0}'</h2>", System.Net.WebUtility.HtmlEncode(cboFamilia.Text))
         ElseIf cboFamilia.SelectedItem Is Nothing OrElse cboFamilia.Text = String.Empty Then
-            s += String.Format("<h2>Elaboraciones caducadas o próximas a caducar en el almacén '{0}' / Todas las familias</h2>", cboAlmacen.Text)
+            s += String.Format("<h2>Elaboraciones caducadas o próximas a caducar en el almacén '{0}' / Todas las familias</h2>", System.Net.WebUtility.HtmlEncode(cboAlmacen.Text))
         Else
-            s += String.Format("<h2>Elaboraciones caducadas o próximas a caducar en el almacén '{0}' / Familia '{1}'</h2>", cboAlmacen.Text, cboFamilia.Text)
+            s += String.Format("<h2>Elaboraciones caducadas o próximas a caducar en el almacén '{0}' / Familia '{1}'</h2>", System.Net.WebUtility.HtmlEncode(cboAlmacen.Text), System.Net.WebUtility.HtmlEncode(cboFamilia.Text))
         End If
         s += "<table><thead><tr><th>Artículo</th><th>Familia</th><th>Almacén</th><th>Cantidad</th><th>Elaboración</th><th>Caducidad</th></tr></thead><tbody>"
 
@@ -134,7 +134,7 @@ Public Class frmCaducados
         ' what is on screen.
         For Each r As DataGridViewRow In dgvStock.Rows
             s += String.Format("<tr><td>{0}</td><td>{1}</td><td>{2}</td><td>{3}</td><td>{4}</td><td>{5}</td></tr>", _
-                                    r.Cells("Descripcion").Value, r.Cells("Familia").Value, r.Cells("Almacen").Value, _
+                                    System.Net.WebUtility.HtmlEncode(Convert.ToString(r.Cells("Descripcion").Value)), System.Net.WebUtility.HtmlEncode(Convert.ToString(r.Cells("Familia").Value)), System.Net.WebUtility.HtmlEncode(Convert.ToString(r.Cells("Almacen").Value)), _
                                         r.Cells("Cantidad").Value, r.Cells("Elaboracion").Value, r.Cells("Caducidad").Value)
         Next
 
