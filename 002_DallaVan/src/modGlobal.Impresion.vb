@@ -164,13 +164,13 @@ Partial Module modGlobal
         html.Append("table { border-spacing: 0; border-collapse: collapse; color:#323232; background:#DADADA; border-left:#323232 1px solid; min-width:100%; width:100%; }")
         html.Append("table td { white-space:nowrap; padding:3px; border-bottom: 1px solid #323232; border-right: 1px solid #323232; }")
         html.Append("table th { white-space:nowrap; padding:3px; border-bottom: 2px solid #323232; border-right: 2px solid #323232; }")
-        html.AppendFormat("</style></head><body><h2>{0}</h2>{1}<table><thead><tr>", Titulo, HtmlExtra)
+        html.AppendFormat("</style></head><body><h2>{0}</h2>{1}<table><thead><tr>", System.Net.WebUtility.HtmlEncode(Titulo), HtmlExtra)
         columnas.ForEach(Sub(c) html.AppendFormat("<th>{0}</th>", c.HeaderText))
         html.Append("</tr></thead><tbody>")
         For Each r As DataGridViewRow In dgv.Rows
             If r.IsNewRow OrElse Not r.Visible Then Continue For
             html.Append("<tr>")
-            columnas.ForEach(Sub(c) html.AppendFormat("<td>{0}</td>", r.Cells(c.Index).FormattedValue))
+            columnas.ForEach(Sub(c) html.AppendFormat("<td>{0}</td>", System.Net.WebUtility.HtmlEncode(Convert.ToString(r.Cells(c.Index).FormattedValue))))
             html.Append("</tr>")
         Next
         Return html.Append("</tbody></table></body></html>").ToString()
