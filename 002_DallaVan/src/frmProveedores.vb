@@ -71,6 +71,8 @@ Public Class frmProveedores
                 db.UpdateProveedor(CInt(dgvProveedores.SelectedRows(0).Cells("id").Value), txtNombre.Text, txtCIF.Text, txtTelefono.Text, txtTelefono2.Text, _
                                    txtFax.Text, txtDireccion.Text, txtLocalidad.Text, txtProvincia.Text, txtPais.Text, txtPersona.Text, txtEmail.Text, _
                                    txtWeb.Text, txtObservaciones.Text)
+            Else
+                Return
             End If
 
             MessageBox.Show("La operación se ha realizado", "Operación finalizada", MessageBoxButtons.OK, MessageBoxIcon.Information)
