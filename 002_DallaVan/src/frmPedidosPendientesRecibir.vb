@@ -111,11 +111,12 @@ Public Class frmPedidosPendientesRecibir
             txtObservaciones.Text = tabla.Rows(0)("Observaciones").ToString
             cboFormatos.SelectedValue = tabla.Rows(0)("idFormato").ToString
             cboProveedor.SelectedValue = tabla.Rows(0)("Proveedor").ToString
-            dtFecha.Value = Date.Now
+            Dim ahora As DateTime = Date.Now
+            dtFecha.Value = ahora
             ' cboHora and cboMinutos are DropDownList with items "00".."59", so Text must match an
             ' item exactly. For example, 9 becomes "09".
-            cboHora.Text = Date.Now.Hour.ToString.PadLeft(2, "0"c)
-            cboMinutos.Text = Date.Now.Minute.ToString.PadLeft(2, "0"c)
+            cboHora.Text = ahora.Hour.ToString.PadLeft(2, "0"c)
+            cboMinutos.Text = ahora.Minute.ToString.PadLeft(2, "0"c)
             optEncargo.Checked = CBool(tabla.Rows(0)("EsEncargo"))
             optLocal.Checked = Not CBool(tabla.Rows(0)("EsEncargo"))
             Select Case _tipo
