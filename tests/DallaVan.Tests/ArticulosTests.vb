@@ -282,6 +282,8 @@ Public Class ArticulosTests
                 CType(ingrediente(k, 1).Controls.Find("btBorrar", True)(0), Button).PerformClick()
                 Dim panel As Control = k.Controls.Find("pnlIngredientes", True)(0)
                 filas = panel.Controls.Cast(Of Control)().Where(Function(r) panel.ClientRectangle.Contains(r.Bounds)).Count()
+                Caja(k, "txtUnidades").Text = ""
+                Pulsa(k, "btCalcular_Click")
                 Caja(k, "txtUnidades").Text = "5"
                 Pulsa(k, "btCalcular_Click")
                 coste = Caja(k, "txtCoste").Text

@@ -289,6 +289,11 @@ Public Class CobroTests
                                           contado = Modal.Control(Of Label)(f, "lbNombreCliente").Text
                                       End Sub),
                            EnPantalla(Sub(f)
+                                          ' Un corchete se busca tal cual y un clic en la cabecera no elige la fila.
+                                          Teclea(f, "txtBuscar", "[")
+                                          Teclea(f, "txtBuscar", nombre)
+                                          Selecciona(f, "dgvClientes", "id", cliente)
+                                          Llama(f, "dgvClientes_CellClick", New DataGridViewCellEventArgs(1, -1))
                                           EligeCliente(f, nombre, cliente)
                                           filas = Modal.Control(Of DataGridView)(f, "dgvClientes").Rows.Count
                                       End Sub), Modal.Si,

@@ -429,7 +429,7 @@ Public Class ConfiguracionTests
     Public Sub MibelorYCanonGuardadosPorTipo()
         Terminal()
         Dim antes As String = CStr(Valor("SELECT CONCAT_WS('|', A.Asignacion, C.Caducidad, V.Valor, (SELECT Canon FROM tpv_canon WHERE id = 4)) FROM tpv_mibelor_asignacion A, tpv_mibelor_caducidad C, tpv_mibelor_valor V WHERE A.TipoSocio = 3 AND C.TipoSocio = 3 AND V.TipoSocio = 3"))
-        Dim despues As String = Nothing
+        Dim despues As String = Nothing, canon As String = Nothing
         Try
             Dim modal As New Modal(
                 EnPantalla(Sub(f)
@@ -444,6 +444,11 @@ Public Class ConfiguracionTests
                                Escribe(f, "txtValorCanon", "35")
                                Pulsa(f, "btGuardarCanon")
                                despues = CStr(Valor("SELECT CONCAT_WS('|', A.Asignacion, C.Caducidad, V.Valor, (SELECT Canon FROM tpv_canon WHERE id = 4)) FROM tpv_mibelor_asignacion A, tpv_mibelor_caducidad C, tpv_mibelor_valor V WHERE A.TipoSocio = 3 AND C.TipoSocio = 3 AND V.TipoSocio = 3"))
+                               ' El canon guarda sus céntimos.
+                               Selecciona(f, "dgvCanon", "id", 4)
+                               Escribe(f, "txtValorCanon", "12.5")
+                               Pulsa(f, "btGuardarCanon")
+                               canon = CStr(Valor("SELECT Canon FROM tpv_canon WHERE id = 4"))
                            End Sub),
                 Modal.Aceptar)
             NewForm(Nothing, Formulario.frmMibelorConfig)
@@ -451,6 +456,7 @@ Public Class ConfiguracionTests
             Assert.Null(fallo)
             Assert.Equal({"frmMibelorConfig", "Datos incorrectos"}, modal.Vistos.ToArray())
             Assert.Equal("2|120|25.50|35.00", despues)
+            Assert.Equal("12.50", canon)
         Finally
             Dim v As String() = antes.Split("|"c)
             Inserta("UPDATE tpv_mibelor_asignacion SET Asignacion = ?p0 WHERE TipoSocio = 3", v(0))

@@ -131,6 +131,21 @@ Public Class MenuYPlanosTests
     ' ---------------------------------------------------------------- Menú General y caja
 
     <Fact>
+    Public Sub AbrirSesionCuadraMilOMasEuros()
+        Terminal()
+        Inserta("UPDATE tpv_tpvs SET Efectivo = 1500 WHERE id = ?p0", idTPV)
+        Try
+            Using f As New frmAbrirSesion()
+                f.Show()
+                Teclea(f, "txt500", "1500")
+                Assert.Equal(Color.FromArgb(54, 69, 88), Modal.Control(Of TextBox)(f, "txtObjetivo").ForeColor)
+            End Using
+        Finally
+            Inserta("UPDATE tpv_tpvs SET Efectivo = 150 WHERE id = ?p0", idTPV)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub AbrirSesionGuardaElRecuentoYAbreLasMesas()
         Terminal()
         UsuarioLogueado = New Usuario(idCamarero)
@@ -554,6 +569,19 @@ Public Class MenuYPlanosTests
         Assert.Equal(idPlano, CInt(Valor("SELECT idPlanoActivo FROM tpv_zonas WHERE id = ?p0", idZona)))
         Assert.Equal(4L, Valor("SELECT COUNT(*) FROM tpv_planos_detalle WHERE idPlano = ?p0", idPlano))
 
+        ' Un plano nuevo, creado con otro a la vista, queda elegido al guardarlo.
+        Using f As New frmPlanos(idZona, idPlano)
+            f.Show()
+            Modal.Control(Of Button)(f, "btnNuevo").PerformClick()
+            Modal.Control(Of TextBox)(f, "txtPlano").Text = "Plano otoño MyP"
+            Modal.Control(Of TextBox)(f, "txtComensales").Text = "4"
+            Dim avisos As New Modal(Modal.Aceptar, Modal.No)
+            Modal.Control(Of Button)(f, "btnGuardar").PerformClick()
+            Assert.Equal("Plano otoño MyP", Modal.Control(Of TextBox)(f, "txtPlano").Text)
+            f.Close()
+            avisos.Termina()
+        End Using
+
         Using f As New frmPlanos(idZona, idPlano)
             f.Show()
             Assert.Equal("Plano verano MyP", Modal.Control(Of TextBox)(f, "txtPlano").Text)
@@ -659,6 +687,16 @@ Public Class MenuYPlanosTests
         End Using
         Assert.Equal(nombre & " B|2|0", Valor("SELECT CONCAT(Nombre, '|', idTarifa, '|', Canon) FROM tpv_zonas WHERE id = ?p0", idNueva))
         Assert.Equal(idTPV2.ToString, Valor(tpvs, idNueva))
+
+        ' Sin ningún TPV marcado, la zona se queda sin ninguno.
+        Using f As New frmZona(Config.IdRestaurante, idNueva)
+            f.Show()
+            marca(f, idTPV2, False)
+            Dim avisos As New Modal(Modal.Aceptar)
+            Modal.Control(Of Button)(f, "btnGuardar").PerformClick()
+            avisos.Termina()
+        End Using
+        Assert.Equal(0, CInt(Valor(tpvs, idNueva)))
         Inserta("UPDATE tpv_zonas SET Borrada = 1 WHERE id = ?p0", idNueva)
     End Sub
 

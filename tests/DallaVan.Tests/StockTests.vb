@@ -145,6 +145,16 @@ Public Class StockTests
         Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM tpv_almacenes WHERE id = ?p0", id)))
         Assert.Null(Fila(dgv, "id", id))
         f.Close()
+
+        ' Abierto desde otro restaurante, crea el almacén en ese.
+        Dim otro As Integer = Inserta("INSERT INTO tpv_restaurante (id_empresa, Nombre) VALUES (?p0, ?p1)", Config.IdEmpresa, Unico("Local"))
+        f = New frmAlmacenes(otro)
+        f.Show()
+        Pulsa(f, "btnNuevo_Click")
+        Texto(f, "txtNombre").Text = nombres(1) & " 2"
+        PulsaCon(f, "btnGuardar_Click", Modal.Aceptar)
+        Assert.Equal(otro, CInt(Valor("SELECT id_restaurante FROM tpv_almacenes WHERE Nombre = ?p0", nombres(1) & " 2")))
+        f.Close()
     End Sub
 
     <Fact>
