@@ -86,7 +86,15 @@ Public Class ArticulosTests
     ''' </summary>
     Private Shared Function Fichero(ByVal Ruta As String) As Action(Of Form)
         Return Sub(d)
-                   d.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown AndAlso c.GetType() Is GetType(ComboBox)).Text = Ruta
+                   ' Mono's dialog draws the thumbnails of a folder's pictures on a thread that waits
+                   ' for this one, and Open pressed meanwhile leaves both waiting for ever: the file
+                   ' to open goes under a name that is not a picture's.
+                   Dim copia As String = Ruta
+                   If IO.File.Exists(Ruta) Then
+                       copia = IO.Path.ChangeExtension(Ruta, ".dat")
+                       IO.File.Move(Ruta, copia)
+                   End If
+                   d.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown AndAlso c.GetType() Is GetType(ComboBox)).Text = copia
                    d.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
                End Sub
     End Function
