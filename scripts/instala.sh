@@ -1,7 +1,7 @@
 #!/usr/bin/env bash
 # Installs the prerequisites (Debian), starts MariaDB and CUPS with the PDF printer queue, creates
 # the application user and the databases dallavan (only when missing) and dallavan_test (always
-# reloaded) from 002_DallaVan/db/schema.sql.
+# reloaded) from DallaVan/db/schema.sql.
 set -euo pipefail
 cd "$(dirname "$0")/.."
 
@@ -26,10 +26,10 @@ service cups start >/dev/null
 lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_noopt.ppd -E
 bash stubs/correo.sh
 
-mariadb -uroot < 002_DallaVan/db/usuario.sql
+mariadb -uroot < DallaVan/db/usuario.sql
 if ! mariadb -uroot -e "USE dallavan" 2>/dev/null; then
   mariadb -uroot -e "CREATE DATABASE dallavan"
-  mariadb -uroot dallavan < 002_DallaVan/db/schema.sql
+  mariadb -uroot dallavan < DallaVan/db/schema.sql
 fi
 mariadb -uroot -e "DROP DATABASE IF EXISTS dallavan_test; CREATE DATABASE dallavan_test"
-mariadb -uroot dallavan_test < 002_DallaVan/db/schema.sql
+mariadb -uroot dallavan_test < DallaVan/db/schema.sql

@@ -1,7 +1,7 @@
 Imports Xunit
 
 ''' <summary>
-''' Floor plan: PanelContenedor places the rows of GetDetallePlano as Mesa controls (001_Mesa) and
+''' Floor plan: PanelContenedor places the rows of GetDetallePlano as Mesa controls (Mesa) and
 ''' reports a click on a table to the TPV screens.
 ''' </summary>
 Public Class ControlesPlanoTests

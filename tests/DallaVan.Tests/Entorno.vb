@@ -2,7 +2,7 @@ Imports MySql.Data.MySqlClient
 Imports DallaVan
 
 ''' <summary>
-''' Test terminal on the test database (loaded from 002_DallaVan/db/schema.sql): a company with
+''' Test terminal on the test database (loaded from DallaVan/db/schema.sql): a company with
 ''' one restaurant, warehouse, zone and the terminal TEST-TPV registered, as the program's own
 ''' screens would leave them. Prepara is idempotent; every test calls it first.
 ''' </summary>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Floor plan of a zone: one Mesa (001_Mesa) per row of GetDetallePlano. In TPV mode a click on a
+''' Floor plan of a zone: one Mesa (Mesa) per row of GetDetallePlano. In TPV mode a click on a
 ''' table raises ClickEnMesa, or ends the pending mode (MesaDisponible, Traspaso, Unir, Dividir).
 ''' Events are raised once the click is over, because every handler reloads the plan.
 ''' </summary>
