@@ -137,7 +137,7 @@ Public Class ArticulosTests
     '--- Artículos ---------------------------------------------------------------------------------
 
     ''' <summary>
-    ''' J91-J93, J106: a new article of consumption needs a description; family picked in a
+    ''' A new article of consumption needs a description; family picked in a
     ''' subcategory of frmCategoriasShow, picture from disk (cropped to 250x250), purchase format,
     ''' restaurant; then edited: everything reads back, and the changes are saved.
     ''' </summary>
@@ -209,7 +209,7 @@ Public Class ArticulosTests
     End Sub
 
     ''' <summary>
-    ''' J95-J98: formats of an oil bought in litres: an empty description is refused, two formats
+    ''' Formats of an oil bought in litres: an empty description is refused, two formats
     ''' added, one re-priced, one deleted; Modificadores opens for the selected row.
     ''' </summary>
     <Fact>
@@ -254,7 +254,7 @@ Public Class ArticulosTests
     End Sub
 
     ''' <summary>
-    ''' J99-J102: the recipe of an elaboration (frmFormatos → Kit): flour and egg added, a row
+    ''' The recipe of an elaboration (frmFormatos → Kit): flour and egg added, a row
     ''' without ingredient refused, the flour changed, the egg removed; 5 units costed with the
     ''' margins of its tariffs; the preparation sheet; an order between two warehouses, refused
     ''' first without warehouses.
@@ -328,7 +328,7 @@ Public Class ArticulosTests
     End Sub
 
     ''' <summary>
-    ''' J103-J105, J111: a category created with an image picked in frmGaleriaShow, a child inside
+    ''' A category created with an image picked in frmGaleriaShow, a child inside
     ''' it; Guardar with nothing selected is refused, so is deleting the parent while it has a
     ''' child; the child renamed and deleted.
     ''' </summary>
@@ -376,7 +376,7 @@ Public Class ArticulosTests
     End Sub
 
     ''' <summary>
-    ''' J107-J110: a gallery folder inserted with a picture from disk, renamed with another; the
+    ''' A gallery folder inserted with a picture from disk, renamed with another; the
     ''' built-in image is locked; BULK imports a folder's pictures (not the .psd) into it under
     ''' their file names; the folder cannot go while it has children, a child can.
     ''' </summary>
@@ -450,7 +450,7 @@ Public Class ArticulosTests
     End Function
 
     ''' <summary>
-    ''' J114-J115: the sales of one waiter in March 2020, per day, filtered by payment method and by
+    ''' The sales of one waiter in March 2020, per day, filtered by payment method and by
     ''' members, with their total; saved as a web page.
     ''' </summary>
     <Fact>
@@ -493,7 +493,7 @@ Public Class ArticulosTests
     End Sub
 
     ''' <summary>
-    ''' J116: canon charged on one day per event category, for all zones and for one zone (a
+    ''' Canon charged on one day per event category, for all zones and for one zone (a
     ''' terminal of its own with its zone, seen by the administrator 6666); the last day counts whole.
     ''' </summary>
     <Fact>
@@ -534,7 +534,7 @@ Public Class ArticulosTests
     End Sub
 
     ''' <summary>
-    ''' J117-J118: members found by text and by member type (not the plain client); a double click
+    ''' Members found by text and by member type (not the plain client); a double click
     ''' opens the member's Mibelor history.
     ''' </summary>
     <Fact>
@@ -570,7 +570,7 @@ Public Class ArticulosTests
     End Sub
 
     ''' <summary>
-    ''' J119-J120: a stored partial close in the X list (no details there) and the closed session in
+    ''' A stored partial close in the X list (no details there) and the closed session in
     ''' the Z list, whose details open frmX on that session; the Z list saved as a web page.
     ''' </summary>
     <Fact>
@@ -611,7 +611,7 @@ Public Class ArticulosTests
     End Sub
 
     ''' <summary>
-    ''' J121 and the way to the reports: each button of frmInformes opens its report.
+    ''' The way to the reports: each button of frmInformes opens its report.
     ''' </summary>
     <Fact>
     Public Sub InformesAbreCadaInforme()

@@ -160,7 +160,7 @@ Public Class CobroTests
     End Function
 
     ''' <summary>
-    ''' J30, J35: the bill prints before paying; 10 € cash is refused for 16.50, 20 € is charged
+    ''' The bill prints before paying; 10 € cash is refused for 16.50, 20 € is charged
     ''' with 3.50 change: the drawer opens each time, the ticket closes, the table is marked 3, the
     ''' receipt prints.
     ''' </summary>
@@ -196,7 +196,7 @@ Public Class CobroTests
     End Sub
 
     ''' <summary>
-    ''' J31: coupon 10 %, gift card 2.00, one Mibelor point and the client's 5.00 balance pay more
+    ''' Coupon 10 %, gift card 2.00, one Mibelor point and the client's 5.00 balance pay more
     ''' than the 14.85 left, so the cash box is off, the surplus goes to the client's balance and the
     ''' point is spent.
     ''' </summary>
@@ -231,7 +231,7 @@ Public Class CobroTests
     End Sub
 
     ''' <summary>
-    ''' J32, J33: a client's ticket is left pending (payment 4) and later collected by card as
+    ''' A client's ticket is left pending (payment 4) and later collected by card as
     ''' frmTicketsPendientes opens the bill, where Pendiente is no longer offered and 9999 also has
     ''' Domiciliado and Transferencia.
     ''' </summary>
@@ -270,7 +270,7 @@ Public Class CobroTests
     End Sub
 
     ''' <summary>
-    ''' J26, J34: the client name on the bill opens frmClientesShow; the search narrows the list to
+    ''' The client name on the bill opens frmClientesShow; the search narrows the list to
     ''' the client, a confirmed row puts it on the ticket, and CONTADO takes it off again.
     ''' </summary>
     <Fact>
@@ -310,7 +310,7 @@ Public Class CobroTests
     End Sub
 
     ''' <summary>
-    ''' J27: Nuevo cliente opens frmCliente and the saved client is in the list on return; a user
+    ''' Nuevo cliente opens frmCliente and the saved client is in the list on return; a user
     ''' without "Clientes (Gestión)" finds the button off.
     ''' </summary>
     <Fact>
@@ -344,7 +344,7 @@ Public Class CobroTests
     End Sub
 
     ''' <summary>
-    ''' J36, J39 (frmPagadores, frmCuentaDividida): DIVIDIR PAGO between 3 makes three red shares of
+    ''' frmPagadores and frmCuentaDividida: DIVIDIR PAGO between 3 makes three red shares of
     ''' 5.50 with 0.50 IVA each; each one is charged in its own bill and, with the last one, the
     ''' ticket closes, the table is marked 3 and the split bill closes.
     ''' </summary>
@@ -385,7 +385,7 @@ Public Class CobroTests
     End Sub
 
     ''' <summary>
-    ''' J37: PAGAR POR SEPARADO marks the ticket and hands it to frmPagarPorSeparado, which also gets
+    ''' PAGAR POR SEPARADO marks the ticket and hands it to frmPagarPorSeparado, which also gets
     ''' it when the bill is opened again.
     ''' </summary>
     <Fact>
@@ -405,7 +405,7 @@ Public Class CobroTests
     End Sub
 
     ''' <summary>
-    ''' J38, J28: IMPRIMIR FACTURA refuses a ticket not yet paid; once paid, frmFactura comes filled
+    ''' IMPRIMIR FACTURA refuses a ticket not yet paid; once paid, frmFactura comes filled
     ''' from the client, refuses an empty CIF and stores the invoice with the next number of the
     ''' restaurant's prefix, linked to the ticket, and prints as that invoice.
     ''' </summary>
@@ -446,7 +446,7 @@ Public Class CobroTests
     End Sub
 
     ''' <summary>
-    ''' J40, J41: DIVISIÓN MANUAL; 20 € is refused against the 16.50 left; 6.50 and then the remaining
+    ''' DIVISIÓN MANUAL; 20 € is refused against the 16.50 left; 6.50 and then the remaining
     ''' 10.00 make two shares with their part of the IVA; charging both finishes the ticket, frees
     ''' the table and the screen closes.
     ''' </summary>
@@ -489,7 +489,7 @@ Public Class CobroTests
     End Sub
 
     ''' <summary>
-    ''' J23-J25, J29: the order history lists a paid ticket without invoice; Editar factura asks for
+    ''' The order history lists a paid ticket without invoice; Editar factura asks for
     ''' the missing client, frmFactura stores the invoice, the ticket gets client and invoice and the
     ''' invoice prints; a second Editar factura changes that same invoice; Ver ticket / factura shows
     ''' its preview.

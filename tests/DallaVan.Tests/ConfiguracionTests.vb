@@ -342,7 +342,7 @@ Public Class ConfiguracionTests
     End Sub
 
     ''' <summary>
-    ''' J61: a registered terminal shows its stored copies and saving it again keeps them.
+    ''' A registered terminal shows its stored copies and saving it again keeps them.
     ''' </summary>
     <Fact>
     Public Sub TerminalRegistradoMuestraYGuardaSusCopias()

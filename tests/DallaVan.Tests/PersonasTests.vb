@@ -86,7 +86,7 @@ Public Class PersonasTests
     End Sub
 
     ''' <summary>
-    ''' J154: a user deactivated in frmUsuarios is no longer offered by frmLogin.
+    ''' A user deactivated in frmUsuarios is no longer offered by frmLogin.
     ''' </summary>
     <Fact>
     Public Sub UsuarioDesactivadoNoSaleEnElLogin()
