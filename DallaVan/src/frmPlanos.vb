@@ -196,11 +196,11 @@ Public Class frmPlanos
                     Dim ejeY As Integer = mesa.Arriba
                     Dim ancho As Integer = mesa.Ancho
                     Dim alto As Integer = mesa.Alto
-                    Dim anchoZona As Integer = Zona.Height
-                    Dim altoZona As Integer = Zona.Width
+                    Dim altoZona As Integer = Zona.Height
+                    Dim anchoZona As Integer = Zona.Width
                     Dim GUID As String = mesa.GUID
                     Dim Estado As Global.Mesa.Mesa.EstadoMesa = mesa.Estado
-                    db.InsertDetallesPlano(idPlano, numero, comensales, colorFuente, Orientacion, color, ejeX, ejeY, ancho, alto, anchoZona, altoZona, GUID, Estado)
+                    db.InsertDetallesPlano(idPlano, numero, comensales, colorFuente, Orientacion, color, ejeX, ejeY, ancho, alto, altoZona, anchoZona, GUID, Estado)
                 End If
             Next
             MessageBox.Show("Guardado finalizado", "Guardado finalizado", MessageBoxButtons.OK, MessageBoxIcon.Information)
