@@ -46,14 +46,7 @@ Public Class frmFactura
                         t.Rows(0).Item("Provincia"), vbCrLf)
 
 
-            If String.IsNullOrEmpty(_cif_restaurante) OrElse _
-                String.IsNullOrEmpty(_direccion_restaurante.Trim) OrElse _
-                    String.IsNullOrEmpty(_nombre_restaurante) Then
-
-                MessageBox.Show("Antes de poder generar facturas debe rellenar los datos obligatorios del restaurante", "Faltan datos del restaurante", _
-                                MessageBoxButtons.OK, MessageBoxIcon.Error)
-
-            End If
+            FaltanDatosRestaurante()
 
         Else
             ' MUY RARO, TIENE QUE HABER UNO
@@ -63,17 +56,25 @@ Public Class frmFactura
 
     End Sub
 
-    Private Sub btGenerarFactura_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btGenerarFactura.Click
-
+    ''' <summary>
+    ''' Warns and answers True when the restaurant lacks its CIF, address or name.
+    ''' </summary>
+    Private Function FaltanDatosRestaurante() As Boolean
         If String.IsNullOrEmpty(_cif_restaurante) OrElse _
             String.IsNullOrEmpty(_direccion_restaurante.Trim) OrElse _
                 String.IsNullOrEmpty(_nombre_restaurante) Then
 
             MessageBox.Show("Antes de poder generar facturas debe rellenar los datos obligatorios del restaurante", "Faltan datos del restaurante", _
                             MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
+            Return True
 
         End If
+        Return False
+    End Function
+
+    Private Sub btGenerarFactura_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btGenerarFactura.Click
+
+        If FaltanDatosRestaurante() Then Exit Sub
 
         ' If any field is invalid, nothing is saved and the form stays open.
         If txtCIF.IsValid And txtDireccion.IsValid And txtCliente.IsValid Then
