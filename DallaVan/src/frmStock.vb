@@ -754,7 +754,8 @@ Public Class frmStock
                 btRecibidosConsumo.Visible = True
                 btEntrada.Visible = False
                 btSalida.Visible = False
-                btElaboracion.Visible = False
+                ' As the selection handler decides: Load calls this again after it.
+                btElaboracion.Visible = _idArticuloFormato > 0
                 btVerElaboraciones.Visible = True
             Case modGlobal.TiposArticulos.Menu
 
@@ -777,15 +778,19 @@ Public Class frmStock
     End Sub
 
     Private Sub btTraspasos_Click(sender As System.Object, e As System.EventArgs) Handles btTraspasos.Click
-        ' dv exists only after the first LoadStock.
+        ' dv exists only after the first LoadStock: until an article is chosen, these filter
+        ' buttons do nothing.
+        If dv Is Nothing Then Exit Sub
         dv.RowFilter = "Movimiento = 'Traspaso'"
     End Sub
 
     Private Sub bt2_Click(sender As System.Object, e As System.EventArgs) Handles btSalidas.Click
+        If dv Is Nothing Then Exit Sub
         dv.RowFilter = "Movimiento = 'Salida manual'"
     End Sub
 
     Private Sub bt5_Click(sender As System.Object, e As System.EventArgs) Handles btRecibidosEncargos.Click
+        If dv Is Nothing Then Exit Sub
         ' The filter is chosen from the text SetButtons gave the button, so the two must match.
         If btRecibidosEncargos.Text = "Ver pedidos recibidos (Encargos)" Then
             dv.RowFilter = "Movimiento = 'Pedido recibido (Encargo)'"
@@ -799,6 +804,7 @@ Public Class frmStock
     End Sub
 
     Private Sub bt6_Click(sender As System.Object, e As System.EventArgs) Handles btRecibidosConsumo.Click
+        If dv Is Nothing Then Exit Sub
         dv.RowFilter = "Movimiento = 'Pedido recibido (Local)'"
     End Sub
 
@@ -828,10 +834,12 @@ Public Class frmStock
     Private Sub btVerVentas_Click(sender As System.Object, e As System.EventArgs) Handles btVerVentas.Click
         ' Every RowFilter assignment replaces the previous one, so the date range and the
         ' movement-type buttons never combine. Each new filter drops the last.
+        If dv Is Nothing Then Exit Sub
         dv.RowFilter = "Movimiento = 'Venta'"
     End Sub
 
     Private Sub btVerElaboraciones_Click(sender As System.Object, e As System.EventArgs) Handles btVerElaboraciones.Click
+        If dv Is Nothing Then Exit Sub
         dv.RowFilter = "Movimiento = 'Elaboración Pedido'"
     End Sub
 End Class

@@ -208,6 +208,11 @@ Public Class StockTests
         Prepara()
         Dim a As Integer = Almacen(Unico("Cocina")), b As Integer = Almacen(Unico("Barra"))
         Dim articulo As Integer = ArticuloBase(Unico("Azúcar"), 2)
+        ' Sin artículo elegido, los filtros de movimientos no hacen nada.
+        Using sin As New frmStock(0, 0, 1)
+            sin.Show()
+            Pulsa(sin, "btVerVentas_Click")
+        End Using
         Dim f As New frmStock(articulo, 0, 2)
         f.Show()
         Lista(f, "cboAlmacen").SelectedValue = a
@@ -245,8 +250,8 @@ Public Class StockTests
         Dim formato As Integer = Elaboracion(Unico("Bizcocho"), huevos)
         Dim f As New frmStock(0, formato, 5)
         f.Show()
-        Lista(f, "cboAlmacen").SelectedValue = a
         Assert.True(Modal.Control(Of Button)(f, "btElaboracion").Enabled AndAlso Modal.Control(Of Button)(f, "btElaboracion").Visible)
+        Lista(f, "cboAlmacen").SelectedValue = a
         Texto(f, "txtLote").Text = "L-7"
         Movimiento(f, "btElaboración_Click", "3", "Horno", Modal.Aceptar)
 
