@@ -147,21 +147,22 @@ Public Class frmCerrarSesion
         lbCambio.Text = String.Format("{0}€", FormatNumber(Cambio, 2))
         lbCambio.Tag = Cambio
 
-        ' Example: 100 initial + 50 change + 300 cash − (40 suppliers + 10 taken out) = 400
-        ' expected.
-        Dim cjTotalCaja As Decimal = (Inicial + Cambio + sumaEfectivo) - (Proveedores + Sacado)
+        ' Example: 100 initial + 50 change + 20 put in + 300 cash − (40 suppliers + 10 taken out)
+        ' = 420 expected.
+        Dim cjTotalCaja As Decimal = (Inicial + Cambio + Metido + sumaEfectivo) - (Proveedores + Sacado)
         ' AddValue parses this text back once "€" is removed, so it must stay a plain number plus
         ' "€".
         lbTotalEnCaja.Text = String.Format("{0}€", cjTotalCaja)
         ' The Tag holds the breakdown text, not a number like the other labels.
-        lbTotalEnCaja.Tag = String.Format("+ Saldo inicial: {1}{0}+ Cambio añadido: {2}{0}+ Cobrado en efectivo: {3}{0}- Pagos a proveedores: {4}{0}- Sacado de caja: {5}{0}--------------------------{0}= Esperado en caja: {6}",
+        lbTotalEnCaja.Tag = String.Format("+ Saldo inicial: {1}{0}+ Cambio añadido: {2}{0}+ Cobrado en efectivo: {3}{0}- Pagos a proveedores: {4}{0}- Sacado de caja: {5}{0}+ Metido en caja: {7}{0}--------------------------{0}= Esperado en caja: {6}",
                                           vbCrLf,
                                           Inicial,
                                           Cambio,
                                           sumaEfectivo,
                                           Proveedores,
                                           Sacado,
-                                          cjTotalCaja)
+                                          cjTotalCaja,
+                                          Metido)
 
     End Sub
 

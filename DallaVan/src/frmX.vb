@@ -86,9 +86,8 @@ Public Class frmX
         totales.Rows.Add("Pagos a proveedores", proveedores)
         totales.Rows.Add("Sacado de caja", sacado)
         totales.Rows.Add("Metido en caja", metido)
-        ' As in frmCerrarSesion, the cash put in through frmOtroMotivo is not part of the expected
-        ' cash.
-        totales.Rows.Add("Esperado en caja", (inicial + cambio + porForma("Efectivo")) - (proveedores + sacado))
+        ' As in frmCerrarSesion, the cash put in through frmOtroMotivo is part of the expected cash.
+        totales.Rows.Add("Esperado en caja", (inicial + cambio + metido + porForma("Efectivo")) - (proveedores + sacado))
         dgvTotales.DataSource = totales
         dgvTotales.Columns("Importe").DefaultCellStyle.Format = "N2"
         dgvTotales.Columns("Importe").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight

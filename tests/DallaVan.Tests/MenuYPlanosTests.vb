@@ -292,7 +292,7 @@ Public Class MenuYPlanosTests
 
     ''' <summary>
     ''' A session with 100 € to start, 50 € of change, a 30 € cash ticket, a 20 € card ticket, 15 €
-    ''' paid to a supplier and 10 € taken out: 155 € expected in the drawer.
+    ''' paid to a supplier, 10 € taken out and 20 € put in: 175 € expected in the drawer.
     ''' </summary>
     Private Shared Function SesionConMovimientos() As Integer
         Dim idSesion As Integer = AbreSesion()
@@ -304,6 +304,7 @@ Public Class MenuYPlanosTests
         Inserta("INSERT INTO tpv_cambio (idSesion, idUsuario, Fecha, e50) VALUES (?p0, 6666, NOW(), 50)", idSesion)
         Inserta("INSERT INTO tpv_pagos_proveedores (idSesion, idProveedor, Importe, Fecha) VALUES (?p0, 0, 15, NOW())", idSesion)
         db.InsertOtroMovimiento(-10, "Sacado")
+        db.InsertOtroMovimiento(20, "Metido")
         Return idSesion
     End Function
 
@@ -322,7 +323,7 @@ Public Class MenuYPlanosTests
                     totales &= "|" & CDec(Modal.Control(Of Label)(f, "lbTotalEnCaja").Text.Replace("€", "")).ToString("0.00", Globalization.CultureInfo.InvariantCulture)
                     Teclea(f, "txt500", "100")
                     Teclea(f, "txt50", "50")
-                    Teclea(f, "txt1", "3")
+                    Teclea(f, "txt1", "23")
                     colores.Add(Modal.Control(Of TextBox)(f, "txtTotal").ForeColor)
                     Teclea(f, "txt5", "5")
                     colores.Add(Modal.Control(Of TextBox)(f, "txtTotal").ForeColor)
@@ -332,11 +333,11 @@ Public Class MenuYPlanosTests
             Assert.False(QuedaFrmXAbierto(mg, "btX_Click"))
             avisos.Termina()
             Assert.Equal({"frmX", "frmCerrarSesion", "Sesión cerrada parcialmente"}, avisos.Vistos)
-            Assert.Equal("30.00|20.00|50.00|15.00|10.00|100.00|155.00", totales)
-            ' 153 € contados frente a 155 € esperados, en rojo; 158 €, ya no.
+            Assert.Equal("30.00|20.00|50.00|15.00|10.00|100.00|175.00", totales)
+            ' 173 € contados frente a 175 € esperados, en rojo; 178 €, ya no.
             Assert.Equal({Color.Red, Color.FromArgb(54, 69, 88)}, colores)
         End Using
-        Assert.Equal("100.00|50.00|3.00|5.00", Valor("SELECT CONCAT(cierre_e500, '|', cierre_e50, '|', cierre_e1, '|', cierre_e5) FROM tpv_sesiones_x WHERE idSesion = ?p0", idSesion))
+        Assert.Equal("100.00|50.00|23.00|5.00", Valor("SELECT CONCAT(cierre_e500, '|', cierre_e50, '|', cierre_e1, '|', cierre_e5) FROM tpv_sesiones_x WHERE idSesion = ?p0", idSesion))
         Assert.Equal(0L, Valor("SELECT COUNT(*) FROM tpv_sesiones WHERE id = ?p0 AND FechaCierre IS NOT NULL", idSesion))
     End Sub
 
@@ -349,7 +350,7 @@ Public Class MenuYPlanosTests
             Dim avisos As New Modal(
                 Sub(x) Modal.Control(Of Button)(x, "btCerrarSesion").PerformClick(),
                 Sub(f)
-                    Teclea(f, "txt50", "155")
+                    Teclea(f, "txt50", "175")
                     Modal.Control(Of TextBox)(f, "txtIncidencias").Text = "Sin novedad"
                     Modal.Control(Of Button)(f, "btGuardar").PerformClick()
                 End Sub,
@@ -358,7 +359,7 @@ Public Class MenuYPlanosTests
             avisos.Termina()
             Assert.Equal({"frmX", "frmCerrarSesion", "Sesión cerrada"}, avisos.Vistos)
         End Using
-        Assert.Equal("155.00|Sin novedad", Valor("SELECT CONCAT(cierre_e50, '|', cierre_incidencias) FROM tpv_sesiones WHERE id = ?p0 AND FechaCierre IS NOT NULL", idSesion))
+        Assert.Equal("175.00|Sin novedad", Valor("SELECT CONCAT(cierre_e50, '|', cierre_incidencias) FROM tpv_sesiones WHERE id = ?p0 AND FechaCierre IS NOT NULL", idSesion))
 
         ' Sin sesión abierta la pantalla de cierre avisa y no se abre.
         Dim aviso As New Modal(Modal.Aceptar)
