@@ -1,9 +1,9 @@
 Imports System.Data.OleDb
 
 ''' <summary>
-''' A staff user and their permission names. Ids 9999 and 6666 get a fixed name and password and
-''' receive every permission row returned. Any other id is read from the user table, and its
-''' permission rows are filtered by idUsuario.
+''' A staff user and their permission names. Ids 9999 and 6666 get a fixed name, the password of
+''' the setting SuperadminPassword or of the company, and receive every permission row returned.
+''' Any other id is read from the user table, and its permission rows are filtered by idUsuario.
 ''' </summary>
 Public Class Usuario
     Private _id As Integer = -1
@@ -27,7 +27,7 @@ Public Class Usuario
         Select Case id_usuario
             Case 9999               'Superadministrador
                 _nombre = "Superadministrador"
-                _password = "12345"
+                _password = Configuration.ConfigurationManager.AppSettings("SuperadminPassword")
 
                 ' Crear la lista de permisos
                 For Each rowPermisos As DataRow In dbPermisos.Rows

@@ -84,4 +84,22 @@ Public Class ArranqueTests
         Assert.NotNull(UsuarioLogueado)
         Assert.Equal(id, UsuarioLogueado.ID)
     End Sub
+
+    <Fact>
+    Public Sub ElSuperadministradorEntraConLaContraseñaDeLaConfiguracion()
+        Entorno.Prepara()
+        ' La de App.config de las pruebas es 2468; 12345, la de la instalación, ya no entra.
+        Dim intentos As New List(Of Boolean)
+        Dim modal As New Modal(
+            Sub(f)
+                For Each clave As String In {"12345", "2468"}
+                    Modal.Control(Of TextBox)(f, "txtPassword").Text = clave
+                    Modal.Control(Of Button)(f, "btnAceptar").PerformClick()
+                    intentos.Add(f.Tag IsNot Nothing)
+                Next
+            End Sub)
+        Assert.Equal("2468", NewForm(Nothing, Formulario.frmPassword, Objeto:=New Usuario(9999)).Tag)
+        modal.Termina()
+        Assert.Equal({False, True}, intentos)
+    End Sub
 End Class
