@@ -54,7 +54,7 @@ Public Class Mesa
     ''' <summary>
     ''' Baseline captured when the parent is set. PadreResize always scales from these values rather
     ''' than from the current ones, so repeated resizes do not accumulate rounding. Left/Top are
-    ''' refreshed when a drag ends, Width/Height when a resize ends.
+    ''' refreshed when a drag ends, all four when a resize ends.
     ''' </summary>
     Private _left_inicial As Integer = 0
     Private _top_inicial As Integer = 0
@@ -375,8 +375,9 @@ Public Class Mesa
     Private Sub lbInfo_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         Dragging = False
 
-        Me._left_inicial = Me.Left
-        Me._top_inicial = Me.Top
+        ' The baseline is kept at the parent size it was captured against, as PadreResize reads it.
+        Me._left_inicial = CDbl((Me.Left * Me._padre_width_inicial)) / CDbl(Me.Parent.Width)
+        Me._top_inicial = CDbl((Me.Top * Me._padre_height_inicial)) / CDbl(Me.Parent.Height)
     End Sub
 
     Private Sub Mesa_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click, lbInfo.Click
@@ -513,8 +514,12 @@ Public Class Mesa
         ' Runs on any mouse-up over the frame, including one that ends no resize.
         Me.CurrentSide = Lado.Arriba
 
-        Me._width_inicial = Me.Width
-        Me._height_inicial = Me.Height
+        ' A resize from the top or left edge also moves the element. As in lbInfo_MouseUp, the
+        ' baseline is kept at the parent size it was captured against.
+        Me._left_inicial = CDbl((Me.Left * Me._padre_width_inicial)) / CDbl(Me.Parent.Width)
+        Me._top_inicial = CDbl((Me.Top * Me._padre_height_inicial)) / CDbl(Me.Parent.Height)
+        Me._width_inicial = CDbl((Me.Width * Me._padre_width_inicial)) / CDbl(Me.Parent.Width)
+        Me._height_inicial = CDbl((Me.Height * Me._padre_height_inicial)) / CDbl(Me.Parent.Height)
     End Sub
 
     ''' <summary>

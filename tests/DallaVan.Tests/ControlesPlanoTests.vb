@@ -68,6 +68,20 @@ Public Class ControlesPlanoTests
             ' Back to the saved panel size: back to the saved coordinates.
             Zona.Size = New Size(800, 400)
             Assert.Equal(New Rectangle(200, 100, 80, 60), Mesa(Zona, 5).Bounds)
+
+            ' Dragged, then resized from its left edge, at this size: the next panel size scales
+            ' where it was left.
+            Dim m As Global.Mesa.Mesa = Mesa(Zona, 5)
+            Dim Suelta = Sub(Manejador As String) GetType(Global.Mesa.Mesa).GetMethod(Manejador, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(m, {m, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+            m.Location = New Point(240, 120)
+            Suelta("lbInfo_MouseUp")
+            Zona.Size = New Size(1000, 500)
+            Assert.Equal(New Rectangle(300, 150, 100, 75), m.Bounds)
+            Zona.Size = New Size(800, 400)
+            m.Bounds = New Rectangle(220, 120, 100, 60)
+            Suelta("Mesa_MouseUp")
+            Zona.Size = New Size(1000, 500)
+            Assert.Equal(New Rectangle(275, 150, 125, 75), m.Bounds)
         End Using
     End Sub
 
